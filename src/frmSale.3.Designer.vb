@@ -1,0 +1,55 @@
+Partial Class frmSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblPrevApproval As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents pnlPayType As System.Windows.Forms.Panel
+    Friend WithEvents cbCash As System.Windows.Forms.CheckBox
+    Friend WithEvents cbCard As System.Windows.Forms.CheckBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents txtPayCard As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayCash As System.Windows.Forms.TextBox
+    Friend WithEvents pnlSaleParticular As System.Windows.Forms.Panel
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents chkSaleParticular As System.Windows.Forms.CheckedListBox
+    Friend WithEvents btnSalePartDone As System.Windows.Forms.Button
+    Friend WithEvents pnlCompany As System.Windows.Forms.Panel
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents cboCompany As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCompanyID As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalSGST As System.Windows.Forms.Label
+    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents SrNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProductID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Particulars As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Quantity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ShopSale As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Free As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DiscPer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Discount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Amount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InShop As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IMEI As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MRP As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents T As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Tax As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gSGSTPer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gSGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EditQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Status As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents gReturnDT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gReturnTrans As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gReturnName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gReturnAmt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gTaxChangeAfter As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gACGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gASGST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gACGSTPer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gASGSTPer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gASGSTAfter As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gACGSTAfter As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gCGSTPerAfter As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gSGSTPerAfter As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gBarcode As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
