@@ -20,17 +20,17 @@ Public Class frmGraph
 
                 ' The escaped slash keeps the date literal month-first with "/" separators
                 ' whatever the culture's date separator is.
-                Chart1.Series("Purchase").Points.AddXY(I, GetColumnData("SUM(Grandtotal)", "PurchaseInformation", "Date = CDate(#" & xDate.ToString("MM\/dd\/yyyy") & "#)"))
-                Chart1.Series("Sale").Points.AddXY(I, GetColumnData("SUM(Grandtotal)", "SalesInformation", "Date = CDate(#" & xDate.ToString("MM\/dd\/yyyy") & "#)"))
+                Chart1.Series("Purchase").Points.AddXY(I, Val(GetColumnData("SUM(Grandtotal)", "PurchaseInformation", "Date = CDate(#" & xDate.ToString("MM\/dd\/yyyy") & "#)")))
+                Chart1.Series("Sale").Points.AddXY(I, Val(GetColumnData("SUM(Grandtotal)", "SalesInformation", "Date = CDate(#" & xDate.ToString("MM\/dd\/yyyy") & "#)")))
                 ' CashIn=0 limits this to cash-out expenses.
-                Chart1.Series("Expenses").Points.AddXY(I, GetColumnData("SUM(Amount)", "Expenses", "Date = CDate(#" & xDate.ToString("MM\/dd\/yyyy") & "#) AND CashIn=0"))
+                Chart1.Series("Expenses").Points.AddXY(I, Val(GetColumnData("SUM(Amount)", "Expenses", "Date = CDate(#" & xDate.ToString("MM\/dd\/yyyy") & "#) AND CashIn=0")))
             Next
         ElseIf rbMonthly.Checked = True Then
             ' Monthly view uses only the year; the selected month is ignored.
             For I As Integer = 1 To 12
-                Chart1.Series("Purchase").Points.AddXY(I, GetColumnData("SUM(Grandtotal)", "PurchaseInformation", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & ""))
-                Chart1.Series("Sale").Points.AddXY(I, GetColumnData("SUM(Grandtotal)", "SalesInformation", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & ""))
-                Chart1.Series("Expenses").Points.AddXY(I, GetColumnData("SUM(Amount)", "Expenses", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & ""))
+                Chart1.Series("Purchase").Points.AddXY(I, Val(GetColumnData("SUM(Grandtotal)", "PurchaseInformation", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & "")))
+                Chart1.Series("Sale").Points.AddXY(I, Val(GetColumnData("SUM(Grandtotal)", "SalesInformation", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & "")))
+                Chart1.Series("Expenses").Points.AddXY(I, Val(GetColumnData("SUM(Amount)", "Expenses", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & "")))
             Next
         End If
 

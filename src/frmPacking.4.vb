@@ -29,10 +29,6 @@ Partial Public Class frmPacking
         BackColorG(sender)
     End Sub
 
-    Private Function SqlText(ByVal value As String) As String
-        Return Replace(value & "", "'", "''")
-    End Function
-
     Private Sub txtQuantity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQuantity.TextChanged
         Call TextDefault()
         If cboTaxPer.Text <> "" Then txtTax.Text = txtPrice.Text * Val(txtQuantity.Text) * GetTaxRate(cboTaxPer.Text)

@@ -93,4 +93,24 @@ Partial Public Class frmPacking
     Private p As Integer
     Dim strSettingName As String
     Dim strBarcodePrinter As String
+    Private Sub LoadForm()
+        Throw New NotImplementedException()
+    End Sub
+
+    Private Sub ClearPartFields()
+        Throw New NotImplementedException()
+    End Sub
+
+    Private Sub TextDefault()
+        Throw New NotImplementedException()
+    End Sub
+
+    Private Sub DisplayBillDetails()
+        Throw New NotImplementedException()
+    End Sub
+
+    Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

@@ -296,4 +296,8 @@ Public Class frmPriceChange
     Private Sub dgvScan_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvScan.CellContentClick
 
     End Sub
+    Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

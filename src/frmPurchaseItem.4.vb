@@ -333,6 +333,7 @@ Partial Public Class frmPurchaseItem
         rdCmd.Parameters.Add("@Sale", OleDbType.Integer).Value = 0
         rdCmd.Parameters.Add("@User", OleDbType.WChar).Value = strUName
         rdCmd.Parameters.Add("@CheqDate", OleDbType.Date).Value = FormatDateTime(dtpDate.Text, DateFormat.ShortDate)
+        rdCmd.ExecuteNonQuery()
         ' Puts the buttons back to their browse state after saving.
         btnAdd.Enabled = True
         btnAdd.Text = "&Add"

@@ -13,6 +13,7 @@ Partial Public Class frmPurchaseItem
         prnPreview = New PrintPreviewDialog
         prnDocument = New PrintDocument
         AddHandler prnDocument.PrintPage, AddressOf prnDocument_PrintPage
+        AddHandler prnDocument.QueryPageSettings, AddressOf prnDocument_QueryPageSettings
     End Sub
 
     Private Sub dgvDetails_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDetails.CellContentDoubleClick

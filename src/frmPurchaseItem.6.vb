@@ -179,7 +179,7 @@ Partial Public Class frmPurchaseItem
         mdiMain.PBLoad.Visible = False
     End Sub
 
-    Private Sub lstItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub lstItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstItem.KeyDown
         If e.KeyCode = Keys.Return Then
             chkScan.Checked = False
             ' Requires a selected item. SelectedItems(0) throws when nothing is selected.
@@ -197,7 +197,7 @@ Partial Public Class frmPurchaseItem
         mdiMain.pnlDB.SendToBack()
     End Sub
 
-    Private Sub cboTaxPer_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTaxPer_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTaxPer.SelectedIndexChanged
         TextDefault()
         ' The tax base is price times quantity minus discount. Price and discount use implicit
         ' conversion, so empty text throws here where Val would give 0.
@@ -213,7 +213,7 @@ Partial Public Class frmPurchaseItem
     ''' <summary>
     ''' Same calculation as cboTaxPer_SelectedIndexChanged, so changes must be made in both.
     ''' </summary>
-    Private Sub cboSGST_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboSGST_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSGST.SelectedIndexChanged
         TextDefault()
         If cboTaxPer.Text <> "" Then txtTax.Text = (txtPrice.Text * Val(txtQuantity.Text) - txtDisc.Text) * Convert.ToDouble(modGeneral.GetTaxRate(cboTaxPer.Text))
         If cboSGST.Text <> "" Then txtSGST.Text = (txtPrice.Text * Val(txtQuantity.Text) - txtDisc.Text) * Convert.ToDouble(modGeneral.GetTaxRate(cboSGST.Text))

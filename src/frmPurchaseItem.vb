@@ -68,4 +68,264 @@ Partial Public Class frmPurchaseItem
     ''' allocated until it is passed to DeleteObject.
     ''' </summary>
     Private Declare Function CreateFont Lib "gdi32" Alias "CreateFontA" (ByVal H As Long, ByVal W As Long, ByVal E As Long, ByVal O As Long, ByVal p4 As Long, ByVal I As Long, ByVal U As Long, ByVal S As Long, ByVal C As Long, ByVal OP As Long, ByVal CP As Long, ByVal Q As Long, ByVal PAF As Long, ByVal F As String) As Long
+    Private Sub frmPurchase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ChangeName(txtName, "SELECT DISTINCT [ClientName] FROM ContactBook", "ClientName")
+        FillCombo(cboMain, "SELECT DISTINCT MainCategory FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboCategory, "SELECT DISTINCT Category FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboBrand, "SELECT DISTINCT Brand FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboDescription, "SELECT DISTINCT [Description] FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboSize, "SELECT DISTINCT sSize FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboStyleCode, "SELECT DISTINCT StyleCode FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboColor, "SELECT DISTINCT Shade FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboTaxPer, "SELECT DISTINCT TaxName FROM TaxMaster", "TaxMaster", 0)
+        FillCombo(cboSGST, "SELECT DISTINCT TaxName FROM TaxMaster", "TaxMaster", 0)
+        ' Batchwise = 1 makes the batch number part of what tells one product from another.
+        blnBatchwise = Val(GetColumnData("Batchwise", "CompanySetup", "CompanyID=" & Val(strCompanyID))) = 1
+        LoadForm()
+    End Sub
+
+    ''' <summary>
+    ''' Back to browsing: no bill open, the supplier list read again, which shows its first
+    ''' supplier's latest bill.
+    ''' </summary>
+    Private Sub LoadForm()
+        btnAdd.Text = "&Add"
+        btnAdd.Enabled = True
+        btnSave.Enabled = False
+        btnEdit.Enabled = True
+        btnDelete.Enabled = True
+        cmdExit.Enabled = True
+        cboBillNo.Enabled = True
+        pnlSrNo.Visible = False
+        lstItem.Visible = False
+        ClearFields()
+        ClearPartFields()
+        btnAZ_Click(btnAZ, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Add opens a new bill and turns into Cancel, as Edit does; Cancel goes back to browsing.
+    ''' </summary>
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        If btnAdd.Text = "&Cancel" Then
+            LoadForm()
+            Exit Sub
+        End If
+        btnAdd.Text = "&Cancel"
+        btnSave.Enabled = True
+        btnEdit.Enabled = False
+        btnDelete.Enabled = False
+        cmdExit.Enabled = False
+        ClearFields()
+        ClearPartFields()
+        txtName.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Empties the bill. The bill lists go first, since choosing in them fills the name.
+    ''' </summary>
+    Private Sub ClearFields()
+        cboBillNo.Items.Clear()
+        cboBillNo.Text = ""
+        cboTransaction.Items.Clear()
+        cboTransaction.Text = ""
+        txtName.Text = ""
+        txtAddress.Text = ""
+        dtpDate.Value = Today
+        txtDueDate.Text = ""
+        lblTotal.Text = 0
+        txtDiscountPercent.Text = 0
+        txtDiscount.Text = 0
+        txtOther.Text = 0
+        lblGrandtotal.Text = 0
+        txtPaid.Text = 0
+        lblBalance.Text = 0
+        dgvDetails.Rows.Clear()
+        TotalQty()
+    End Sub
+
+    ''' <summary>
+    ''' Empties the product line for the next one; numbers go back to the designer's 0 (InnerQty 1).
+    ''' gotF goes off first so that emptying the lists does not set off their filter.
+    ''' </summary>
+    Private Sub ClearPartFields()
+        gotF = False
+        txtBarcode.Text = ""
+        cboMain.Text = ""
+        cboCategory.Text = ""
+        cboBrand.Text = ""
+        cboDescription.Text = ""
+        cboSize.Text = ""
+        cboStyleCode.Text = ""
+        cboColor.Text = ""
+        cboSrNo.Text = ""
+        lblProductID.Text = 0
+        lblPID.Text = 0
+        lblStock.Text = 0
+        txtCutOff.Text = ""
+        txtBatchNo.Text = ""
+        txtExpDate.Text = ""
+        txtWarranty.Text = ""
+        txtServiceAfter.Text = ""
+        txtInnerQty.Text = 1
+        txtDisc.Text = 0
+        txtDiscPer.Text = 0
+        txtPrice.Text = 0
+        txtQuantity.Text = 0
+        txtFreeQty.Text = 0
+        txtMRP.Text = 0
+        txtMRPPer.Text = 0
+        txtShopSalePer.Text = 0
+        txtShopSale.Text = 0
+        txtTax.Text = 0
+        txtSGST.Text = 0
+        lblAmount.Text = 0
+    End Sub
+
+    ''' <summary>
+    ''' The tax sums read price and discount with CDbl, which fails on blank text, so a blank one
+    ''' becomes 0. Discount goes first, since a new price sets off txtPrice_TextChanged.
+    ''' </summary>
+    Private Sub TextDefault()
+        If txtDisc.Text.Trim = "" Then txtDisc.Text = 0
+        If txtPrice.Text.Trim = "" Then txtPrice.Text = 0
+    End Sub
+
+    Private Sub TotalQty()
+        Dim i As Integer
+        lblTotalQty.Text = 0
+        For i = 0 To dgvDetails.RowCount - 1
+            ' The blank last row reads as 0.
+            lblTotalQty.Text = Val(lblTotalQty.Text) + Val(dgvDetails.Rows(i).Cells("Quantity").Value)
+        Next
+        lblTotalQty.Text = "Total Qty:  " & Val(lblTotalQty.Text)
+    End Sub
+
+    Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
+        ' Add, Delete and Edit are all off only while a bill is open and not saved.
+        If Not btnAdd.Enabled And Not btnDelete.Enabled And Not btnEdit.Enabled Then
+            MsgBox("Please First click Save", MsgBoxStyle.OkOnly, "Press Save(left - top corner)")
+            Exit Sub
+        End If
+        Me.Close()
+        mdiMain.lblPurchase.ForeColor = Color.White
+        mdiMain.pnlDB.Visible = True
+        mdiMain.pnlDB.BringToFront()
+    End Sub
+
+    Private Sub lstName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstName.SelectedIndexChanged
+        ' The supplier's bills, newest first.
+        FillComboBy(cboBillNo, "SELECT BillNo FROM PurchaseInformation WHERE [Name]=? ORDER BY [Date] DESC,[Transaction] DESC", lstName.Text)
+    End Sub
+
+    Private Sub cboBillNo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBillNo.SelectedIndexChanged
+        txtName.Text = lstName.Text
+        If txtName.Text = "" Then Exit Sub
+        ' Choosing the transaction shows the bill (cboTransaction_SelectedIndexChanged).
+        FillComboBy(cboTransaction, "SELECT [Transaction] FROM PurchaseInformation WHERE [Name]=? AND BillNo=?", txtName.Text, cboBillNo.Text)
+    End Sub
+
+    Private Sub cboBillNo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboBillNo.KeyPress
+        gotF = True
+    End Sub
+
+    ''' <summary>
+    ''' Fills the list from a query whose ? take the values in order, and chooses the first item,
+    ''' as FillCombo does.
+    ''' </summary>
+    Private Sub FillComboBy(ByVal combo As ComboBox, ByVal sSQL As String, ByVal ParamArray values() As Object)
+        Dim da As New OleDbDataAdapter(sSQL, con)
+        For Each v As Object In values
+            da.SelectCommand.Parameters.AddWithValue("?", v)
+        Next
+        Dim dt As New DataTable
+        da.Fill(dt)
+        combo.Items.Clear()
+        combo.Items.AddRange((From r In dt Select CObj(r(0).ToString)).ToArray)
+        If combo.Items.Count > 0 Then combo.SelectedIndex = 0
+    End Sub
+
+    Private Sub cboCategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCategory.SelectedIndexChanged, cboBrand.SelectedIndexChanged, cboDescription.SelectedIndexChanged, cboSize.SelectedIndexChanged
+        ' Only a choice the user makes (gotF) narrows the lists after it.
+        If gotF Then FilterData(sender)
+    End Sub
+
+    ''' <summary>
+    ''' The lists run main category, category, brand, description, size, style code, shade. Each
+    ''' list after the changed one is filled with the values that fit every list before it.
+    ''' </summary>
+    Private Sub FilterData(ByVal cboChanged As ComboBox)
+        Dim cbo() As ComboBox = {cboMain, cboCategory, cboBrand, cboDescription, cboSize, cboStyleCode, cboColor}
+        Dim strCols() As String = {"MainCategory", "Category", "Brand", "Description", "sSize", "StyleCode", "Shade"}
+        For j As Integer = Array.IndexOf(cbo, cboChanged) + 1 To 6
+            FillComboBy(cbo(j), "SELECT DISTINCT [" & strCols(j) & "] FROM ProductMaster WHERE [" & String.Join("]=? AND [", strCols, 0, j) & "]=?", (From c In cbo Take j Select CObj(c.Text)).ToArray)
+        Next
+    End Sub
+
+    Private Sub cntrl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCutOff.KeyPress, txtDisc.KeyPress, txtDiscPer.KeyPress, txtDiscount.KeyPress, txtDiscountPercent.KeyPress, txtFreeQty.KeyPress, txtInnerQty.KeyPress, txtMRP.KeyPress
+        ' A key ValidateInput refuses becomes Chr(0), which is not entered.
+        If ValidateInput("N", e.KeyChar) = False Then e.KeyChar = Chr(0)
+    End Sub
+
+    Private Sub txtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+    End Sub
+
+    ''' <summary>
+    ''' blnBarcode chooses the page, as in PrintReport: the bill on the receipt printer, or one
+    ''' label in the company's BarcodeSetting layout, whose places are in cm (as its Width and Height).
+    ''' </summary>
+    Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Dim g As Graphics = e.Graphics
+        g.PageUnit = GraphicsUnit.Millimeter
+        If blnBarcode = False Then
+            ' Each line is 3 mm below the last.
+            Dim ft As New Font("Arial", 6, FontStyle.Bold)
+            Dim iVPos As Integer = 0
+            g.DrawString(strCompanyName, ft, BlackBrush, 0, iVPos)
+            iVPos = iVPos + 3
+            g.DrawString(strAddress1, ft, BlackBrush, 0, iVPos)
+            iVPos = iVPos + 3
+            g.DrawString(txtName.Text & "  Bill No: " & cboBillNo.Text & "  " & dtpDate.Text, ft, BlackBrush, 0, iVPos)
+            iVPos = iVPos + 3
+            g.DrawString("Particulars", ft, BlackBrush, 0, iVPos)
+            g.DrawString("Qty", ft, BlackBrush, 38, iVPos)
+            g.DrawString("Rate", ft, BlackBrush, 46, iVPos)
+            g.DrawString("Amount", ft, BlackBrush, 56, iVPos)
+            For i As Integer = 0 To dgvDetails.RowCount - 1
+                iVPos = iVPos + 3
+                g.DrawString(dgvDetails.Rows(i).Cells("Particulars").Value & "", ft, BlackBrush, 0, iVPos)
+                g.DrawString(dgvDetails.Rows(i).Cells("Quantity").Value & "", ft, BlackBrush, 38, iVPos)
+                g.DrawString(dgvDetails.Rows(i).Cells("Price").Value & "", ft, BlackBrush, 46, iVPos)
+                g.DrawString(dgvDetails.Rows(i).Cells("Amount").Value & "", ft, BlackBrush, 56, iVPos)
+            Next
+            For Each strLine As String In {"Total: " & lblTotal.Text, "Discount: " & txtDiscount.Text, "Other: " & txtOther.Text, "Grand total: " & lblGrandtotal.Text, "Paid: " & txtPaid.Text, "Balance: " & lblBalance.Text}
+                iVPos = iVPos + 3
+                g.DrawString(strLine, ft, BlackBrush, 38, iVPos)
+            Next
+        Else
+            ' LData holds the TEXTDATA and BARCODE items' data, joined by "/~\" in SrNo order; any
+            ' other item prints its own BarData.
+            g.PageScale = 10
+            Dim da As New OleDbDataAdapter("SELECT DType,BarData,ALeft,ATop,LFont,LFontSize,LBold,LItalic,LUL,LST,Rotate FROM BarcodeSetting WHERE SettingName=? ORDER BY SrNo", con)
+            da.SelectCommand.Parameters.AddWithValue("?", strSettingName & "")
+            Dim dt As New DataTable
+            da.Fill(dt)
+            Dim strData() As String = Split(LData, "/~\")
+            Dim n As Integer = 0
+            For Each r As DataRow In dt.Rows
+                Dim strText As String = r("BarData").ToString
+                If r("DType").ToString = "TEXTDATA" Or r("DType").ToString = "BARCODE" Then
+                    strText = strData(n)
+                    n = n + 1
+                End If
+                Dim ft As New Font(r("LFont").ToString, CSng(Val(r("LFontSize").ToString)), CType(Val(r("LBold").ToString) + 2 * Val(r("LItalic").ToString) + 4 * Val(r("LUL").ToString) + 8 * Val(r("LST").ToString), FontStyle))
+                g.TranslateTransform(Val(r("ALeft").ToString), Val(r("ATop").ToString))
+                g.RotateTransform(Val(r("Rotate").ToString))
+                g.DrawString(strText, ft, BlackBrush, 0, 0)
+                g.ResetTransform()
+            Next
+        End If
+    End Sub
+
 End Class

@@ -918,4 +918,8 @@ exitNo:
     Private Sub cboMRP_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboMRP.SelectedIndexChanged
 
     End Sub
+    Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

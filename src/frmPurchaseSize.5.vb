@@ -204,17 +204,19 @@ Partial Public Class frmPurchaseSize
         prnPreview = New PrintPreviewDialog()
         prnDocument = New Printing.PrintDocument()
         AddHandler prnDocument.PrintPage, AddressOf prnDocument_PrintPage
+        AddHandler prnDocument.QueryPageSettings, AddressOf prnDocument_QueryPageSettings
         AddHandler AppDomain.CurrentDomain.AssemblyResolve, New ResolveEventHandler(AddressOf Resolver)
     End Sub
     ''' <summary>
     ''' Answers every assembly the runtime fails to resolve in this AppDomain with the embedded
-    ''' resource sRetailor.OpenPop.dll, whatever name was requested.
+    ''' resource sRetailor.OpenPop.dll, whatever name was requested; with no such resource it answers Nothing.
     ''' </summary>
     Private Shared Function Resolver(ByVal sender As Object, _
 ByVal args As System.ResolveEventArgs) As System.Reflection.Assembly
         Dim executingAssembly As Reflection.Assembly = Reflection.Assembly.GetExecutingAssembly
         Dim arrB() As Byte
         Dim resStream As IO.Stream = executingAssembly.GetManifestResourceStream("sRetailor.OpenPop.dll")
+        If resStream Is Nothing Then Return Nothing
         ReDim arrB(resStream.Length - 1)
         resStream.Read(arrB, 0, arrB.Length)
         Dim loadedAssembly As Reflection.Assembly = Reflection.Assembly.Load(arrB)

@@ -10,7 +10,7 @@ Partial Public Class frmPurchaseSize
         Dim pop As Pop3Client
         If pop Is Nothing Then
             pop = New Pop3Client()
-            pop.Connect("pop.gmail.com", "995", True)
+            pop.Connect(My.Settings.PopHost, My.Settings.PopPort, My.Settings.PopSsl)
             pop.Authenticate("importbox@mail.example", "YOUR_MAIL_PASSWORD")
         Else
         End If

@@ -141,4 +141,8 @@ Partial Public Class frmPurchaseStockwise
     Dim GotFocus As Boolean
     Dim blnEdit As Boolean
 
+    Private Sub LoadForm()
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

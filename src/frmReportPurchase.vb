@@ -596,7 +596,7 @@ Public Class frmReportPurchase
     ''' Writes SalesReportInvoice to a new workbook, one invoice per row starting at row 1 with no
     ''' header row. It then saves to a fixed path and offers to open the file.
     ''' </summary>
-    Private Sub ExcelReport()
+    Private Sub ExcelReport() Handles btnExcel.Click
         Dim xlApp As Excel.Application
         Dim xlWorkBook As Excel.Workbook
         Dim xlWorkSheet As Excel.Worksheet

@@ -819,7 +819,7 @@ Public Class frmReportSale
             Call SaveDetails("SalesReportInvoice", "wInvoiceNo,dDate,wTime,cGrandtotal,cSold,cReturned,cDiscount,cPaid,cBalance,cCC,cCash", ds.Tables(0).Rows(r).Item(0).ToString & "~" & ds.Tables(0).Rows(r).Item(2).ToString & "~" & ds.Tables(0).Rows(r).Item(3).ToString & "~" & ds.Tables(0).Rows(r).Item(1).ToString & "~" & ds.Tables(0).Rows(r).Item(6).ToString & "~" & ds.Tables(0).Rows(r).Item(5).ToString & "~" & ds.Tables(0).Rows(r).Item(4).ToString & "~" & ds.Tables(0).Rows(r).Item(7).ToString & "~" & ds.Tables(0).Rows(r).Item(8).ToString & "~" & ds.Tables(0).Rows(r).Item(9).ToString & "~" & ds.Tables(0).Rows(r).Item(10).ToString)
         Next
     End Sub
-    Private Sub ExcelReport()
+    Private Sub ExcelReport() Handles btnExcel.Click
         Dim xlsApp As Excel.Application
         Dim xlsBook As Excel.Workbook
         Dim xlsSheet As Excel.Worksheet

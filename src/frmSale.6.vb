@@ -169,7 +169,7 @@ Partial Public Class frmSale
                 ' Delete is allowed while sale date plus N days is not before today; with N = 2, a
                 ' sale on the 10th can be deleted through the 12th. "ALL" leaves the button as it
                 ' was.
-                If DateAdd(DateInterval.Day, EditSale(1), FormatDateTime(dtpDate.Value, DateFormat.ShortDate)) >= FormatDateTime(Date.Today.ToString, DateFormat.ShortDate) Then
+                If DateAdd(DateInterval.Day, CDbl(EditSale(1)), CDate(FormatDateTime(dtpDate.Value, DateFormat.ShortDate))) >= FormatDateTime(Date.Today.ToString, DateFormat.ShortDate) Then
                     cmdDelete.Enabled = True
                 Else
                     cmdDelete.Enabled = False
@@ -177,7 +177,7 @@ Partial Public Class frmSale
             End If
 
             If EditSale(2) <> "ALL" Then
-                If DateAdd(DateInterval.Day, EditSale(2), FormatDateTime(dtpDate.Value, DateFormat.ShortDate)) >= FormatDateTime(Date.Today.ToString, DateFormat.ShortDate) Then
+                If DateAdd(DateInterval.Day, CDbl(EditSale(2)), CDate(FormatDateTime(dtpDate.Value, DateFormat.ShortDate))) >= FormatDateTime(Date.Today.ToString, DateFormat.ShortDate) Then
                     cmdEdit.Enabled = True
                 Else
                     cmdEdit.Enabled = False

@@ -279,7 +279,7 @@ Partial Public Class frmSale
     End Sub
 
     Private Sub btnFindByPhone_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFindByPhone.Click
-        Dim intI As String() = Split(GetColumnDataMulti("ClientName,Address,EmailID,DOB,Anniversary", "ContactBook", "PhoneNo='" & QuoteText(cboPhone.Text) & "'"), "~")
+        Dim intI As String() = Strings.Split(GetColumnDataMulti("ClientName,Address,EmailID,DOB,Anniversary", "ContactBook", "PhoneNo='" & QuoteText(cboPhone.Text) & "'"), "~")
         ' At least two fields back means a contact was found. Otherwise the boxes keep their text.
         ' The calls below run either way.
         If UBound(intI) > 0 Then
@@ -295,7 +295,7 @@ Partial Public Class frmSale
 
     Private Sub ShowCoupon()
         ' Date is bracketed because it is a reserved word in Access SQL.
-        Dim intI As String() = Split(GetColumnDataMulti("CType,[Date],ValidFor,Points", "ContactBook", "[ClientName]=" & "'" & QuoteText(txtName.Text) & "'" & " and [PhoneNo]=" & "'" & QuoteText(cboPhone.Text) & "'"), "~")
+        Dim intI As String() = Strings.Split(GetColumnDataMulti("CType,[Date],ValidFor,Points", "ContactBook", "[ClientName]=" & "'" & QuoteText(txtName.Text) & "'" & " and [PhoneNo]=" & "'" & QuoteText(cboPhone.Text) & "'"), "~")
         If UBound(intI) > 0 Then
             Me.cboType.Text = intI(0)
             Me.lblCFrom.Text = intI(1)
@@ -422,7 +422,7 @@ Partial Public Class frmSale
     End Sub
 
     Private Sub btnMemNo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMemNo.Click
-        Dim intI As String() = Split(GetColumnDataMulti("ClientName,Address,EmailID,DOB,Anniversary,PhoneNo", "ContactBook", "CouponNo='" & QuoteText(txtMemNo.Text) & "'"), "~")
+        Dim intI As String() = Strings.Split(GetColumnDataMulti("ClientName,Address,EmailID,DOB,Anniversary,PhoneNo", "ContactBook", "CouponNo='" & QuoteText(txtMemNo.Text) & "'"), "~")
         If UBound(intI) > 0 Then
             Me.txtName.Text = intI(0)
             Me.txtAddress.Text = intI(1)

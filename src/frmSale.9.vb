@@ -199,7 +199,7 @@ Partial Public Class frmSale
                     da.SelectCommand.Parameters.AddWithValue("@ProductID", txtScan.Text)
                     Dim dt As New DataTable
                     da.Fill(dt)
-                    Dim strMRPArray As String() = (From d In dt Select d(0).ToString).ToArray()
+                    Dim strMRPArray As String() = (From d In dt Select s = d(0).ToString).ToArray()
                     cboMRP.Items.AddRange(strMRPArray)
                     If cboMRP.Items.Count > 0 Then cboMRP.SelectedIndex = 0
                     ' A record is shown without a choice only when exactly one sale price exists.

@@ -132,4 +132,8 @@ Partial Public Class frmSale
     Friend WithEvents cmdExit As System.Windows.Forms.Button
     Friend WithEvents cmdDelete As System.Windows.Forms.Button
 
+    Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

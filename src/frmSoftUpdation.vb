@@ -101,9 +101,9 @@ Public Class frmSoftUpdation
         Dim message As New MailMessage()
 
         client.Credentials = New NetworkCredential("automail@mail.example", "YOUR_SMTP_PASSWORD")
-        client.Port = 587
-        client.Host = "smtp.gmail.com"
-        client.EnableSsl = True
+        client.Port = My.Settings.SmtpPort
+        client.Host = My.Settings.SmtpHost
+        client.EnableSsl = My.Settings.SmtpSsl
         lblFilePath.Text = ""
         message = New MailMessage()
         Dim names As [String]() = txtName.Text.Split(New Char() {","c})

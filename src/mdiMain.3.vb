@@ -88,7 +88,7 @@ Partial Public Class mdiMain
         Dim pop3Client As OpenPop.Pop3.Pop3Client
         If pop3Client Is Nothing Then
             pop3Client = New OpenPop.Pop3.Pop3Client()
-            pop3Client.Connect("pop.gmail.com", Integer.Parse("995"), True)
+            pop3Client.Connect(My.Settings.PopHost, My.Settings.PopPort, My.Settings.PopSsl)
             pop3Client.Authenticate("updates@mailer.example", "<password>")
         Else
         End If
@@ -169,7 +169,7 @@ Partial Public Class mdiMain
     'Navigation
 
 
-    Private Sub picCashVoucher_Click(sender As Object, e As EventArgs) Handles lblCashVoucher.Click
+    Private Sub picCashVoucher_Click(sender As Object, e As EventArgs)
 
         ViewChildForm(frmCashVoucher)
         lblCashVoucher.ForeColor = Color.Brown
@@ -415,9 +415,9 @@ Partial Public Class mdiMain
         Dim mail As New MailMessage
         SmtpServer.Credentials = New  _
         Net.NetworkCredential("updates@mailer.example", "<password>")
-        SmtpServer.Port = 587
-        SmtpServer.Host = "smtp.gmail.com"
-        SmtpServer.EnableSsl = True
+        SmtpServer.Port = My.Settings.SmtpPort
+        SmtpServer.Host = My.Settings.SmtpHost
+        SmtpServer.EnableSsl = My.Settings.SmtpSsl
         mail = New MailMessage()
         mail.From = New MailAddress("updates@mailer.example", "s-Retailor ONLINE", Encoding.UTF8)
         Dim a As String = GetColumnData("EmailID", "EmailMaster", "SendIt='DAILY'")

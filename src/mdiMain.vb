@@ -89,4 +89,23 @@ Partial Public Class mdiMain
     Dim ServicePending As String
     Dim strBody As String
 
+    Private Sub mdiMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim menus() As Label = {lblSale, lblPurchase, lblPurchaseSize, lblPurchaseReturn, lblPurchaseOrder, lblStock, lblStockVerification, lblPriceChange, lblScrap, lblProductPriceList, lblPacking, lblCashVoucher, lblJobCard, lblReportSale, lblReportPurchase, lblReportStock, lblClientOS, lblVendorOS, lblUser, lblCompany, lblDiscount, lblCouponMaster, lblEmail, lblContactBook, lblTax, lblSizes}
+        Dim cmdRights As New OleDb.OleDbCommand("SELECT Invoice,Purchase,Purchase,PR,PO,Stock,SV,ChangeMRP,Scrap,PriceList,Packing,CB,JobCard,RInvoice,RPurchase,RS,COS,VOS,UserMaster,Company,Discount,Coupon,Email,Telephone,TaxMaster,[Size],ShowHidden FROM Users WHERE UserName=?", con)
+        cmdRights.Parameters.AddWithValue("@UserName", strUName)
+        Dim dr As OleDb.OleDbDataReader = cmdRights.ExecuteReader
+        If dr.Read Then
+            For i As Integer = 0 To menus.Length - 1
+                menus(i).Visible = Val(dr(i).ToString) <> 0
+            Next
+            blnHide = Val(dr(menus.Length).ToString) = 0
+        End If
+        dr.Close()
+        lblLogin.Text = strLogin
+        strVersion = Application.ProductVersion
+        UpdateDBValues()
+        bwDB.RunWorkerAsync()
+        Timer2.Enabled = True
+    End Sub
+
 End Class

@@ -76,6 +76,11 @@ Module modGeneral
             Next
         End If
     End Function
+    Public Function GetHDDSerialNumber(ByVal drive As String) As String
+        Dim disk As New Management.ManagementObject("Win32_LogicalDisk.DeviceID=""" & drive & ":""")
+        disk.Get()
+        Return disk("VolumeSerialNumber").ToString
+    End Function
     Public Function FindProductIDs(ByVal MainCategory As String, ByVal Category As String, ByVal Brand As String, ByVal Description As String, ByVal sSize As String, ByVal StyleCode As String, ByVal Shade As String) As String
         Dim I, J As Integer
         Dim strSearch(6), strCondition, strWhere As String

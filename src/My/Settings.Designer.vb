@@ -63,6 +63,60 @@ Namespace My
 				Return CType(Me("sRetailor_nfe_WebService"),String)
 			End Get
 		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("smtp.gmail.com")>  _
+		Public ReadOnly Property SmtpHost() As String
+			Get
+				Return CType(Me("SmtpHost"),String)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("587")>  _
+		Public ReadOnly Property SmtpPort() As Integer
+			Get
+				Return CType(Me("SmtpPort"),Integer)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+		Public ReadOnly Property SmtpSsl() As Boolean
+			Get
+				Return CType(Me("SmtpSsl"),Boolean)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("pop.gmail.com")>  _
+		Public ReadOnly Property PopHost() As String
+			Get
+				Return CType(Me("PopHost"),String)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("995")>  _
+		Public ReadOnly Property PopPort() As Integer
+			Get
+				Return CType(Me("PopPort"),Integer)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+		Public ReadOnly Property PopSsl() As Boolean
+			Get
+				Return CType(Me("PopSsl"),Boolean)
+			End Get
+		End Property
 	End Class
 End Namespace
 

@@ -5,4 +5,9 @@ Namespace sHotel
 ''' No sender argument, so a handler attached to several downloads cannot tell them apart.
 ''' </summary>
 Public Delegate Sub BytesDownloadedEventHandler(ByVal e As ByteArgs)
+
+Public Class ByteArgs
+    Inherits EventArgs
+    Public downloaded As Integer
+End Class
 End Namespace

@@ -1,0 +1,97 @@
+' Item-wise purchase (frmPurchaseItem): a bill of two products entered, saved, found, edited and deleted.
+Imports System.Reflection
+
+Public Class PurchaseItemTests
+    Implements IDisposable
+
+    Private ReadOnly f As frmPurchaseItem
+
+    Public Sub New()
+        FreshDatabase()
+        strCompanyID = GetColumnData("CompanyID", "CompanyName")
+        strUName = "admin"
+        f = New frmPurchaseItem
+        f.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+
+    Private Sub AddProduct(ByVal category As String, ByVal qty As Integer, ByVal rate As Integer)
+        f.cboMain.Text = "GARMENT"
+        f.cboCategory.Text = category
+        f.txtQuantity.Text = qty
+        f.txtPrice.Text = rate
+        f.txtMRP.Text = rate + 50
+        f.txtShopSale.Text = rate + 50
+        Answered(Sub() f.btnSavePart.PerformClick())
+    End Sub
+
+    ''' <summary>Bill B1 from RIVERSIDE: 10 SHIRT at 200 and 5 TROUSER at 300, 1000 paid.</summary>
+    Private Sub SaveBill()
+        f.btnAdd.PerformClick()
+        f.txtName.Text = "RIVERSIDE"
+        f.cboBillNo.Text = "B1"
+        AddProduct("SHIRT", 10, 200)
+        AddProduct("TROUSER", 5, 300)
+        f.txtPaid.Text = 1000
+        Answered(Sub() f.btnSave.PerformClick())
+    End Sub
+
+    Private Function Stock(ByVal category As String) As Double
+        Return Val(GetColumnData("Quantity", "ProductMaster", "Category='" & category & "'"))
+    End Function
+
+    <Fact>
+    Public Sub BillOfTwoProductsRaisesStockAndIsWritten()
+        SaveBill()
+        Assert.Equal(10, Stock("SHIRT"))
+        Assert.Equal(5, Stock("TROUSER"))
+        Assert.Equal(3500, Val(GetColumnData("Grandtotal", "PurchaseInformation", "BillNo='B1' AND Name='RIVERSIDE'")))
+        Assert.Equal("2", GetColumnData("COUNT(*)", "PurchaseDetail", "BillNo='B1'"))
+        Assert.Equal("2", GetColumnData("COUNT(*)", "ProductPriceList"))
+        Assert.Equal(1000, Val(GetColumnData("Paid", "RecieptDetail", "BillNo='B1'")))
+        Assert.Equal(3500, Val(GetColumnData("Amount", "RecieptDetail", "BillNo='B1'")))
+    End Sub
+
+    <Fact>
+    Public Sub BillFoundBySupplierAndBillNoIsEditedAndDeleted()
+        SaveBill()
+        f.lstName.SelectedIndex = -1
+        f.lstName.SelectedItem = "RIVERSIDE"
+        f.cboBillNo.SelectedItem = "B1"
+        Assert.Equal("Total Qty:  15", f.lblTotalQty.Text)
+
+        ' a line: 10 shirts become 12
+        f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)
+        f.GetType.GetMethod("dgvDetails_CellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.dgvDetails, New DataGridViewCellEventArgs(0, 0)})
+        f.txtQuantity.Text = 12
+        Answered(Sub() f.btnSavePart.PerformClick())
+        Assert.Equal(12, Stock("SHIRT"))
+
+        ' the bill: paid 1000 becomes 1500
+        f.btnEdit.PerformClick()
+        f.txtPaid.Text = 1500
+        Answered(Sub() f.btnSave.PerformClick())
+        Assert.Equal(1500, Val(GetColumnData("Paid", "PurchaseInformation", "BillNo='B1'")))
+
+        f.lstName.SelectedIndex = -1
+        f.lstName.SelectedItem = "RIVERSIDE"
+        Answered(Sub() f.btnDelete.PerformClick())
+        Assert.Equal(0, Stock("SHIRT"))
+        Assert.Equal(0, Stock("TROUSER"))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "PurchaseInformation"))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "PurchaseDetail"))
+    End Sub
+
+    <Fact>
+    Public Sub LetterInRateFieldIsRefused()
+        f.txtMRP.Text = ""
+        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each c As Char In "1a2"
+            wndProc.Invoke(f.txtMRP, {Message.Create(f.txtMRP.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+        Assert.Equal("12", f.txtMRP.Text)
+    End Sub
+End Class
