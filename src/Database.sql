@@ -973,12 +973,13 @@ CREATE TABLE ContactPerson (
     WaistSize TEXT(255) COLLATE NOCASE
 );
 
--- The rows the program needs to start. frmLogin reads CompanyName's first row and connects to its Path (the build
--- writes this file's full path there; the relative name serves when the program is started from its folder);
--- closing the program copies the database to BackupPath. The printers are the CUPS queue named PDF.
+-- The rows the program needs to start. frmLogin reads CompanyName's first row and connects to the file its Path names,
+-- here Database.mdb in the folder the program is started from (its own); on closing, mdiMain copies the database to
+-- the file BackupPath names, Backup.mdb beside it. The printers are the CUPS queue named PDF.
 INSERT INTO CompanyName (CompanyID, CompanyName, Path, BackupPath, InvoicePrinter, InvoicePrinter2, BarcodePrinter, POPrinter)
-VALUES (1, 'sRetailor', 'Database.mdb', 'Backup/Database.mdb', 'PDF', 'PDF', 'PDF', 'PDF');
-INSERT INTO CompanySetup (CompanyID) VALUES (1);
+VALUES (1, 'sRetailor', 'Database.mdb', 'Backup.mdb', 'PDF', 'PDF', 'PDF', 'PDF');
+-- The laser sale bill prints each item's SalesDetail column that SalesPrintItem names; here its Particulars.
+INSERT INTO CompanySetup (CompanyID, SalesPrintItem) VALUES (1, 'Particulars');
 -- The first user, with every right: user name admin, password admin.
 INSERT INTO Users (
     UID, Name, UserName, Password, Type, SaleDelete, SaleEdit, PurDelete, PurEdit, File, Company, WindowTheme,

@@ -440,7 +440,7 @@ Public Class frmCouponMaster
         pnlFilterDate.Left = (lstProduct.Width / 2) - (pnlButton.Width / 2)
     End Sub
 
-    Private Sub txtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtName.TextChanged
         lblPhoneNo.Text = GetColumnData("PhoneNo", "ContactBook", "ClientName='" & SqlText(Trim(txtName.Text)) & "'")
 
     End Sub

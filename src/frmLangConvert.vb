@@ -214,7 +214,7 @@ Public Class frmLangConvert
         txtMarathi.Text = txtMarathi.Text & Button37.Text
     End Sub
 
-    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         txtMarathi.Text = txtMarathi.Text & Button27.Text
 
     End Sub

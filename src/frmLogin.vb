@@ -25,10 +25,10 @@ Public Class frmLogin
                 BillCount = GetColumnData("Count(*)", "SalesInformation", "Date=#" & Format(Date.Today, "MM/dd/yyyy") & "#")
                 OBCount = GetColumnData("Count(*)", "Expenses", "Date=#" & Format(Date.Today, "MM/dd/yyyy") & "# AND OB=1 AND Drawer='" & strPC & "'")
                 If BillCount = 0 And OBCount = 0 Then
-                    Me.Close()
+                    Me.Hide()
                     If GetColumnData("AutoOB", "CompanySetup", "CompanyID=1") = 0 Then
                         Dim strAns As String = InputBox("Enter Opening Balance Amount", "Opening Balance of cash drawer", "0")
-                        If Val(strAns) = 0 Then Exit Sub
+                        If Val(strAns) = 0 Then Me.Close() : Exit Sub
                         SaveDetails("Expenses", "iExpNo,dDate,wTime,wDetails,cAmount,wPerson,wAccount,iOB,iCashIn,wDrawer", GetID("Expenses", "ExpNo", "") & "~" & Date.Today & "~" & FormatDateTime(TimeOfDay.ToString, vbShortTime) & "~" & "CASH DRAWER" & "~" & strAns & "~" & strUName & "~" & "OPENING BALANCE" & "~" & 1 & "~" & 1 & "~" & strPC)
                     End If
                 End If

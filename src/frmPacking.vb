@@ -93,24 +93,203 @@ Partial Public Class frmPacking
     Private p As Integer
     Dim strSettingName As String
     Dim strBarcodePrinter As String
+    Private Sub frmPacking_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FillCombo(cboMain, "SELECT DISTINCT MainCategory FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboCategory, "SELECT DISTINCT Category FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboBrand, "SELECT DISTINCT Brand FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboDescription, "SELECT DISTINCT [Description] FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboSize, "SELECT DISTINCT sSize FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboStyleCode, "SELECT DISTINCT StyleCode FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboColor, "SELECT DISTINCT Shade FROM ProductMaster", "ProductMaster", 0)
+        FillCombo(cboTaxPer, "SELECT DISTINCT TaxName FROM TaxMaster", "TaxMaster", 0)
+        FillCombo(cboSGST, "SELECT DISTINCT TaxName FROM TaxMaster", "TaxMaster", 0)
+        ' The bulk product is picked from this copy of the products (txtFromBarcode_TextChanged);
+        ' cmdExit_Click reads it again for the sale.
+        dtProd.Clear()
+        Dim dacProd As New OleDb.OleDbDataAdapter("SELECT Quantity,CutOff,Barcode,ProductID,MainCategory,Category,Brand,Description,StyleCode,sSize,Shade FROM ProductMaster", con)
+        dacProd.Fill(dtProd)
+        LoadForm()
+    End Sub
+
+    ''' <summary>
+    ''' Back to browsing: no pack open, and the pack list read again, newest first, which shows the
+    ''' newest pack (cboPackNo_SelectedIndexChanged).
+    ''' </summary>
     Private Sub LoadForm()
-        Throw New NotImplementedException()
+        blnEdit = False
+        btnAdd.Text = "&Add"
+        btnAdd.Enabled = True
+        btnSave.Enabled = False
+        btnEdit.Enabled = True
+        btnDelete.Enabled = True
+        cmdExit.Enabled = True
+        ClearFields()
+        ClearPartFields()
+        FillCombo(cboPackNo, "SELECT PackNo FROM PackInformation ORDER BY PackNo DESC", "PackInformation", 0)
     End Sub
 
+    ''' <summary>
+    ''' Add opens a new pack and turns into Cancel, as Edit does; Cancel goes back to browsing. The
+    ''' pack takes its number when its first line is saved, while the grid is still empty
+    ''' (btnSavePart_Click).
+    ''' </summary>
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        If btnAdd.Text = "&Cancel" Then
+            LoadForm()
+            Exit Sub
+        End If
+        blnEdit = False
+        btnAdd.Text = "&Cancel"
+        btnSave.Enabled = True
+        btnEdit.Enabled = False
+        btnDelete.Enabled = False
+        cmdExit.Enabled = False
+        ClearFields()
+        ClearPartFields()
+        txtFromBarcode.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Edit keeps the bulk product and quantity the pack was saved with, so that btnSave_Click can
+    ''' put that quantity back before it takes the new one.
+    ''' </summary>
+    Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
+        blnEdit = True
+        lblFromEdit.Text = lblFromProductID.Text
+        lblFromEditQty.Text = txtFromQty.Text
+        btnAdd.Text = "&Cancel"
+        btnSave.Enabled = True
+        btnEdit.Enabled = False
+        btnDelete.Enabled = False
+        cmdExit.Enabled = False
+        txtFromQty.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Empties the pack: its number first, since a change there shows a pack, then the bulk product
+    ''' and the grid.
+    ''' </summary>
+    Private Sub ClearFields()
+        cboPackNo.Text = ""
+        dtpDate.Value = Today
+        txtRemark.Text = ""
+        txtFromBarcode.Text = ""
+        lstProduct.Visible = False
+        lblFromProductID.Text = 0
+        lblProduct.Text = ""
+        lblFromStock.Text = 0
+        txtFromQty.Text = 0
+        lblFromEdit.Text = 0
+        lblFromEditQty.Text = 0
+        cboBatchNo.Items.Clear()
+        cboBatchNo.Text = ""
+        lstDetails.Clear()
+        dgvDetails.Rows.Clear()
+        lblTotalQty.Text = 0
+    End Sub
+
+    ''' <summary>
+    ''' Empties the pack line for the next one; numbers go back to the designer's 0 (InnerQty 1).
+    ''' gotF goes off first so that emptying the lists does not set off their filter.
+    ''' </summary>
     Private Sub ClearPartFields()
-        Throw New NotImplementedException()
+        gotF = False
+        txtBarcode.Text = ""
+        cboMain.Text = ""
+        cboCategory.Text = ""
+        cboBrand.Text = ""
+        cboDescription.Text = ""
+        cboSize.Text = ""
+        cboStyleCode.Text = ""
+        cboColor.Text = ""
+        cboSrNo.Text = ""
+        lblStock.Text = 0
+        txtCutOff.Text = ""
+        txtExpDate.Text = ""
+        txtWarranty.Text = ""
+        txtServiceAfter.Text = ""
+        txtInnerQty.Text = 1
+        txtPrice.Text = 0
+        txtQuantity.Text = 0
+        txtMRP.Text = 0
+        txtMRPPer.Text = 0
+        txtShopSalePer.Text = 0
+        txtShopSale.Text = 0
+        txtTax.Text = 0
+        txtSGST.Text = 0
+        lblAmount.Text = 0
     End Sub
 
+    ''' <summary>
+    ''' txtQuantity_TextChanged multiplies the price's text, which fails on blank text, so a blank
+    ''' price becomes 0.
+    ''' </summary>
     Private Sub TextDefault()
-        Throw New NotImplementedException()
+        If txtPrice.Text.Trim = "" Then txtPrice.Text = 0
     End Sub
 
+    ''' <summary>
+    ''' Shows the pack cboPackNo names: its date, bulk product, quantity taken and remark, and its
+    ''' lines. A number with no pack leaves the screen as it is. The grid ends with a blank row, so it
+    ''' holds more than one row once the pack has a line (btnSavePart_Click).
+    ''' </summary>
     Private Sub DisplayBillDetails()
-        Throw New NotImplementedException()
+        Dim da1 As New OleDb.OleDbDataAdapter("SELECT * FROM PackInformation WHERE PackNo=?", con)
+        da1.SelectCommand.Parameters.AddWithValue("?", Val(cboPackNo.Text))
+        Dim ds1 As New DataSet
+        da1.Fill(ds1)
+        If ds1.Tables(0).Rows.Count = 0 Then Exit Sub
+        dtpDate.Value = CDate(ds1.Tables(0).Rows(0)("Date").ToString)
+        lblFromProductID.Text = ds1.Tables(0).Rows(0)("PackID").ToString
+        lblProduct.Text = ds1.Tables(0).Rows(0)("Product").ToString
+        txtFromQty.Text = ds1.Tables(0).Rows(0)("PackQty").ToString
+        txtRemark.Text = ds1.Tables(0).Rows(0)("Remark").ToString
+
+        ' Both tables hold ProductID, Quantity, SGSTPer and SGST, so those are read under
+        ' table-qualified names.
+        Dim da As New OleDb.OleDbDataAdapter("SELECT * FROM PackDetail,ProductMaster WHERE PackDetail.ProductID=ProductMaster.ProductID AND PackNo=? ORDER BY SrNo", con)
+        da.SelectCommand.Parameters.AddWithValue("?", Val(cboPackNo.Text))
+        Dim ds As New DataSet
+        da.Fill(ds)
+        dgvDetails.Rows.Clear()
+        dgvDetails.RowCount = 1
+        lblTotalQty.Text = 0
+        For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
+            Dim r As DataRow = ds.Tables(0).Rows(i)
+            dgvDetails.Rows(i).Cells("SrNo").Value = r("SrNo").ToString
+            dgvDetails.Rows(i).Cells("ProductID").Value = r("PackDetail.ProductID").ToString
+            dgvDetails.Rows(i).Cells("Particulars").Value = r("MainCategory") & " " & r("Category") & " " & r("Brand") & " " & r("Description") & " " & r("sSize") & " " & r("StyleCode") & " " & r("Shade")
+            dgvDetails.Rows(i).Cells("InnerQty").Value = r("InnerQty").ToString
+            dgvDetails.Rows(i).Cells("Quantity").Value = r("PackDetail.Quantity").ToString
+            dgvDetails.Rows(i).Cells("Price").Value = r("PurRate").ToString
+            dgvDetails.Rows(i).Cells("MRP").Value = r("SaleRate").ToString
+            dgvDetails.Rows(i).Cells("Amount").Value = r("Amount").ToString
+            dgvDetails.Rows(i).Cells("Barcode").Value = r("Barcode").ToString
+            dgvDetails.Rows(i).Cells("ExpDate").Value = r("ExpDate").ToString
+            dgvDetails.Rows(i).Cells("FreeQty").Value = r("FreeQty").ToString
+            dgvDetails.Rows(i).Cells("DiscPer").Value = r("DiscPer").ToString
+            dgvDetails.Rows(i).Cells("Discount").Value = r("Disc").ToString
+            dgvDetails.Rows(i).Cells("TaxPer").Value = r("TaxPer").ToString
+            dgvDetails.Rows(i).Cells("Tax").Value = r("Tax").ToString
+            dgvDetails.Rows(i).Cells("gSGSTPer").Value = r("PackDetail.SGSTPer").ToString
+            dgvDetails.Rows(i).Cells("gSGST").Value = r("PackDetail.SGST").ToString
+            dgvDetails.Rows(i).Cells("SalePer").Value = r("ShopSalePer").ToString
+            dgvDetails.Rows(i).Cells("Sale").Value = r("ShopSale").ToString
+            lblTotalQty.Text = Val(lblTotalQty.Text) + Val(r("PackDetail.Quantity").ToString)
+            dgvDetails.RowCount = dgvDetails.RowCount + 1
+        Next
     End Sub
 
+    Private Sub cntrl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCutOff.KeyPress, txtFromQty.KeyPress, txtInnerQty.KeyPress, txtMRP.KeyPress
+        ' A key ValidateInput refuses becomes Chr(0), which is not entered.
+        If ValidateInput("N", e.KeyChar) = False Then e.KeyChar = Chr(0)
+    End Sub
+
+    ''' <summary>
+    ''' One pack label in the company's BarcodeSetting layout (strSettingName), with LData's fields.
+    ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Throw New NotImplementedException()
+        DrawLabel(e.Graphics, strSettingName, LData)
     End Sub
 
 End Class

@@ -296,8 +296,11 @@ Public Class frmPriceChange
     Private Sub dgvScan_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvScan.CellContentClick
 
     End Sub
+    ''' <summary>
+    ''' One changed-price label in the company's BarcodeSetting layout (strSettingName), with LData's fields.
+    ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Throw New NotImplementedException()
+        DrawLabel(e.Graphics, strSettingName, LData)
     End Sub
 
 End Class

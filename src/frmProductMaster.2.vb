@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class frmProductMaster
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmProductMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmProductMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' GotFocus starts False so the combo setup below does not trigger a requery for each
         ' combo.
         blnEdit = False

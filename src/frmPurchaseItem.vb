@@ -68,6 +68,7 @@ Partial Public Class frmPurchaseItem
     ''' allocated until it is passed to DeleteObject.
     ''' </summary>
     Private Declare Function CreateFont Lib "gdi32" Alias "CreateFontA" (ByVal H As Long, ByVal W As Long, ByVal E As Long, ByVal O As Long, ByVal p4 As Long, ByVal I As Long, ByVal U As Long, ByVal S As Long, ByVal C As Long, ByVal OP As Long, ByVal CP As Long, ByVal Q As Long, ByVal PAF As Long, ByVal F As String) As Long
+
     Private Sub frmPurchase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ChangeName(txtName, "SELECT DISTINCT [ClientName] FROM ContactBook", "ClientName")
         FillCombo(cboMain, "SELECT DISTINCT MainCategory FROM ProductMaster", "ProductMaster", 0)
@@ -273,58 +274,39 @@ Partial Public Class frmPurchaseItem
 
     ''' <summary>
     ''' blnBarcode chooses the page, as in PrintReport: the bill on the receipt printer, or one
-    ''' label in the company's BarcodeSetting layout, whose places are in cm (as its Width and Height).
+    ''' label in the company's BarcodeSetting layout (strSettingName), with LData's fields.
+    ''' The page is in points, in which Mono's printing places text whatever the PageUnit.
     ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
-        g.PageUnit = GraphicsUnit.Millimeter
+        g.PageUnit = GraphicsUnit.Point
         If blnBarcode = False Then
-            ' Each line is 3 mm below the last.
+            ' Each line is 9 points below the last.
             Dim ft As New Font("Arial", 6, FontStyle.Bold)
             Dim iVPos As Integer = 0
             g.DrawString(strCompanyName, ft, BlackBrush, 0, iVPos)
-            iVPos = iVPos + 3
+            iVPos = iVPos + 9
             g.DrawString(strAddress1, ft, BlackBrush, 0, iVPos)
-            iVPos = iVPos + 3
+            iVPos = iVPos + 9
             g.DrawString(txtName.Text & "  Bill No: " & cboBillNo.Text & "  " & dtpDate.Text, ft, BlackBrush, 0, iVPos)
-            iVPos = iVPos + 3
+            iVPos = iVPos + 9
             g.DrawString("Particulars", ft, BlackBrush, 0, iVPos)
-            g.DrawString("Qty", ft, BlackBrush, 38, iVPos)
-            g.DrawString("Rate", ft, BlackBrush, 46, iVPos)
-            g.DrawString("Amount", ft, BlackBrush, 56, iVPos)
+            g.DrawString("Qty", ft, BlackBrush, 108, iVPos)
+            g.DrawString("Rate", ft, BlackBrush, 130, iVPos)
+            g.DrawString("Amount", ft, BlackBrush, 158, iVPos)
             For i As Integer = 0 To dgvDetails.RowCount - 1
-                iVPos = iVPos + 3
+                iVPos = iVPos + 9
                 g.DrawString(dgvDetails.Rows(i).Cells("Particulars").Value & "", ft, BlackBrush, 0, iVPos)
-                g.DrawString(dgvDetails.Rows(i).Cells("Quantity").Value & "", ft, BlackBrush, 38, iVPos)
-                g.DrawString(dgvDetails.Rows(i).Cells("Price").Value & "", ft, BlackBrush, 46, iVPos)
-                g.DrawString(dgvDetails.Rows(i).Cells("Amount").Value & "", ft, BlackBrush, 56, iVPos)
+                g.DrawString(dgvDetails.Rows(i).Cells("Quantity").Value & "", ft, BlackBrush, 108, iVPos)
+                g.DrawString(dgvDetails.Rows(i).Cells("Price").Value & "", ft, BlackBrush, 130, iVPos)
+                g.DrawString(dgvDetails.Rows(i).Cells("Amount").Value & "", ft, BlackBrush, 158, iVPos)
             Next
             For Each strLine As String In {"Total: " & lblTotal.Text, "Discount: " & txtDiscount.Text, "Other: " & txtOther.Text, "Grand total: " & lblGrandtotal.Text, "Paid: " & txtPaid.Text, "Balance: " & lblBalance.Text}
-                iVPos = iVPos + 3
-                g.DrawString(strLine, ft, BlackBrush, 38, iVPos)
+                iVPos = iVPos + 9
+                g.DrawString(strLine, ft, BlackBrush, 108, iVPos)
             Next
         Else
-            ' LData holds the TEXTDATA and BARCODE items' data, joined by "/~\" in SrNo order; any
-            ' other item prints its own BarData.
-            g.PageScale = 10
-            Dim da As New OleDbDataAdapter("SELECT DType,BarData,ALeft,ATop,LFont,LFontSize,LBold,LItalic,LUL,LST,Rotate FROM BarcodeSetting WHERE SettingName=? ORDER BY SrNo", con)
-            da.SelectCommand.Parameters.AddWithValue("?", strSettingName & "")
-            Dim dt As New DataTable
-            da.Fill(dt)
-            Dim strData() As String = Split(LData, "/~\")
-            Dim n As Integer = 0
-            For Each r As DataRow In dt.Rows
-                Dim strText As String = r("BarData").ToString
-                If r("DType").ToString = "TEXTDATA" Or r("DType").ToString = "BARCODE" Then
-                    strText = strData(n)
-                    n = n + 1
-                End If
-                Dim ft As New Font(r("LFont").ToString, CSng(Val(r("LFontSize").ToString)), CType(Val(r("LBold").ToString) + 2 * Val(r("LItalic").ToString) + 4 * Val(r("LUL").ToString) + 8 * Val(r("LST").ToString), FontStyle))
-                g.TranslateTransform(Val(r("ALeft").ToString), Val(r("ATop").ToString))
-                g.RotateTransform(Val(r("Rotate").ToString))
-                g.DrawString(strText, ft, BlackBrush, 0, 0)
-                g.ResetTransform()
-            Next
+            DrawLabel(g, strSettingName, LData)
         End If
     End Sub
 

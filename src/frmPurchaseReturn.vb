@@ -918,8 +918,33 @@ exitNo:
     Private Sub cboMRP_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboMRP.SelectedIndexChanged
 
     End Sub
+    ''' <summary>
+    ''' Draws the purchase-return note of the return on the form: the company, the return's number, date,
+    ''' supplier and action, a line per item with its quantity, rate and amount, and the totals. The page
+    ''' is in points, in which Mono places text whatever the PageUnit; each line is 10 points below the last.
+    ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Throw New NotImplementedException()
+        Dim g As Graphics = e.Graphics
+        g.PageUnit = GraphicsUnit.Point
+        Dim ft As New Font("Arial", 7, FontStyle.Bold)
+        CurrentY = 2
+        For Each strLine As String In {strCompanyName, strAddress1, "Purchase Return No.: " & cboTransaction.Text & "  Date: " & lblDate.Text, "To: " & txtName.Text & "  " & cboAction.Text}
+            g.DrawString(strLine, ft, BlackBrush, 2, CurrentY)
+            CurrentY = CurrentY + 10
+        Next
+        Dim x() As Integer = {2, 130, 160, 200}
+        Dim rows As New List(Of String())
+        rows.Add({"Particulars", "Qty", "Rate", "Amount"})
+        For i As Integer = 0 To dgvDetails.RowCount - 1
+            rows.Add({dgvDetails("Particulars", i).Value & "", dgvDetails("Quantity", i).Value & "", dgvDetails("PurRate", i).Value & "", dgvDetails("Amount", i).Value & ""})
+        Next
+        rows.Add({"Total", lblTotalQty.Text, "", txtTotal.Text})
+        For Each strRow As String() In rows
+            For c As Integer = 0 To 3
+                g.DrawString(strRow(c), ft, BlackBrush, x(c), CurrentY)
+            Next
+            CurrentY = CurrentY + 10
+        Next
     End Sub
 
 End Class

@@ -153,45 +153,10 @@ Partial Public Class frmPurchaseSize
 
     Dim GotF As Boolean
     ''' <summary>
-    ''' Draws one label: each field of LData, in the SrNo order in which the print loop selected
-    ''' them, and each fixed text (BarData) of the company's label setting, at its place and in its
-    ''' font. A BARCODE field is drawn in its setting's font, which is the barcode font.
+    ''' One label in the company's BarcodeSetting layout (strSettingName), with LData's fields.
     ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim g As Graphics = e.Graphics
-        ' BarcodeSetting lengths are centimetres, as QueryPageSettings reads Width and Height.
-        g.PageUnit = GraphicsUnit.Millimeter
-        Dim da As New OleDb.OleDbDataAdapter("SELECT DType,BarData,ALeft,ATop,LFont,LFontSize,LBold,LItalic,LUL,LST,Rotate,LCols,LWidth,HorGap FROM BarcodeSetting WHERE SettingName=@SettingName ORDER BY SrNo", con)
-        da.SelectCommand.Parameters.AddWithValue("@SettingName", strSettingName & "")
-        Dim ds As New DataSet
-        da.Fill(ds)
-        Dim arrData As String() = Split(LData & "", "/~\")
-        Dim d As Integer = 0
-        For Each dr As DataRow In ds.Tables(0).Rows
-            Dim strText As String = dr("BarData").ToString
-            If dr("DType").ToString = "TEXTDATA" Or dr("DType").ToString = "BARCODE" Then
-                strText = ""
-                If d <= UBound(arrData) Then strText = arrData(d)
-                d = d + 1
-            End If
-            If strText = "" Then Continue For
-            Dim fs As FontStyle = FontStyle.Regular
-            If Val(dr("LBold").ToString) = 1 Then fs = fs Or FontStyle.Bold
-            If Val(dr("LItalic").ToString) = 1 Then fs = fs Or FontStyle.Italic
-            If Val(dr("LUL").ToString) = 1 Then fs = fs Or FontStyle.Underline
-            If Val(dr("LST").ToString) = 1 Then fs = fs Or FontStyle.Strikeout
-            Dim ft As New Font(dr("LFont").ToString, CSng(Val(dr("LFontSize").ToString)), fs)
-            ' The label is drawn once in each of the LCols labels across the page, LWidth plus
-            ' HorGap apart, as the packing print counts one page for LCols labels.
-            For c As Integer = 0 To Val(dr("LCols").ToString) - 1
-                g.TranslateTransform((Val(dr("ALeft").ToString) + c * (Val(dr("LWidth").ToString) + Val(dr("HorGap").ToString))) * 10, Val(dr("ATop").ToString) * 10)
-                g.RotateTransform(Val(dr("Rotate").ToString))
-                g.DrawString(strText, ft, BlackBrush, 0, 0)
-                g.ResetTransform()
-            Next
-            ft.Dispose()
-        Next
-        e.HasMorePages = False
+        DrawLabel(e.Graphics, strSettingName, LData)
     End Sub
 
 End Class

@@ -100,6 +100,8 @@ Partial Class frmPurchaseStockwise
         Me.Label12 = New System.Windows.Forms.Label()
         Me.cboBillNo = New System.Windows.Forms.ComboBox()
         Me.Label11 = New System.Windows.Forms.Label()
+        Me.pnlSrNo = New System.Windows.Forms.Panel()
+        Me.dgvSrNo = New sRetailor.dgvDetails()
         Me.IMEI2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.IMEI1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.SN = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -119,6 +121,8 @@ Partial Class frmPurchaseStockwise
         Me.Panel3.SuspendLayout()
         Me.Panel6.SuspendLayout()
         CType(Me.dgvPurchase, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlSrNo.SuspendLayout()
+        CType(Me.dgvSrNo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel2.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -1070,6 +1074,29 @@ Partial Class frmPurchaseStockwise
         Me.Label11.TabIndex = 22
         Me.Label11.Text = "Transaction"
         '
+        'pnlSrNo
+        '
+        Me.pnlSrNo.BackColor = System.Drawing.Color.MediumPurple
+        Me.pnlSrNo.Controls.Add(Me.btnSrNoOk)
+        Me.pnlSrNo.Controls.Add(Me.dgvSrNo)
+        Me.pnlSrNo.Location = New System.Drawing.Point(755, 83)
+        Me.pnlSrNo.Name = "pnlSrNo"
+        Me.pnlSrNo.Size = New System.Drawing.Size(409, 308)
+        Me.pnlSrNo.TabIndex = 64
+        Me.pnlSrNo.Visible = False
+        '
+        'dgvSrNo
+        '
+        Me.dgvSrNo.AllowUserToAddRows = False
+        Me.dgvSrNo.AllowUserToDeleteRows = False
+        Me.dgvSrNo.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvSrNo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SN, Me.IMEI1, Me.IMEI2})
+        Me.dgvSrNo.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.dgvSrNo.Location = New System.Drawing.Point(3, 4)
+        Me.dgvSrNo.Name = "dgvSrNo"
+        Me.dgvSrNo.Size = New System.Drawing.Size(403, 271)
+        Me.dgvSrNo.TabIndex = 60
+        '
         'IMEI2
         '
         Me.IMEI2.HeaderText = "IMEI/SrNo.2"
@@ -1145,6 +1172,7 @@ Partial Class frmPurchaseStockwise
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Lavender
         Me.ClientSize = New System.Drawing.Size(1378, 578)
+        Me.Controls.Add(Me.pnlSrNo)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel7)
@@ -1167,10 +1195,13 @@ Partial Class frmPurchaseStockwise
         Me.Panel6.ResumeLayout(False)
         Me.Panel6.PerformLayout()
         CType(Me.dgvPurchase, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlSrNo.ResumeLayout(False)
+        CType(Me.dgvSrNo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel2.ResumeLayout(False)
         Me.Panel2.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents pnlSrNo As System.Windows.Forms.Panel
 
 End Class

@@ -141,8 +141,42 @@ Partial Public Class frmPurchaseStockwise
     Dim GotFocus As Boolean
     Dim blnEdit As Boolean
 
+    ''' <summary>
+    ''' Back to a new bill after Load, Save and Delete: the buttons as before Edit, the bill emptied,
+    ''' the suppliers listed again and the stock grid read again with the filters as they stand.
+    ''' </summary>
     Private Sub LoadForm()
-        Throw New NotImplementedException()
+        blnEdit = False
+        btnAdd.Text = "&Add"
+        btnSave.Enabled = True
+        btnEdit.Enabled = True
+        btnDelete.Enabled = True
+        btnExit.Enabled = True
+        lstName.Items.Clear()
+        Dim dt As New DataTable
+        Dim da As New OleDbDataAdapter("SELECT DISTINCT [Name] FROM PurchaseInformation ORDER BY [Name]", con)
+        da.Fill(dt)
+        For Each r As DataRow In dt.Rows
+            lstName.Items.Add(r(0).ToString)
+        Next
+        cboBillNo.Items.Clear()
+        cboBillNo.Text = ""
+        cboTransaction.Items.Clear()
+        cboTransaction.Text = ""
+        txtName.Text = ""
+        txtAddress.Text = ""
+        dtpDate.Value = Today
+        txtDueDate.Text = ""
+        lblTotal.Text = 0
+        txtDiscountPercent.Text = 0
+        txtDiscount.Text = 0
+        txtOther.Text = 0
+        lblGrandtotal.Text = 0
+        txtPaid.Text = 0
+        lblBalance.Text = 0
+        dgvPurchase.Rows.Clear()
+        TotalQty()
+        DisplayData(cboMainCat.Text, cboCategory.Text, cboBrand.Text, cboType.Text, cboStyleCode.Text, cboColor.Text, cboSize.Text)
     End Sub
 
 End Class

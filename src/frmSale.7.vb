@@ -42,7 +42,9 @@ Partial Public Class frmSale
 
 
         ' The last grid row is never printed.
-        For indx = 0 To dgvDetails.RowCount - 2
+        For indx = PrintRow To dgvDetails.RowCount - 2
+            ' A row that would pass the page's bottom starts the next page, which PrintPage heads again.
+            If CurrentY + InvoiceFontHeight > bottomMargin And indx > PrintRow Then PrintRow = indx : e.HasMorePages = True : Exit Sub
             temp = indx + 1
             g.DrawString(temp, InvoiceFont, BlackBrush, a, CurrentY)
             temp = dgvDetails.Rows(indx).Cells("Particulars").Value
@@ -75,6 +77,7 @@ Partial Public Class frmSale
         Next
 
         ' The totals block continues from the CurrentY left by the item rows.
+        PrintRow = 0
         SetInvoiceTotal(g)
     End Sub
     Private Sub SetInvoiceTotal(ByVal g As Graphics)
@@ -151,7 +154,6 @@ Partial Public Class frmSale
         ' 180 give x = 60.
         z = ((rightMargin) - (ThankY)) / 2
         g.DrawString("Thank you..Visit Again..", InvoiceFont, BlackBrush, z, CurrentY)
-        g.Dispose()
     End Sub
     
     Private Sub btnSavePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSavePrint.Click

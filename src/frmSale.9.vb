@@ -355,7 +355,7 @@ Partial Public Class frmSale
 
     End Sub
 
-    Private Sub btnOriginalCopy_Click(sender As System.Object, e As System.EventArgs) Handles btnOriginalCopy.Click
+    Private Sub btnOriginalCopy_Click(sender As System.Object, e As System.EventArgs) Handles btnOriginalCopy.Click, btnDuplicateCopy.Click, btnTriplicateCopy.Click
         Dim SaleFile As String = GetColumnData("SaleFile", "CompanyName", "CompanyID=" & strCompanyID & "")
         If SaleFile = "" Then
             MsgBox("SELECT PROPER FILE FOR PRINTING INVOICE.") : Exit Sub

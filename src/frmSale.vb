@@ -132,8 +132,19 @@ Partial Public Class frmSale
     Friend WithEvents cmdExit As System.Windows.Forms.Button
     Friend WithEvents cmdDelete As System.Windows.Forms.Button
 
+    Dim PrintRow As Integer
+    ''' <summary>
+    ''' Draws a page of the invoice on the form: heading, order data, and the item rows from PrintRow on,
+    ''' which SetInvoiceData ends with the totals or, at the page's bottom, with another page. The
+    ''' invoice is the page, so the margins are its edges; it is drawn in points, in which Mono places
+    ''' text whatever the PageUnit, and the page's hundredths of an inch are converted (left and top stay 0).
+    ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Throw New NotImplementedException()
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        rightMargin = e.PageBounds.Width * 0.72 : bottomMargin = e.PageBounds.Height * 0.72
+        SetInvoiceHead(e.Graphics)
+        SetOrderData(e.Graphics)
+        SetInvoiceData(e.Graphics, e)
     End Sub
 
 End Class

@@ -74,4 +74,5 @@ Partial Class mdiMain
     Friend WithEvents lvPO As System.Windows.Forms.ListView
     Friend WithEvents lblPGRRep As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents lblLangConvert As System.Windows.Forms.Label
 End Class

@@ -30,6 +30,7 @@ Partial Public Class mdiMain
     ''' closed only after that, before the database file is copied.
     ''' </summary>
     Private Sub mdiMain_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        RemoveHandler Closing, AddressOf mdiMain_Closing
         sendTransaction()
 
         ''''''''''''''''''''''''''Updating patternwise stock file

@@ -493,6 +493,26 @@ Partial Public Class mdiMain
         lblNotification.ForeColor = Color.Brown
     End Sub
 
+    Private Sub lblLangConvert_Click(sender As Object, e As EventArgs) Handles lblLangConvert.Click
+        ViewChildForm(frmLangConvert)
+        lblLangConvert.ForeColor = Color.Brown
+    End Sub
+
+    Private Sub lblRepair_Click(sender As Object, e As EventArgs) Handles lblRepair.Click
+        ViewChildForm(frmRepair)
+        lblRepair.ForeColor = Color.Brown
+    End Sub
+
+    Private Sub lblPrintBarcode_Click(sender As Object, e As EventArgs) Handles lblPrintBarcode.Click
+        ViewChildForm(frmPriceChange)
+        lblPrintBarcode.ForeColor = Color.Brown
+    End Sub
+
+    Private Sub lblDesignLabel_Click(sender As Object, e As EventArgs) Handles lblDesignLabel.Click
+        ViewChildForm(frmBarcodeSetting)
+        lblDesignLabel.ForeColor = Color.Brown
+    End Sub
+
 #End Region
 
 
@@ -547,7 +567,7 @@ Partial Public Class mdiMain
 
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
-        Dim request As WebRequest = WebRequest.Create("http://updates.example/um1.txt")
+        Dim request As WebRequest = WebRequest.Create(My.Settings.UpdateUrl)
 
         Dim responseText As String = ""
         Dim responseArray As String()

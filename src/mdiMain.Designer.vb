@@ -25,6 +25,7 @@ Partial Class mdiMain
         Me.lblCompany = New System.Windows.Forms.Label
         Me.tbStock = New System.Windows.Forms.TabPage
         Me.lblBIM = New System.Windows.Forms.Label
+        Me.lblLangConvert = New System.Windows.Forms.Label
         Me.lblStockVerification = New System.Windows.Forms.Label
         Me.lblPriceChange = New System.Windows.Forms.Label
         Me.lblScrap = New System.Windows.Forms.Label
@@ -364,6 +365,7 @@ Partial Class mdiMain
         'tbStock
         '
         Me.tbStock.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.tbStock.Controls.Add(Me.lblLangConvert)
         Me.tbStock.Controls.Add(Me.lblBIM)
         Me.tbStock.Controls.Add(Me.lblStockVerification)
         Me.tbStock.Controls.Add(Me.lblPriceChange)
@@ -389,6 +391,18 @@ Partial Class mdiMain
         Me.lblBIM.TabIndex = 73
         Me.lblBIM.Text = "Brand's Item Master"
         Me.lblBIM.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblLangConvert
+        '
+        Me.lblLangConvert.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblLangConvert.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblLangConvert.ForeColor = System.Drawing.Color.White
+        Me.lblLangConvert.Location = New System.Drawing.Point(644, 3)
+        Me.lblLangConvert.Name = "lblLangConvert"
+        Me.lblLangConvert.Size = New System.Drawing.Size(100, 56)
+        Me.lblLangConvert.TabIndex = 74
+        Me.lblLangConvert.Text = "Marathi Names"
+        Me.lblLangConvert.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lblStockVerification
         '

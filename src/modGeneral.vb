@@ -544,4 +544,34 @@ Module modGeneral
         cmd.Connection = con
         cmd.ExecuteNonQuery()
     End Sub
+    ''' <summary>
+    ''' Draws one label of the BarcodeSetting layout settingName, item by item in SrNo order: a TEXTDATA or
+    ''' BARCODE item prints the next field of data (fields joined by "/~\"), any other its own BarData, in its
+    ''' font, turned by its Rotate, at its place in each of the LCols labels across, LWidth plus HorGap apart.
+    ''' Places are in cm, as the setting's Width and Height; the page is in points (1 cm is 28.35), in which
+    ''' Mono places text whatever the PageUnit.
+    ''' </summary>
+    Public Sub DrawLabel(ByVal g As Graphics, ByVal settingName As String, ByVal data As String)
+        g.PageUnit = GraphicsUnit.Point
+        Dim da As New OleDbDataAdapter("SELECT DType,BarData,ALeft,ATop,LFont,LFontSize,LBold,LItalic,LUL,LST,Rotate,LCols,LWidth,HorGap FROM BarcodeSetting WHERE SettingName=? ORDER BY SrNo", con)
+        da.SelectCommand.Parameters.AddWithValue("?", settingName & "")
+        Dim dt As New DataTable
+        da.Fill(dt)
+        Dim strData() As String = Split(data, "/~\")
+        Dim n As Integer = 0
+        For Each r As DataRow In dt.Rows
+            Dim strText As String = r("BarData").ToString
+            If r("DType").ToString = "TEXTDATA" Or r("DType").ToString = "BARCODE" Then
+                strText = strData(n)
+                n = n + 1
+            End If
+            Dim ft As New Font(r("LFont").ToString, CSng(Val(r("LFontSize").ToString)), CType(Val(r("LBold").ToString) + 2 * Val(r("LItalic").ToString) + 4 * Val(r("LUL").ToString) + 8 * Val(r("LST").ToString), FontStyle))
+            For c As Integer = 0 To Val(r("LCols").ToString) - 1
+                g.TranslateTransform((Val(r("ALeft").ToString) + c * (Val(r("LWidth").ToString) + Val(r("HorGap").ToString))) * 28.35, Val(r("ATop").ToString) * 28.35)
+                g.RotateTransform(Val(r("Rotate").ToString))
+                g.DrawString(strText, ft, Brushes.Black, 0, 0)
+                g.ResetTransform()
+            Next
+        Next
+    End Sub
 End Module

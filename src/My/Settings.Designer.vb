@@ -117,6 +117,15 @@ Namespace My
 				Return CType(Me("PopSsl"),Boolean)
 			End Get
 		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example/um1.txt")>  _
+		Public ReadOnly Property UpdateUrl() As String
+			Get
+				Return CType(Me("UpdateUrl"),String)
+			End Get
+		End Property
 	End Class
 End Namespace
 

@@ -25,7 +25,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Public Sub SetDatabaseLogon(ByVal user As String, ByVal password As String)
         End Sub
 
-        Friend Function Lines() As List(Of String)
+        Private Function Lines() As List(Of String)
             Dim result As New List(Of String)
             For Each tbl As DataTable In DataSet.Tables
                 For Each row As DataRow In tbl.Rows

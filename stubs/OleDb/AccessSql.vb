@@ -38,9 +38,9 @@ Namespace Global.System.Data.OleDb
             "UPDATE", "DELETE", "INSERT", "JOIN", "INNER", "LEFT", "RIGHT", "OUTER", "EXISTS", "UNION", "ALL", "TOP", "COLLATE"}
         ' Access functions the statements call, by the SQLite function that does the work.
         Private Shared ReadOnly Functions As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
-            {"Mid", "substr"}, {"UCase", "upper"}, {"LCase", "lower"}, {"Len", "length"}, {"Left", "acc_left"},
-            {"Right", "acc_right"}, {"Format", "acc_format"}, {"Month", "acc_month"}, {"Year", "acc_year"},
-            {"Day", "acc_day"}, {"Round", "acc_round"}, {"CDate", "acc_cdate"}}
+            {"Mid", "substr"}, {"UCase", "upper"}, {"Len", "length"}, {"Left", "acc_left"}, {"Right", "acc_right"},
+            {"Format", "acc_format"}, {"Month", "acc_month"}, {"Year", "acc_year"}, {"Round", "acc_round"},
+            {"CDate", "acc_cdate"}}
         Friend Const IsoFormat As String = "yyyy-MM-dd HH:mm:ss"
 
         ' ---------------------------------------------------------------- reading the statement
@@ -223,7 +223,6 @@ Namespace Global.System.Data.OleDb
                                 out.Add(New SqlTok("O"c, "*"))
                                 out.Add(New SqlTok("N"c, "1.0"))
                         End Select
-                    Case "S"c
                 End Select
                 out.Add(k)
             Next
@@ -409,8 +408,8 @@ Namespace Global.System.Data.OleDb
             Next
             If t.Count = 0 OrElse Not t(0).Is_("W"c, "SELECT") Then Return
             Dim known As New Dictionary(Of String, List(Of SqlTok))(StringComparer.OrdinalIgnoreCase)
-            Dim start As Integer = 1
-            For i As Integer = 1 To t.Count
+            Dim start As Integer = If(t.Count > 1 AndAlso t(1).Is_("W"c, "DISTINCT"), 2, 1)
+            For i As Integer = start To t.Count
                 If i < t.Count AndAlso Not t(i).Is_("O"c, ",") AndAlso Not t(i).Is_("W"c, "FROM") Then Continue For
                 If known.Count > 0 Then UseAliases(t, start, i - 1, known)
                 ' An alias that shadows a column its own expression uses (SUM(Amount) AS Amount) is left alone.
@@ -562,10 +561,10 @@ Namespace Global.System.Data.OleDb
         ''' <summary>A parameter's value as OleDb hands it to Jet for its OleDbType, as SQLite binds it.</summary>
         Friend Shared Function ParamValue(p As OleDbParameter) As Object
             Dim v As Object = p.Value
-            If v Is Nothing Then Throw New OleDbException("Parameter " & p.ParameterName & " has no default value.")
+            If v Is Nothing Then Throw New OleDbException("Parameter " & p.Name & " has no default value.")
             If TypeOf v Is DBNull Then Return DBNull.Value
-            If p.TypeSet Then
-                Select Case p.OleDbType
+            If p.Type.HasValue Then
+                Select Case p.Type.Value
                     Case OleDbType.WChar, OleDbType.VarWChar
                         v = Convert.ToString(v, CultureInfo.CurrentCulture)
                     Case OleDbType.Integer
@@ -675,9 +674,12 @@ Namespace Global.System.Data.OleDb
 
         ' ---------------------------------------------------------------- Access functions
 
+        ''' <summary>The first error an Access function met in the statement running on this thread.</summary>
+        <ThreadStatic> Friend Shared Failure As Exception
+
         Friend Shared Sub Register()
             For Each f As Type In {GetType(AccPlus), GetType(AccLeft), GetType(AccRight), GetType(AccFormat), GetType(AccMonth),
-                                   GetType(AccYear), GetType(AccDay), GetType(AccRound1), GetType(AccRound2), GetType(AccCDate)}
+                                   GetType(AccYear), GetType(AccRound), GetType(AccCDate)}
                 SqliteFunction.RegisterFunction(f)
             Next
         End Sub
@@ -687,7 +689,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>Access's Format for the date and time patterns the program uses (d, m, y, h, n, s; m after h is
-        ''' minutes; / and : are the regional separators), numbers by .NET's pattern.</summary>
+        ''' minutes; / and : are the regional separators).</summary>
         Friend Shared Function Format(v As Object, fmt As String) As Object
             If IsNull(v) Then Return Nothing
             Dim d As Date
@@ -741,14 +743,13 @@ Namespace Global.System.Data.OleDb
                 End While
                 Return d.ToString(sb.ToString, CultureInfo.CurrentCulture)
             End If
-            If TypeOf v Is Long OrElse TypeOf v Is Double Then Return Convert.ToDouble(v).ToString(fmt, CultureInfo.CurrentCulture)
-            Return Convert.ToString(v, CultureInfo.InvariantCulture)
+            Return Text(v)
         End Function
 
         Friend Shared Function DatePartOf(v As Object, part As Char) As Object
             Dim d As Date
             If IsNull(v) OrElse Not ParseDate(v, d) Then Return Nothing
-            Return CLng(If(part = "m"c, d.Month, If(part = "y"c, d.Year, d.Day)))
+            Return CLng(If(part = "m"c, d.Month, d.Year))
         End Function
 
         ''' <summary>Access's +: text + text joins, numbers add (numeric text counts as a number), Null gives Null.</summary>
@@ -768,9 +769,10 @@ Namespace Global.System.Data.OleDb
             Return Convert.ToDouble(v, CultureInfo.InvariantCulture)
         End Function
 
-        Friend Shared Function Round(v As Object, digits As Integer) As Object
+        ''' <summary>Access rounds halves to even.</summary>
+        Friend Shared Function Round(v As Object) As Object
             If IsNull(v) Then Return Nothing
-            Return Math.Round(Number(v), digits, MidpointRounding.ToEven)
+            Return Math.Round(Number(v), MidpointRounding.ToEven)
         End Function
 
         Friend Shared Function Text(v As Object) As String
@@ -778,18 +780,33 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    ''' <summary>An Access function for SQLite. An error in it (Access's "Data type mismatch") is not thrown through
+    ''' SQLite: the call gives Null and the statement reports the error when it has run (AccessSql.Failure).</summary>
+    Friend MustInherit Class AccFunction
+        Inherits SqliteFunction
+        Public NotOverridable Overrides Function Invoke(args() As Object) As Object
+            Try
+                Return Calc(args)
+            Catch ex As Exception
+                If AccessSql.Failure Is Nothing Then AccessSql.Failure = ex
+                Return Nothing
+            End Try
+        End Function
+        Protected MustOverride Function Calc(args() As Object) As Object
+    End Class
+
     <SqliteFunction(Name:="acc_plus", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class AccPlus
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
             Return AccessSql.Add(args(0), args(1))
         End Function
     End Class
 
     <SqliteFunction(Name:="acc_left", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class AccLeft
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
             If AccessSql.IsNull(args(0)) Then Return Nothing
             Dim s As String = AccessSql.Text(args(0))
             Return s.Substring(0, Math.Min(s.Length, CInt(args(1))))
@@ -798,8 +815,8 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="acc_right", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class AccRight
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
             If AccessSql.IsNull(args(0)) Then Return Nothing
             Dim s As String = AccessSql.Text(args(0))
             Dim n As Integer = Math.Min(s.Length, CInt(args(1)))
@@ -809,56 +826,40 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="acc_format", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class AccFormat
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
             Return AccessSql.Format(args(0), AccessSql.Text(args(1)))
         End Function
     End Class
 
     <SqliteFunction(Name:="acc_month", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class AccMonth
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
             Return AccessSql.DatePartOf(args(0), "m"c)
         End Function
     End Class
 
     <SqliteFunction(Name:="acc_year", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class AccYear
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
             Return AccessSql.DatePartOf(args(0), "y"c)
         End Function
     End Class
 
-    <SqliteFunction(Name:="acc_day", Arguments:=1, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class AccDay
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            Return AccessSql.DatePartOf(args(0), "d"c)
-        End Function
-    End Class
-
     <SqliteFunction(Name:="acc_round", Arguments:=1, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class AccRound1
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            Return AccessSql.Round(args(0), 0)
-        End Function
-    End Class
-
-    <SqliteFunction(Name:="acc_round", Arguments:=2, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class AccRound2
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            Return AccessSql.Round(args(0), CInt(args(1)))
+    Friend NotInheritable Class AccRound
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
+            Return AccessSql.Round(args(0))
         End Function
     End Class
 
     <SqliteFunction(Name:="acc_cdate", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class AccCDate
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
+        Inherits AccFunction
+        Protected Overrides Function Calc(args() As Object) As Object
             Dim d As Date
             If AccessSql.IsNull(args(0)) OrElse Not AccessSql.ParseDate(args(0), d) Then Return Nothing
             Return d.ToString(AccessSql.IsoFormat, CultureInfo.InvariantCulture)

@@ -20,7 +20,6 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public NotInheritable Class OleDbConnection
-        Implements IDisposable
 
         Shared Sub New()
             AccessSql.Register()
@@ -31,13 +30,6 @@ Namespace Global.System.Data.OleDb
         ' The program's background worker shares the connection with the window thread.
         Friend ReadOnly Gate As New Object
         Private ReadOnly Columns As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase)
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(connectionString As String)
-            Me.ConnectionString = connectionString
-        End Sub
 
         Public ReadOnly Property State As ConnectionState
             Get
@@ -73,10 +65,6 @@ Namespace Global.System.Data.OleDb
                 End If
                 Columns.Clear()
             End SyncLock
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
         End Sub
 
         ''' <summary>Only the "Tables" collection: restriction 2 is the table name (any case), 3 the type.</summary>
@@ -139,18 +127,22 @@ Namespace Global.System.Data.OleDb
                         If plan.Targets(k) IsNot Nothing Then v = AccessSql.ToColumn(v, ColumnType(plan.Targets(k)(0), plan.Targets(k)(1)))
                         cmd.Parameters.Add(New SqliteParameter("@p" & k, AccessSql.Bindable(v)))
                     Next
+                    Dim rows As DataTable = Nothing
+                    AccessSql.Failure = Nothing
                     Try
                         If plan.Ddl Then Columns.Clear()
-                        If Not query Then
+                        If query Then
+                            Using r As SqliteDataReader = cmd.ExecuteReader()
+                                rows = Materialize(r)
+                            End Using
+                        Else
                             affected = cmd.ExecuteNonQuery()
-                            Return Nothing
                         End If
-                        Using r As SqliteDataReader = cmd.ExecuteReader()
-                            Return Materialize(r)
-                        End Using
                     Catch ex As SqliteException
                         Throw New OleDbException(ex.Message, ex)
                     End Try
+                    If AccessSql.Failure IsNot Nothing Then Throw New OleDbException(AccessSql.Failure.Message, AccessSql.Failure)
+                    Return rows
                 End Using
             End SyncLock
         End Function
@@ -169,8 +161,8 @@ Namespace Global.System.Data.OleDb
                 For i As Integer = 0 To n - 1
                     Try
                         vals(i) = r.GetValue(i)
-                    Catch ex As FormatException
-                        ' a date column holding text that is not ISO
+                    Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException
+                        ' a date or number column holding text it cannot read
                         vals(i) = r.GetString(i)
                     End Try
                 Next
@@ -214,20 +206,10 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public NotInheritable Class OleDbParameter
-        Private mType As OleDbType
-        Public Property ParameterName As String
         Public Property Value As Object
-        Friend TypeSet As Boolean
-
-        Public Property OleDbType As OleDbType
-            Get
-                Return mType
-            End Get
-            Set(value As OleDbType)
-                mType = value
-                TypeSet = True
-            End Set
-        End Property
+        Friend Name As String
+        ' Nothing when added with AddWithValue: the value keeps its own type.
+        Friend Type As OleDbType?
     End Class
 
     ''' <summary>Parameters go to the statement's placeholders by position; names are not looked at.</summary>
@@ -235,13 +217,13 @@ Namespace Global.System.Data.OleDb
         Private ReadOnly Items As New List(Of OleDbParameter)
 
         Public Function Add(parameterName As String, oleDbType As OleDbType) As OleDbParameter
-            Dim p As New OleDbParameter With {.ParameterName = parameterName, .OleDbType = oleDbType}
+            Dim p As New OleDbParameter With {.Name = parameterName, .Type = oleDbType}
             Items.Add(p)
             Return p
         End Function
 
         Public Function AddWithValue(parameterName As String, value As Object) As OleDbParameter
-            Dim p As New OleDbParameter With {.ParameterName = parameterName, .Value = value}
+            Dim p As New OleDbParameter With {.Name = parameterName, .Value = value}
             Items.Add(p)
             Return p
         End Function
@@ -250,13 +232,13 @@ Namespace Global.System.Data.OleDb
             Items.Clear()
         End Sub
 
-        Public ReadOnly Property Count As Integer
+        Friend ReadOnly Property Count As Integer
             Get
                 Return Items.Count
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(index As Integer) As OleDbParameter
+        Default Friend ReadOnly Property Item(index As Integer) As OleDbParameter
             Get
                 Return Items(index)
             End Get
@@ -351,12 +333,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Public ReadOnly Property IsClosed As Boolean
-            Get
-                Return Closed
-            End Get
-        End Property
-
         Private Function Row() As DataRow
             If Closed OrElse Pos < 0 OrElse Pos >= Rows.Rows.Count Then Throw New InvalidOperationException("No data exists for the row/column.")
             Return Rows.Rows(Pos)
@@ -368,10 +344,6 @@ Namespace Global.System.Data.OleDb
 
         Public Function IsDBNull(ordinal As Integer) As Boolean
             Return TypeOf Row()(ordinal) Is DBNull
-        End Function
-
-        Public Function GetName(ordinal As Integer) As String
-            Return Rows.Columns(ordinal).ColumnName
         End Function
 
         Default Public ReadOnly Property Item(ordinal As Integer) As Object

@@ -14,6 +14,8 @@ Public Class LoginTests
         Answered(Sub() login.OK.PerformClick(), "500")
         Assert.Equal("admin", strUName)
         Assert.Equal("500", GetColumnData("Amount", "Expenses", "OB=1"))
-        Assert.True(Application.OpenForms.OfType(Of mdiMain).Single.Visible)
+        Dim main As mdiMain = Application.OpenForms.OfType(Of mdiMain).Single
+        Assert.True(main.Visible)
+        CloseMain(main)
     End Sub
 End Class

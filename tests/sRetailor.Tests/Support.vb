@@ -7,8 +7,12 @@ Module Support
     Private InputAnswer As String
     Private WithEvents Closer As New Timer With {.Interval = 50}
 
-    ''' <summary>Makes Database.mdb anew from Database.sql beside the program and connects to it.</summary>
+    ''' <summary>Closes the forms left open and makes Database.mdb anew from Database.sql beside the program and connects to it; the update
+    ''' notice that the main window reads is a file there, announcing no new version.</summary>
     Sub FreshDatabase()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If TypeOf f Is mdiMain Then CloseMain(f) Else f.Dispose()
+        Next
         con.Close()
         Dim db As String = IO.Path.Combine(Application.StartupPath, "Database.mdb")
         IO.File.Delete(db)
@@ -19,6 +23,9 @@ Module Support
             p.WaitForExit()
         End Using
         Connect(db)
+        Dim notice As String = IO.Path.Combine(Application.StartupPath, "um1.txt")
+        IO.File.WriteAllText(notice, "sRetailor|" & Application.ProductVersion & "||||")
+        Global.sRetailor.My.MySettings.Default("UpdateUrl") = New Uri(notice).AbsoluteUri
     End Sub
 
     ''' <summary>Runs the action; each message box it shows is kept in Messages and answered with its first
@@ -34,6 +41,52 @@ Module Support
             Closer.Stop()
         End Try
     End Sub
+
+    ''' <summary>Logs the seeded user in through frmLogin, giving the opening balance, and returns the main window.</summary>
+    Function LogIn() As mdiMain
+        Dim frm As New frmLogin
+        frm.Show()
+        frm.UsernameTextBox.Text = "admin"
+        frm.PasswordTextBox.Text = "admin"
+        Answered(Sub() frm.OK.PerformClick(), "500")
+        Return Application.OpenForms.OfType(Of mdiMain).Single
+    End Function
+
+    ''' <summary>Closes the main window without its closing jobs; its dashboard worker, which queues itself again
+    ''' each time it ends, is unhooked first and let finish.</summary>
+    Sub CloseMain(ByVal main As mdiMain)
+        Dim worker As ComponentModel.BackgroundWorker = main.bwDB
+        main.bwDB = Nothing
+        While worker.IsBusy
+            Application.DoEvents()
+        End While
+        main.Dispose()
+    End Sub
+
+    ''' <summary>Raises a control's event (Click, GotFocus...) as the user's action does.</summary>
+    Sub Fire(ByVal target As Control, ByVal eventName As String)
+        GetType(Control).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    Sub Click(ByVal target As Control)
+        Fire(target, "Click")
+    End Sub
+
+    ''' <summary>Runs a print action with its dialogs answered and returns the text of the PDF that the queue
+    ''' writes for it, found by a mark it holds; "" when none comes within 20 seconds.</summary>
+    Function Printed(ByVal print As Action, ByVal mark As String) As String
+        Dim started As Date = Date.Now.AddSeconds(-1)
+        Answered(print)
+        Dim waited As Stopwatch = Stopwatch.StartNew
+        While waited.ElapsedMilliseconds < 20000
+            Threading.Thread.Sleep(200)
+            For Each pdf As IO.FileInfo In New IO.DirectoryInfo(IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime > started)
+                Dim text As String = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd
+                If text.Contains(mark) Then Return text
+            Next
+        End While
+        Return ""
+    End Function
 
     Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList

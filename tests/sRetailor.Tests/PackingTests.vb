@@ -1,0 +1,93 @@
+' Packing (frmPacking): a bulk product re-packed into packs, saved and edited.
+Imports System.Reflection
+
+Public Class PackingTests
+    Implements IDisposable
+
+    Private ReadOnly f As frmPacking
+
+    Public Sub New()
+        FreshDatabase()
+        strCompanyID = GetColumnData("CompanyID", "CompanyName")
+        strUName = "admin"
+        SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,cQuantity", "000001~GROCERY~RICE~100")
+        SaveDetails("TaxMaster", "iSrNo,wTaxName,cTaxRate", "1~5~0.05")
+        f = New frmPacking
+        f.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+
+    Private Sub Handle(ByVal name As String, ByVal e As EventArgs)
+        f.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
+    End Sub
+
+    ''' <summary>Pack 1: 10 of the bulk RICE made into 10 packs of RICE 1KG.</summary>
+    Private Sub SavePack()
+        f.btnAdd.PerformClick()
+        f.chkProduct.Checked = True
+        f.txtFromBarcode.Text = "RIC"
+        f.lstProduct.Items(0).Selected = True
+        Handle("lstProduct_KeyDown", New KeyEventArgs(Keys.Enter))
+        f.txtFromQty.Text = 10
+        f.cboMain.Text = "GROCERY"
+        f.cboCategory.Text = "RICE 1KG"
+        f.txtQuantity.Text = 10
+        f.txtPrice.Text = 50
+        f.txtMRP.Text = 60
+        f.txtShopSale.Text = 60
+        Answered(Sub() f.btnSavePart.PerformClick())
+        Assert.Equal({"Packing Details Added."}, Messages)
+        Answered(Sub() f.btnSave.PerformClick())
+    End Sub
+
+    Private Function Stock(ByVal category As String) As Double
+        Return Val(GetColumnData("Quantity", "ProductMaster", "Category='" & category & "'"))
+    End Function
+
+    <Fact>
+    Public Sub PackOfBulkProductMovesStock()
+        SavePack()
+        Assert.Equal(90, Stock("RICE"))
+        Assert.Equal(10, Stock("RICE 1KG"))
+        Assert.Equal("000001", GetColumnData("PackID", "PackInformation", "PackNo=1"))
+        Assert.Equal(10, Val(GetColumnData("PackQty", "PackInformation", "PackNo=1")))
+        Assert.Equal(10, Val(GetColumnData("Quantity", "PackDetail", "PackNo=1")))
+        Assert.Equal("10", GetColumnData("COUNT(*)", "StockSerialNo", "PackNo=1"))
+        ' back to browsing, showing the pack just saved
+        Assert.Equal("1", f.cboPackNo.Text)
+        Assert.Equal("10", f.lblTotalQty.Text)
+        Assert.True(f.btnAdd.Enabled And f.btnEdit.Enabled And Not f.btnSave.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub PackIsEdited()
+        SavePack()
+        ' a line: 10 packs become 12
+        f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)
+        Handle("dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        f.txtQuantity.Text = 12
+        Answered(Sub() f.btnSavePart.PerformClick())
+        Assert.Equal(12, Stock("RICE 1KG"))
+
+        ' the pack: 12 of the bulk taken instead of 10
+        f.btnEdit.PerformClick()
+        f.txtFromQty.Text = 12
+        Answered(Sub() f.btnSave.PerformClick())
+        Assert.Equal(88, Stock("RICE"))
+        Assert.Equal(12, Val(GetColumnData("PackQty", "PackInformation", "PackNo=1")))
+        Assert.Equal("Packing Edited.", GetColumnData("Description", "Entries", "tName='PackInformation'"))
+    End Sub
+
+    <Fact>
+    Public Sub LetterInQuantityFieldIsRefused()
+        f.txtFromQty.Text = ""
+        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each c As Char In "1a2"
+            wndProc.Invoke(f.txtFromQty, {Message.Create(f.txtFromQty.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+        Assert.Equal("12", f.txtFromQty.Text)
+    End Sub
+End Class

@@ -1,0 +1,66 @@
+' Size-wise purchase (frmPurchaseSize): a bill of one design in two sizes saved, and a supplier's bill file imported.
+Imports System.Reflection
+
+Public Class PurchaseSizeTests
+    Implements IDisposable
+
+    Private ReadOnly f As frmPurchaseSize
+
+    Public Sub New()
+        FreshDatabase()
+        strCompanyID = GetColumnData("CompanyID", "CompanyName")
+        strUName = "admin"
+        f = New frmPurchaseSize
+        f.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub BillOfTwoSizesRaisesStockAndIsWritten()
+        SaveDetails("SizeMaster", "iSrNo,wMainCategory,wCategory,wsSize", "1~MEN~SHIRT~40")
+        SaveDetails("SizeMaster", "iSrNo,wMainCategory,wCategory,wsSize", "2~MEN~SHIRT~42")
+        ' the label the save prints: the product and its serial number
+        UpdateDetails("CompanyName", "wBarcodeSetting", "LABEL", "CompanyID=1")
+        SaveDetails("BarcodeSetting", "wSettingName,wPrinterName,cWidth,cHeight,iLCols,iSrNo,wDType,wLinkedTo,wLFont,cLFontSize,cATop", "LABEL~PDF~3.8~2.5~1~1~TEXTDATA~ProductID~Arial~8~0.2")
+        SaveDetails("BarcodeSetting", "wSettingName,wPrinterName,cWidth,cHeight,iLCols,iSrNo,wDType,wLinkedTo,wLFont,cLFontSize,cATop", "LABEL~PDF~3.8~2.5~1~2~BARCODE~SerialNo~Arial~12~0.8")
+
+        f.cmdAdd.PerformClick()
+        f.txtName.Text = "RIVERSIDE"
+        f.cboBillNo.Text = "B1"
+        f.cboMain.Text = "MEN"
+        f.cboCategory.Text = "SHIRT"
+        f.cboBrand.Text = "CEDAR"
+        f.cboDescription.Text = "FORMAL"
+        f.GetType.GetMethod("cboCategory_LostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.cboCategory, EventArgs.Empty})
+        f.dgvSize("DesignNo", 0).Value = "D1"
+        f.dgvSize(3, 0).Value = 2
+        f.dgvSize(4, 0).Value = 3
+        f.dgvSize("C.P.", 0).Value = 500
+        f.dgvSize("M.R.P.", 0).Value = 999
+        f.dgvSize("ShopSale", 0).Value = 899
+        Answered(Sub() f.cmdSavePart.PerformClick())
+        Assert.Equal({"Do You Want to Save More Items in This Bill?", "Do You Want to Print Barcode?"}, Messages)
+        Answered(Sub() f.cmdSave.PerformClick())
+
+        Assert.Equal(2500, Val(GetColumnData("Grandtotal", "PurchaseInformation", "BillNo='B1' AND Name='RIVERSIDE'")))
+        Assert.Equal("2", GetColumnData("COUNT(*)", "PurchaseDetail", "BillNo='B1'"))
+        Assert.Equal(2, Val(GetColumnData("Quantity", "ProductMaster", "sSize='40'")))
+        Assert.Equal(3, Val(GetColumnData("Quantity", "ProductMaster", "sSize='42'")))
+        Assert.Equal("5", GetColumnData("COUNT(*)", "StockSerialNo"))
+    End Sub
+
+    <Fact>
+    Public Sub SupplierBillFileIsImported()
+        f.btnImport.PerformClick()
+        f.ofdOpen.FileName = IO.Path.Combine(Application.StartupPath, "data", "supplier-bill.txt")
+        Answered(Sub() f.btnManual.PerformClick())
+
+        Assert.Equal(1575, Val(GetColumnData("Grandtotal", "PurchaseInformation", "BillNo='004512' AND Name='CEDAR TEXTILES'")))
+        Assert.Equal(1500, Val(GetColumnData("SUM(Amount)", "PurchaseDetail", "BillNo='004512'")))
+        Assert.Equal(1, Val(GetColumnData("Quantity", "ProductMaster", "ProductID='100002' AND sSize='32'")))
+        Assert.Equal("0001", GetColumnData("SerialNo", "StockSerialNo", "ProductID='100001'"))
+    End Sub
+End Class

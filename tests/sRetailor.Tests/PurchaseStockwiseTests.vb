@@ -1,0 +1,82 @@
+' Purchase from stock (frmPurchaseStockwise): a bill of two products in stock saved, found, edited and deleted.
+Public Class PurchaseStockwiseTests
+    Implements IDisposable
+
+    Private ReadOnly f As frmPurchaseStockwise
+
+    Public Sub New()
+        FreshDatabase()
+        strCompanyID = GetColumnData("CompanyID", "CompanyName")
+        strUName = "admin"
+        For Each p As String() In {New String() {"000001", "SHIRT", "1001"}, New String() {"000002", "TROUSER", "1002"}}
+            SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,wBrand,wsSize,wStyleCode,wDescription,wShade", p(0) & "~GARMENT~" & p(1) & "~ACME~40~S1~COTTON~BLUE")
+            SaveDetails("ProductPriceList", "iPNo,wProductID,cPurRate,cMRP,cShopSale,wBarcode", p(0).Substring(5) & "~" & p(0) & "~100~150~150~" & p(2))
+        Next
+        f = New frmPurchaseStockwise
+        f.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+
+    ''' <summary>A stock grid row onto the bill, with no price-list entry of its own yet (PID 0).</summary>
+    Private Sub Pick(ByVal row As Integer, ByVal qty As Integer, ByVal rate As Integer)
+        Dim r As DataGridViewRow = f.dgvPurchase.Rows(f.dgvPurchase.Rows.Add())
+        r.Cells("gPProductID").Value = f.dgvStock("gProductID", row).Value
+        r.Cells("gPProduct").Value = f.dgvStock("gProduct", row).Value
+        r.Cells("gPBarcode").Value = f.dgvStock("gBarcode", row).Value
+        r.Cells("gPQty").Value = qty
+        r.Cells("gPFreeQty").Value = 0
+        r.Cells("gPPrice").Value = rate
+        r.Cells("gPSaleRate").Value = rate + 50
+        r.Cells("gPShopSale").Value = rate + 50
+        r.Cells("gPAmount").Value = qty * rate
+        r.Cells("gPID").Value = "0"
+    End Sub
+
+    Private Sub Find()
+        f.lstName.SelectedItem = "RIVERSIDE"
+    End Sub
+
+    Private Function Stock(ByVal category As String) As Double
+        Return Val(GetColumnData("Quantity", "ProductMaster", "Category='" & category & "'"))
+    End Function
+
+    <Fact>
+    Public Sub BillFromStockIsSavedFoundEditedAndDeleted()
+        Assert.Equal({"000001", "000002"}, {f.dgvStock("gProductID", 0).Value, f.dgvStock("gProductID", 1).Value})
+        f.txtName.Text = "RIVERSIDE"
+        f.cboBillNo.Text = "B1"
+        Pick(0, 10, 200)
+        Pick(1, 5, 300)
+        Answered(Sub() f.btnSave.PerformClick())
+        Assert.Equal(10, Stock("SHIRT"))
+        Assert.Equal(5, Stock("TROUSER"))
+        Assert.Equal("2", GetColumnData("COUNT(*)", "PurchaseDetail", "BillNo='B1' AND Name='RIVERSIDE'"))
+        Assert.Equal("15", GetColumnData("COUNT(*)", "StockSerialNo", "JobNo=1"))
+        Assert.Equal("", f.txtName.Text)
+        Assert.Equal("10", f.dgvStock("gQuantity", 0).Value)
+
+        Find()
+        Assert.Equal("1", f.cboTransaction.Text)
+        Assert.Equal("Total Qty:  15", f.lblTotPurQty.Text)
+
+        ' 10 shirts become 12: stock and the bill's serials follow
+        f.btnEdit.PerformClick()
+        f.dgvPurchase("gPQty", 0).Value = "12"
+        Answered(Sub() f.btnSave.PerformClick())
+        Assert.Equal(12, Stock("SHIRT"))
+        Assert.Equal("17", GetColumnData("COUNT(*)", "StockSerialNo", "JobNo=1"))
+
+        Find()
+        Answered(Sub() f.btnDelete.PerformClick())
+        Assert.Equal({"Really Delete This Bill?", "Deleted"}, Messages)
+        Assert.Equal(0, Stock("SHIRT"))
+        Assert.Equal(0, Stock("TROUSER"))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "PurchaseInformation"))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "PurchaseDetail"))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "StockSerialNo"))
+        Assert.Empty(f.lstName.Items)
+    End Sub
+End Class
