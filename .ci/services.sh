@@ -75,5 +75,5 @@ for cfg in "$@"; do
   [ -f "$cfg" ] || printf '<?xml version="1.0" encoding="utf-8"?>\n<configuration>\n</configuration>\n' > "$cfg"
   notice=$(cd "$(dirname "$cfg")" && pwd)/um1.txt
   echo "sRetailor|1.0.0||||" > "$notice"
-  grep -q sRetailor.My.MySettings "$cfg" || sed -i "0,/<configuration>/s#<configuration>#${mail/URL/file://$notice}#" "$cfg"
+  grep -q sRetailor.My.MySettings "$cfg" || sed -i "0,/<configuration>/s#<configuration>#&${mail/URL/file://$notice}#" "$cfg"
 done
