@@ -978,8 +978,9 @@ CREATE TABLE ContactPerson (
 -- the file BackupPath names, Backup.mdb beside it. The printers are the CUPS queue named PDF.
 INSERT INTO CompanyName (CompanyID, CompanyName, Path, BackupPath, InvoicePrinter, InvoicePrinter2, BarcodePrinter, POPrinter)
 VALUES (1, 'sRetailor', 'Database.mdb', 'Backup.mdb', 'PDF', 'PDF', 'PDF', 'PDF');
--- The laser sale bill prints each item's SalesDetail column that SalesPrintItem names; here its Particulars.
-INSERT INTO CompanySetup (CompanyID, SalesPrintItem) VALUES (1, 'Particulars');
+-- The laser sale bill prints each item's SalesDetail column that SalesPrintItem names; here its Particulars. The
+-- product lists of the sale, packing and purchase windows name a product by the SaleParticular columns.
+INSERT INTO CompanySetup (CompanyID, SalesPrintItem, SaleParticular) VALUES (1, 'Particulars', 'Category+'' ''+Brand+'' ''+Description');
 -- The first user, with every right: user name admin, password admin.
 INSERT INTO Users (
     UID, Name, UserName, Password, Type, SaleDelete, SaleEdit, PurDelete, PurEdit, File, Company, WindowTheme,

@@ -26,7 +26,7 @@ Partial Public Class frmPacking
                                                     "' AND InnerQty=" & Val(txtInnerQty.Text) & _
                                                     " AND Warranty=" & Val(txtWarranty.Text) & "")
         Dim lngPart As String = lblProduct.Text
-        If blnEdit = False Then
+        If blnEditPart = False Then
             ' Once the grid already holds a line, the pack header exists, so it is updated instead
             ' of being inserted again.
             If Me.dgvDetails.Rows.Count > 1 Then
@@ -168,7 +168,7 @@ Partial Public Class frmPacking
         End If
 
         btnAdd.Enabled = False
-        If blnEdit = False Then
+        If blnEditPart = False Then
             MsgBox("Packing Details Added.")
 
         Else
@@ -177,7 +177,7 @@ Partial Public Class frmPacking
             cmdExit.Enabled = True
         End If
         ' The edit flag is cleared before the refresh so the next save is treated as a new line.
-        blnEdit = False
+        blnEditPart = False
         DisplayBillDetails()
         btnSavePart.Text = "&Add" & vbCr & "Product"
         ClearPartFields()

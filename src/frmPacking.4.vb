@@ -140,7 +140,7 @@ Partial Public Class frmPacking
         cboSGST.Text = Me.dgvDetails.Rows(row).Cells("gSGSTPer").Value
         txtSGST.Text = Me.dgvDetails.Rows(row).Cells("gSGST").Value
 
-        btnDeletePart.Enabled = True : btnSavePart.Text = "&Save" : blnEdit = True
+        btnDeletePart.Enabled = True : btnSavePart.Text = "&Save" : blnEditPart = True
         txtBarcode.Enabled = False : cboMain.Enabled = False : cboCategory.Enabled = False : cboBrand.Enabled = False : cboDescription.Enabled = False : cboSize.Enabled = False : cboStyleCode.Enabled = False : cboColor.Enabled = False
     End Sub
     Private Sub DisplayItemDetails()
@@ -213,7 +213,7 @@ Partial Public Class frmPacking
     End Sub
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Call ClearPartFields()
-        blnEdit = False : btnSavePart.Text = "&Add" + vbCr + "Product"
+        blnEditPart = False : btnSavePart.Text = "&Add" + vbCr + "Product"
         btnAdd.Enabled = True : btnEdit.Enabled = True : btnDelete.Enabled = True : btnSave.Enabled = True
         txtBarcode.Enabled = True : cboMain.Enabled = True : cboCategory.Enabled = True : cboBrand.Enabled = True : cboDescription.Enabled = True : cboSize.Enabled = True : cboStyleCode.Enabled = True : cboColor.Enabled = True
     End Sub
@@ -269,6 +269,11 @@ Partial Public Class frmPacking
                     Cmd1.Dispose()
                 End If
             Next
+            Dim Cmd2 As OleDbCommand = New OleDbCommand("UPDATE ProductMaster SET Quantity= Quantity + @Quantity WHERE ProductID=@ProductID", con)
+            Cmd2.Parameters.Add("@Quantity", OleDbType.Currency).Value = Val(txtFromQty.Text)
+            Cmd2.Parameters.AddWithValue("@ProductID", lblFromProductID.Text)
+            Cmd2.ExecuteNonQuery()
+            Cmd2.Dispose()
             DeleteDetails("PackInformation", "PackNo=" & Me.cboPackNo.Text & "")
             DeleteDetails("PackDetail", "PackNo=" & Me.cboPackNo.Text & "")
             DeleteDetails("StockSerialNo", "PackNo=" & Me.cboPackNo.Text & "")

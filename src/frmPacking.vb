@@ -194,6 +194,7 @@ Partial Public Class frmPacking
     ''' </summary>
     Private Sub ClearPartFields()
         gotF = False
+        blnEditPart = False
         txtBarcode.Text = ""
         cboMain.Text = ""
         cboCategory.Text = ""

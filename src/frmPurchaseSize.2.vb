@@ -212,7 +212,7 @@ Partial Public Class frmPurchaseSize
         If bwDetails.IsBusy = False Then
             bwDetails.RunWorkerAsync()
         Else
-            bwDetails.Dispose()
+            bwDetails = New ComponentModel.BackgroundWorker
             bwDetails.RunWorkerAsync()
         End If
     End Sub

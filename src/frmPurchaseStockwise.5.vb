@@ -158,6 +158,41 @@ Partial Public Class frmPurchaseStockwise
         blnDisplayData = True
     End Sub
 
+    ''' <summary>
+    ''' A purchase quantity typed into the stock grid puts the row on the bill, or refreshes its
+    ''' line there, with the price-list entry the stock row shows.
+    ''' </summary>
+    Private Sub dgvStock_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvStock.CellEndEdit
+        If blnDisplayData = False Or e.ColumnIndex <> gPurQty.Index Then Exit Sub
+        blnDisplayData = False
+        Dim adpPrice As New OleDbDataAdapter("SELECT PNo,PurRate,MRP,ShopSale,Tax FROM ProductPriceList WHERE ProductID=@ProductID AND Barcode=@Barcode", con)
+        adpPrice.SelectCommand.Parameters.AddWithValue("@ProductID", dgvStock.Rows(e.RowIndex).Cells("gProductID").Value & "")
+        adpPrice.SelectCommand.Parameters.AddWithValue("@Barcode", dgvStock.Rows(e.RowIndex).Cells("gBarcode").Value & "")
+        Dim dtPrice As New DataTable
+        adpPrice.Fill(dtPrice)
+        If dtPrice.Rows.Count = 0 Then Exit Sub
+        Dim intRow As Integer = -1
+        For intRecord As Integer = 0 To dgvPurchase.RowCount - 1
+            If dgvPurchase.Rows(intRecord).Cells("gPProductID").Value & "" = dgvStock.Rows(e.RowIndex).Cells("gProductID").Value & "" And dgvPurchase.Rows(intRecord).Cells("gPBarcode").Value & "" = dgvStock.Rows(e.RowIndex).Cells("gBarcode").Value & "" Then intRow = intRecord
+        Next
+        If intRow = -1 Then
+            intRow = dgvPurchase.Rows.Add()
+            dgvPurchase.Rows(intRow).Cells("gPProductID").Value = dgvStock.Rows(e.RowIndex).Cells("gProductID").Value
+            dgvPurchase.Rows(intRow).Cells("gPProduct").Value = dgvStock.Rows(e.RowIndex).Cells("gProduct").Value
+            dgvPurchase.Rows(intRow).Cells("gPBarcode").Value = dgvStock.Rows(e.RowIndex).Cells("gBarcode").Value
+            dgvPurchase.Rows(intRow).Cells("gPFreeQty").Value = 0
+            dgvPurchase.Rows(intRow).Cells("gPPrice").Value = dtPrice.Rows(0)("PurRate").ToString
+            dgvPurchase.Rows(intRow).Cells("gPSaleRate").Value = dtPrice.Rows(0)("MRP").ToString
+            dgvPurchase.Rows(intRow).Cells("gPShopSale").Value = dtPrice.Rows(0)("ShopSale").ToString
+            dgvPurchase.Rows(intRow).Cells("gPTaxPer").Value = dtPrice.Rows(0)("Tax").ToString
+            dgvPurchase.Rows(intRow).Cells("gPID").Value = dtPrice.Rows(0)("PNo").ToString
+        End If
+        dgvPurchase.Rows(intRow).Cells("gPQty").Value = Val(dgvStock.Rows(e.RowIndex).Cells("gPurQty").Value & "")
+        dgvPurchase.Rows(intRow).Cells("gPAmount").Value = Val(dgvPurchase.Rows(intRow).Cells("gPQty").Value) * Val(dgvPurchase.Rows(intRow).Cells("gPPrice").Value & "")
+        CalculateAmount()
+        TotalQty()
+    End Sub
+
     Private Sub dgvPurchase_KeyUp(sender As Object, e As KeyEventArgs) Handles dgvPurchase.KeyUp
         If e.KeyCode = Keys.Delete Then
             Dim note As String = "Confirm"

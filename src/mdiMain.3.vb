@@ -599,6 +599,10 @@ Partial Public Class mdiMain
     End Sub
 
 
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        BlinkControl(lblSoftwareUpdate)
+    End Sub
+
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         If lblNewUpdation.BackColor = Color.MediumSlateBlue Then
             lblNewUpdation.BackColor = Color.Red

@@ -24,4 +24,19 @@ Public Class MasterTests
         Assert.Equal("9800011122", coupon.lblPhoneNo.Text)
         coupon.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub UserMasterSavesEachRightInItsColumn()
+        FreshDatabase()
+        Dim users As New frmusermaster
+        users.Show()
+        users.cmdAdd.PerformClick()
+        users.txtName.Text = "CLERK"
+        users.txtUser.Text = "clerk"
+        users.txtPassword.Text = "pw"
+        users.chklstProgram.SetItemChecked(2, True)
+        Answered(Sub() users.cmdSave.PerformClick())
+        Assert.Equal("1~0~0", GetColumnDataMulti("Invoice,Purchase,Masters", "Users", "UserName='clerk'"))
+        users.Dispose()
+    End Sub
 End Class

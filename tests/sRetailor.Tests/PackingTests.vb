@@ -1,4 +1,4 @@
-' Packing (frmPacking): a bulk product re-packed into packs, saved and edited.
+' Packing (frmPacking): a bulk product re-packed into packs, saved, edited and deleted.
 Imports System.Reflection
 
 Public Class PackingTests
@@ -65,6 +65,7 @@ Public Class PackingTests
     <Fact>
     Public Sub PackIsEdited()
         SavePack()
+        f.btnEdit.PerformClick()
         ' a line: 10 packs become 12
         f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)
         Handle("dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
@@ -72,13 +73,21 @@ Public Class PackingTests
         Answered(Sub() f.btnSavePart.PerformClick())
         Assert.Equal(12, Stock("RICE 1KG"))
 
-        ' the pack: 12 of the bulk taken instead of 10
-        f.btnEdit.PerformClick()
+        ' the pack: 12 of the bulk taken instead of 10, once
         f.txtFromQty.Text = 12
         Answered(Sub() f.btnSave.PerformClick())
         Assert.Equal(88, Stock("RICE"))
         Assert.Equal(12, Val(GetColumnData("PackQty", "PackInformation", "PackNo=1")))
         Assert.Equal("Packing Edited.", GetColumnData("Description", "Entries", "tName='PackInformation'"))
+    End Sub
+
+    <Fact>
+    Public Sub DeletedPackPutsStockBack()
+        SavePack()
+        Answered(Sub() f.btnDelete.PerformClick())
+        Assert.Equal(100, Stock("RICE"))
+        Assert.Equal(0, Stock("RICE 1KG"))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "PackInformation"))
     End Sub
 
     <Fact>

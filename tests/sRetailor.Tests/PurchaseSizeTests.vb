@@ -1,4 +1,4 @@
-' Size-wise purchase (frmPurchaseSize): a bill of one design in two sizes saved, and a supplier's bill file imported.
+' Size-wise purchase (frmPurchaseSize): a bill of one design in two sizes saved, found again, edited and deleted; a supplier's bill file imported.
 Imports System.Reflection
 
 Public Class PurchaseSizeTests
@@ -18,8 +18,14 @@ Public Class PurchaseSizeTests
         f.Dispose()
     End Sub
 
-    <Fact>
-    Public Sub BillOfTwoSizesRaisesStockAndIsWritten()
+    ''' <summary>Runs one of the form's event handlers, as its control raises it.</summary>
+    Private Sub Handle(ByVal name As String, ByVal e As EventArgs)
+        f.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
+    End Sub
+
+    ''' <summary>Enters bill B1 of RIVERSIDE in the form and saves its part: design D1, 2 of size 40 and 3 of size 42 at 500,
+    ''' labels printed.</summary>
+    Private Sub EnterBillOfTwoSizes()
         SaveDetails("SizeMaster", "iSrNo,wMainCategory,wCategory,wsSize", "1~MEN~SHIRT~40")
         SaveDetails("SizeMaster", "iSrNo,wMainCategory,wCategory,wsSize", "2~MEN~SHIRT~42")
         ' the label the save prints: the product and its serial number
@@ -34,7 +40,7 @@ Public Class PurchaseSizeTests
         f.cboCategory.Text = "SHIRT"
         f.cboBrand.Text = "CEDAR"
         f.cboDescription.Text = "FORMAL"
-        f.GetType.GetMethod("cboCategory_LostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.cboCategory, EventArgs.Empty})
+        Handle("cboCategory_LostFocus", EventArgs.Empty)
         f.dgvSize("DesignNo", 0).Value = "D1"
         f.dgvSize(3, 0).Value = 2
         f.dgvSize(4, 0).Value = 3
@@ -42,6 +48,11 @@ Public Class PurchaseSizeTests
         f.dgvSize("M.R.P.", 0).Value = 999
         f.dgvSize("ShopSale", 0).Value = 899
         Answered(Sub() f.cmdSavePart.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub BillOfTwoSizesRaisesStockAndIsWritten()
+        EnterBillOfTwoSizes()
         Assert.Equal({"Do You Want to Save More Items in This Bill?", "Do You Want to Print Barcode?"}, Messages)
         Answered(Sub() f.cmdSave.PerformClick())
 
@@ -50,6 +61,34 @@ Public Class PurchaseSizeTests
         Assert.Equal(2, Val(GetColumnData("Quantity", "ProductMaster", "sSize='40'")))
         Assert.Equal(3, Val(GetColumnData("Quantity", "ProductMaster", "sSize='42'")))
         Assert.Equal("5", GetColumnData("COUNT(*)", "StockSerialNo"))
+    End Sub
+
+    <Fact>
+    Public Sub SavedBillIsFoundEditedAndDeleted()
+        EnterBillOfTwoSizes()
+        Answered(Sub() f.cmdSave.PerformClick())
+        ' a new bill begun and given up leaves the form empty; the supplier list is read again and the bill found by its supplier
+        f.cmdAdd.PerformClick()
+        f.cmdAdd.PerformClick()
+        f.btnAZ.PerformClick()
+        f.cboName.SelectedItem = "RIVERSIDE"
+        Assert.Equal("B1", f.cboBillNo.Text)
+        Assert.Equal(2500, Val(f.lblGrandtotal.Text))
+
+        ' its size 40 line edited from 2 to 5
+        f.cmdEdit.PerformClick()
+        Handle("dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(3, 0))
+        f.txtEQty.Text = 5
+        Handle("txtEQty_TextChanged", EventArgs.Empty)
+        Answered(Sub() f.btnUpdate.PerformClick())
+        Assert.Equal(5, Val(GetColumnData("Quantity", "ProductMaster", "sSize='40'")))
+        Assert.Equal(4000, Val(GetColumnData("Grandtotal", "PurchaseInformation", "BillNo='B1'")))
+        Assert.Equal("8", GetColumnData("COUNT(*)", "StockSerialNo"))
+
+        Answered(Sub() f.cmdDelete.PerformClick())
+        Assert.Equal("0", GetColumnData("COUNT(*)", "PurchaseInformation"))
+        Assert.Equal(0, Val(GetColumnData("SUM(Quantity)", "ProductMaster")))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "StockSerialNo"))
     End Sub
 
     <Fact>

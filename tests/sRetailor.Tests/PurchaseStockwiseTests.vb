@@ -20,19 +20,13 @@ Public Class PurchaseStockwiseTests
         f.Dispose()
     End Sub
 
-    ''' <summary>A stock grid row onto the bill, with no price-list entry of its own yet (PID 0).</summary>
-    Private Sub Pick(ByVal row As Integer, ByVal qty As Integer, ByVal rate As Integer)
-        Dim r As DataGridViewRow = f.dgvPurchase.Rows(f.dgvPurchase.Rows.Add())
-        r.Cells("gPProductID").Value = f.dgvStock("gProductID", row).Value
-        r.Cells("gPProduct").Value = f.dgvStock("gProduct", row).Value
-        r.Cells("gPBarcode").Value = f.dgvStock("gBarcode", row).Value
-        r.Cells("gPQty").Value = qty
-        r.Cells("gPFreeQty").Value = 0
-        r.Cells("gPPrice").Value = rate
-        r.Cells("gPSaleRate").Value = rate + 50
-        r.Cells("gPShopSale").Value = rate + 50
-        r.Cells("gPAmount").Value = qty * rate
-        r.Cells("gPID").Value = "0"
+    ''' <summary>Types a purchase quantity into a stock grid row, as the user does.</summary>
+    Private Sub Buy(ByVal row As Integer, ByVal qty As String)
+        f.dgvStock.CurrentCell = f.dgvStock("gPurQty", row)
+        f.dgvStock.BeginEdit(True)
+        f.dgvStock.EditingControl.Text = qty
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dgvStock.EditingControl, {New KeyPressEventArgs(qty.Last)})
+        f.dgvStock.EndEdit()
     End Sub
 
     Private Sub Find()
@@ -48,12 +42,14 @@ Public Class PurchaseStockwiseTests
         Assert.Equal({"000001", "000002"}, {f.dgvStock("gProductID", 0).Value, f.dgvStock("gProductID", 1).Value})
         f.txtName.Text = "RIVERSIDE"
         f.cboBillNo.Text = "B1"
-        Pick(0, 10, 200)
-        Pick(1, 5, 300)
+        Buy(0, "10")
+        Buy(1, "5")
+        Assert.Equal("Total Qty:  15", f.lblTotPurQty.Text)
         Answered(Sub() f.btnSave.PerformClick())
         Assert.Equal(10, Stock("SHIRT"))
         Assert.Equal(5, Stock("TROUSER"))
         Assert.Equal("2", GetColumnData("COUNT(*)", "PurchaseDetail", "BillNo='B1' AND Name='RIVERSIDE'"))
+        Assert.Equal("1500", GetColumnData("Total", "PurchaseInformation"))
         Assert.Equal("15", GetColumnData("COUNT(*)", "StockSerialNo", "JobNo=1"))
         Assert.Equal("", f.txtName.Text)
         Assert.Equal("10", f.dgvStock("gQuantity", 0).Value)
@@ -64,7 +60,7 @@ Public Class PurchaseStockwiseTests
 
         ' 10 shirts become 12: stock and the bill's serials follow
         f.btnEdit.PerformClick()
-        f.dgvPurchase("gPQty", 0).Value = "12"
+        Buy(0, "12")
         Answered(Sub() f.btnSave.PerformClick())
         Assert.Equal(12, Stock("SHIRT"))
         Assert.Equal("17", GetColumnData("COUNT(*)", "StockSerialNo", "JobNo=1"))
