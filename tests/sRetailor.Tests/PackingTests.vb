@@ -1,5 +1,4 @@
 ' Packing (frmPacking): a bulk product re-packed into packs, saved, edited and deleted.
-Imports System.Reflection
 
 Public Class PackingTests
     Implements IDisposable
@@ -20,17 +19,13 @@ Public Class PackingTests
         f.Dispose()
     End Sub
 
-    Private Sub Handle(ByVal name As String, ByVal e As EventArgs)
-        f.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
-    End Sub
-
     ''' <summary>Pack 1: 10 of the bulk RICE made into 10 packs of RICE 1KG.</summary>
     Private Sub SavePack()
         f.btnAdd.PerformClick()
         f.chkProduct.Checked = True
         f.txtFromBarcode.Text = "RIC"
         f.lstProduct.Items(0).Selected = True
-        Handle("lstProduct_KeyDown", New KeyEventArgs(Keys.Enter))
+        Handle(f, "lstProduct_KeyDown", New KeyEventArgs(Keys.Enter))
         f.txtFromQty.Text = 10
         f.cboMain.Text = "GROCERY"
         f.cboCategory.Text = "RICE 1KG"
@@ -68,7 +63,7 @@ Public Class PackingTests
         f.btnEdit.PerformClick()
         ' a line: 10 packs become 12
         f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)
-        Handle("dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        Handle(f, "dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
         f.txtQuantity.Text = 12
         Answered(Sub() f.btnSavePart.PerformClick())
         Assert.Equal(12, Stock("RICE 1KG"))
@@ -93,10 +88,7 @@ Public Class PackingTests
     <Fact>
     Public Sub LetterInQuantityFieldIsRefused()
         f.txtFromQty.Text = ""
-        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        For Each c As Char In "1a2"
-            wndProc.Invoke(f.txtFromQty, {Message.Create(f.txtFromQty.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
-        Next
+        TypeKeys(f.txtFromQty, "1a2")
         Assert.Equal("12", f.txtFromQty.Text)
     End Sub
 End Class

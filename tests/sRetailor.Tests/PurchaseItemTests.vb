@@ -88,10 +88,7 @@ Public Class PurchaseItemTests
     <Fact>
     Public Sub LetterInRateFieldIsRefused()
         f.txtMRP.Text = ""
-        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        For Each c As Char In "1a2"
-            wndProc.Invoke(f.txtMRP, {Message.Create(f.txtMRP.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
-        Next
+        TypeKeys(f.txtMRP, "1a2")
         Assert.Equal("12", f.txtMRP.Text)
     End Sub
 End Class

@@ -1,5 +1,4 @@
 ' Purchase order (frmPurchaseOrder): an order of two products saved, found again by supplier and number, and deleted.
-Imports System.Reflection
 
 Public Class PurchaseOrderTests
     Implements IDisposable
@@ -21,13 +20,9 @@ Public Class PurchaseOrderTests
         f.Dispose()
     End Sub
 
-    Private Sub Fire(ByVal handler As String)
-        f.GetType.GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
-    End Sub
-
     Private Sub AddProduct(ByVal barcode As String, ByVal qty As Integer, ByVal rate As Integer)
         f.txtBarcode.Text = barcode
-        Fire("txtBarcode_LostFocus")
+        Handle(f, "txtBarcode_LostFocus")
         f.txtQuantity.Text = qty
         f.txtPrice.Text = rate
         Answered(Sub() f.btnSavePart.PerformClick())
@@ -37,7 +32,7 @@ Public Class PurchaseOrderTests
     Public Sub OrderOfTwoProductsIsSavedFoundAndDeleted()
         f.btnAdd.PerformClick()
         f.txtName.Text = "RIVERSIDE"
-        Fire("txtName_LostFocus")
+        Handle(f, "txtName_LostFocus")
         AddProduct("S1", 10, 200)
         AddProduct("T1", 5, 300)
         Answered(Sub() f.btnSave.PerformClick())

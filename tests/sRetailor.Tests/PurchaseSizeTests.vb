@@ -1,5 +1,4 @@
 ' Size-wise purchase (frmPurchaseSize): a bill of one design in two sizes saved, found again, edited and deleted; a supplier's bill file imported.
-Imports System.Reflection
 
 Public Class PurchaseSizeTests
     Implements IDisposable
@@ -19,10 +18,6 @@ Public Class PurchaseSizeTests
     End Sub
 
     ''' <summary>Runs one of the form's event handlers, as its control raises it.</summary>
-    Private Sub Handle(ByVal name As String, ByVal e As EventArgs)
-        f.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
-    End Sub
-
     ''' <summary>Enters bill B1 of RIVERSIDE in the form and saves its part: design D1, 2 of size 40 and 3 of size 42 at 500,
     ''' labels printed.</summary>
     Private Sub EnterBillOfTwoSizes()
@@ -40,7 +35,7 @@ Public Class PurchaseSizeTests
         f.cboCategory.Text = "SHIRT"
         f.cboBrand.Text = "CEDAR"
         f.cboDescription.Text = "FORMAL"
-        Handle("cboCategory_LostFocus", EventArgs.Empty)
+        Handle(f, "cboCategory_LostFocus")
         f.dgvSize("DesignNo", 0).Value = "D1"
         f.dgvSize(3, 0).Value = 2
         f.dgvSize(4, 0).Value = 3
@@ -77,9 +72,9 @@ Public Class PurchaseSizeTests
 
         ' its size 40 line edited from 2 to 5
         f.cmdEdit.PerformClick()
-        Handle("dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(3, 0))
+        Handle(f, "dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(3, 0))
         f.txtEQty.Text = 5
-        Handle("txtEQty_TextChanged", EventArgs.Empty)
+        Handle(f, "txtEQty_TextChanged")
         Answered(Sub() f.btnUpdate.PerformClick())
         Assert.Equal(5, Val(GetColumnData("Quantity", "ProductMaster", "sSize='40'")))
         Assert.Equal(4000, Val(GetColumnData("Grandtotal", "PurchaseInformation", "BillNo='B1'")))

@@ -68,6 +68,19 @@ Module Support
         GetType(Control).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Calls a form's own handler by its name, as the event that it handles does.</summary>
+    Sub Handle(ByVal form As Form, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        form.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Types the characters into the box as the keyboard does, each through the box's key handlers.</summary>
+    Sub TypeKeys(ByVal box As TextBox, ByVal keys As String)
+        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each c As Char In keys
+            wndProc.Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
     Sub Click(ByVal target As Control)
         Fire(target, "Click")
     End Sub
