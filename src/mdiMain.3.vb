@@ -169,7 +169,7 @@ Partial Public Class mdiMain
     'Navigation
 
 
-    Private Sub picCashVoucher_Click(sender As Object, e As EventArgs)
+    Private Sub picCashVoucher_Click(sender As Object, e As EventArgs) Handles lblCashVoucher.Click
 
         ViewChildForm(frmCashVoucher)
         lblCashVoucher.ForeColor = Color.Brown
@@ -276,7 +276,7 @@ Partial Public Class mdiMain
         lblProductPriceList.ForeColor = Color.White
     End Sub
 
-    Private Sub btnCashBook_Click(sender As Object, e As EventArgs) Handles lblCashVoucher.Click, btnCashBook.Click
+    Private Sub btnCashBook_Click(sender As Object, e As EventArgs) Handles btnCashBook.Click
         ViewChildForm(frmCashVoucher)
         lblCashVoucher.ForeColor = Color.Brown
     End Sub
