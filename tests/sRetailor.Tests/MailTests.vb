@@ -1,5 +1,5 @@
 ' Mail: the daily summary sent when the main window closes, and a supplier's bill imported from the mailbox, both through
-' the loopback servers that .ci/mail-servers.sh starts (SMTP on port 25, POP3 on 110, no TLS).
+' the loopback servers that .ci/services.sh starts (SMTP on port 25, POP3 on 110, no TLS).
 Imports MailKit.Net.Pop3
 Imports MimeKit
 
