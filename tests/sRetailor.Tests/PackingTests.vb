@@ -38,10 +38,6 @@ Public Class PackingTests
         Answered(Sub() f.btnSave.PerformClick())
     End Sub
 
-    Private Function Stock(ByVal category As String) As Double
-        Return Val(GetColumnData("Quantity", "ProductMaster", "Category='" & category & "'"))
-    End Function
-
     <Fact>
     Public Sub PackOfBulkProductMovesStock()
         SavePack()

@@ -39,10 +39,6 @@ Public Class PurchaseItemTests
         Answered(Sub() f.btnSave.PerformClick())
     End Sub
 
-    Private Function Stock(ByVal category As String) As Double
-        Return Val(GetColumnData("Quantity", "ProductMaster", "Category='" & category & "'"))
-    End Function
-
     <Fact>
     Public Sub BillOfTwoProductsRaisesStockAndIsWritten()
         SaveBill()

@@ -33,10 +33,6 @@ Public Class PurchaseStockwiseTests
         f.lstName.SelectedItem = "RIVERSIDE"
     End Sub
 
-    Private Function Stock(ByVal category As String) As Double
-        Return Val(GetColumnData("Quantity", "ProductMaster", "Category='" & category & "'"))
-    End Function
-
     <Fact>
     Public Sub BillFromStockIsSavedFoundEditedAndDeleted()
         Assert.Equal({"000001", "000002"}, {f.dgvStock("gProductID", 0).Value, f.dgvStock("gProductID", 1).Value})

@@ -28,6 +28,11 @@ Module Support
         Global.sRetailor.My.MySettings.Default("UpdateUrl") = New Uri(notice).AbsoluteUri
     End Sub
 
+    ''' <summary>The stock of the product of that category.</summary>
+    Function Stock(ByVal category As String) As Double
+        Return Val(GetColumnData("Quantity", "ProductMaster", "Category='" & category & "'"))
+    End Function
+
     ''' <summary>Runs the action; each message box it shows is kept in Messages and answered with its first
     ''' button (OK, Yes), and each input box with the given text.</summary>
     Sub Answered(ByVal action As Action, Optional ByVal input As String = "")
