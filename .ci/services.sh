@@ -68,7 +68,7 @@ userdb {
 CF
 dovecot -c /etc/dovecot/sretailor-pop3.conf stop >/dev/null 2>&1 || true
 sleep 1
-dovecot -c /etc/dovecot/sretailor-pop3.conf
+dovecot -c /etc/dovecot/sretailor-pop3.conf </dev/null >/dev/null 2>>/var/log/dovecot-sretailor.log
 
 mail='<configSections><sectionGroup name="applicationSettings" type="System.Configuration.ApplicationSettingsGroup, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"><section name="sRetailor.My.MySettings" type="System.Configuration.ClientSettingsSection, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089" requirePermission="false" /></sectionGroup></configSections><applicationSettings><sRetailor.My.MySettings><setting name="SmtpHost" serializeAs="String"><value>127.0.0.1</value></setting><setting name="SmtpPort" serializeAs="String"><value>25</value></setting><setting name="SmtpSsl" serializeAs="String"><value>False</value></setting><setting name="PopHost" serializeAs="String"><value>127.0.0.1</value></setting><setting name="PopPort" serializeAs="String"><value>110</value></setting><setting name="PopSsl" serializeAs="String"><value>False</value></setting><setting name="UpdateUrl" serializeAs="String"><value>URL</value></setting></sRetailor.My.MySettings></applicationSettings>'
 for cfg in "$@"; do
