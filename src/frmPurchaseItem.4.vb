@@ -296,6 +296,7 @@ Partial Public Class frmPurchaseItem
         lblBalance.Text = Val(lblGrandtotal.Text) - Val(txtPaid.Text)
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        CalculateAmount()
         ' Values are joined with "~" in the same order as the column list, so the two lists must
         ' stay in step. The bill row is chosen by its Transaction number.
         UpdateDetails("PurchaseInformation", "iTransaction,wName,dDate,wBillNo,wAddress,cTotal,cGrandtotal,cDiscountPercent,cDiscount,cPaid,cBalance,iCompanyID,cOthers,wDueDate,wUser", cboTransaction.Text & "~" & _

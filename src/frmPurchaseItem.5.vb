@@ -287,6 +287,7 @@ Partial Public Class frmPurchaseItem
     Public blnBatchwise As Boolean = False
 
     Private Sub prnDocument_QueryPageSettings(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
+        If blnBarcode = False Then Exit Sub
         Dim PrinterName As String = ""
         Dim sAry() As String
         sAry = GetColumnDataMulti("BarcodePrinter,BarcodeSetting", "CompanyName", "CompanyID=" & strCompanyID & "").Split("~")

@@ -82,6 +82,8 @@ Partial Public Class frmPurchaseItem
         FillCombo(cboSGST, "SELECT DISTINCT TaxName FROM TaxMaster", "TaxMaster", 0)
         ' Batchwise = 1 makes the batch number part of what tells one product from another.
         blnBatchwise = Val(GetColumnData("Batchwise", "CompanySetup", "CompanyID=" & Val(strCompanyID))) = 1
+        ' Serials are entered one by one only when IMEI is used; otherwise one is made per unit.
+        btnSerial.Visible = UseIMEI
         LoadForm()
     End Sub
 
@@ -275,38 +277,12 @@ Partial Public Class frmPurchaseItem
     ''' <summary>
     ''' blnBarcode chooses the page, as in PrintReport: the bill on the receipt printer, or one
     ''' label in the company's BarcodeSetting layout (strSettingName), with LData's fields.
-    ''' The page is in points, in which Mono's printing places text whatever the PageUnit.
     ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim g As Graphics = e.Graphics
-        g.PageUnit = GraphicsUnit.Point
         If blnBarcode = False Then
-            ' Each line is 9 points below the last.
-            Dim ft As New Font("Arial", 6, FontStyle.Bold)
-            Dim iVPos As Integer = 0
-            g.DrawString(strCompanyName, ft, BlackBrush, 0, iVPos)
-            iVPos = iVPos + 9
-            g.DrawString(strAddress1, ft, BlackBrush, 0, iVPos)
-            iVPos = iVPos + 9
-            g.DrawString(txtName.Text & "  Bill No: " & cboBillNo.Text & "  " & dtpDate.Text, ft, BlackBrush, 0, iVPos)
-            iVPos = iVPos + 9
-            g.DrawString("Particulars", ft, BlackBrush, 0, iVPos)
-            g.DrawString("Qty", ft, BlackBrush, 108, iVPos)
-            g.DrawString("Rate", ft, BlackBrush, 130, iVPos)
-            g.DrawString("Amount", ft, BlackBrush, 158, iVPos)
-            For i As Integer = 0 To dgvDetails.RowCount - 1
-                iVPos = iVPos + 9
-                g.DrawString(dgvDetails.Rows(i).Cells("Particulars").Value & "", ft, BlackBrush, 0, iVPos)
-                g.DrawString(dgvDetails.Rows(i).Cells("Quantity").Value & "", ft, BlackBrush, 108, iVPos)
-                g.DrawString(dgvDetails.Rows(i).Cells("Price").Value & "", ft, BlackBrush, 130, iVPos)
-                g.DrawString(dgvDetails.Rows(i).Cells("Amount").Value & "", ft, BlackBrush, 158, iVPos)
-            Next
-            For Each strLine As String In {"Total: " & lblTotal.Text, "Discount: " & txtDiscount.Text, "Other: " & txtOther.Text, "Grand total: " & lblGrandtotal.Text, "Paid: " & txtPaid.Text, "Balance: " & lblBalance.Text}
-                iVPos = iVPos + 9
-                g.DrawString(strLine, ft, BlackBrush, 108, iVPos)
-            Next
+            DrawPurchaseBill(e.Graphics, dgvDetails, "Price", txtName.Text, cboBillNo.Text, dtpDate.Text, lblTotal.Text, txtDiscount.Text, txtOther.Text, lblGrandtotal.Text, txtPaid.Text, lblBalance.Text)
         Else
-            DrawLabel(g, strSettingName, LData)
+            DrawLabel(e.Graphics, strSettingName, LData)
         End If
     End Sub
 

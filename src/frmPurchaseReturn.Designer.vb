@@ -798,6 +798,7 @@ Partial Class frmPurchaseReturn
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Panel5)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.KeyPreview = True
         Me.Name = "frmPurchaseReturn"
         Me.Text = "Purchase Return"
         Me.Panel7.ResumeLayout(False)

@@ -117,6 +117,7 @@ Partial Public Class frmPurchaseSize
                     End If
                 End If
             Next
+            blnBarcode = False
             lastSr = dgvDetails.RowCount - 1
 
 

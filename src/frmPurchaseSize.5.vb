@@ -244,6 +244,7 @@ ByVal args As System.ResolveEventArgs) As System.Reflection.Assembly
 
     End Sub
     Private Sub prnDocument_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
+        If blnBarcode = False Then Exit Sub
         Dim strPrinter As String = ""
         Dim strA As String() = GetColumnDataMulti("BarcodePrinter,BarcodeSetting", "CompanyName", "CompanyID=" & strCompanyID & "").Split("~")
         ' With no company row, Split returns a single element, so the printer stays empty and

@@ -153,10 +153,15 @@ Partial Public Class frmPurchaseSize
 
     Dim GotF As Boolean
     ''' <summary>
-    ''' One label in the company's BarcodeSetting layout (strSettingName), with LData's fields.
+    ''' blnBarcode chooses the page, as in PrintReport: one label in the company's BarcodeSetting layout
+    ''' (strSettingName) with LData's fields, or the bill on the receipt printer.
     ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        DrawLabel(e.Graphics, strSettingName, LData)
+        If blnBarcode Then
+            DrawLabel(e.Graphics, strSettingName, LData)
+        Else
+            DrawPurchaseBill(e.Graphics, dgvDetails, "Rate", txtName.Text, cboBillNo.Text, dtpDate.Text, lblTotal.Text, txtDiscount.Text, txtOther.Text, lblGrandtotal.Text, txtPaid.Text, lblBalance.Text)
+        End If
     End Sub
 
 End Class

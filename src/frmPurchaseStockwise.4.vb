@@ -6,6 +6,7 @@ Partial Public Class frmPurchaseStockwise
         Dim Cmd As New OleDbCommand
         Dim ProductID, SrNo As String
         Dim Qty, FreeQty, I As Integer
+        CalculateAmount()
 
         If blnEdit = False Then
             If dgvPurchase.Rows.Count >= 1 Then

@@ -1,4 +1,4 @@
-' Item-wise purchase (frmPurchaseItem): a bill of two products entered, saved, found, edited and deleted.
+' Item-wise purchase (frmPurchaseItem): a bill of two products entered, saved, found, printed, edited and deleted.
 Imports System.Reflection
 
 Public Class PurchaseItemTests
@@ -45,6 +45,7 @@ Public Class PurchaseItemTests
         Assert.Equal(10, Stock("SHIRT"))
         Assert.Equal(5, Stock("TROUSER"))
         Assert.Equal(3500, Val(GetColumnData("Grandtotal", "PurchaseInformation", "BillNo='B1' AND Name='RIVERSIDE'")))
+        Assert.Equal(2500, Val(GetColumnData("Balance", "PurchaseInformation", "BillNo='B1'")))
         Assert.Equal("2", GetColumnData("COUNT(*)", "PurchaseDetail", "BillNo='B1'"))
         Assert.Equal("2", GetColumnData("COUNT(*)", "ProductPriceList"))
         Assert.Equal(1000, Val(GetColumnData("Paid", "RecieptDetail", "BillNo='B1'")))
@@ -59,12 +60,17 @@ Public Class PurchaseItemTests
         f.cboBillNo.SelectedItem = "B1"
         Assert.Equal("Total Qty:  15", f.lblTotalQty.Text)
 
-        ' a line: 10 shirts become 12
+        ' the bill printed on the receipt printer, no label being designed
+        InvPrinter = "PDF"
+        Assert.Contains("Balance: 2500", Printed(Sub() f.btnPrint.PerformClick(), "Bill No: B1"))
+
+        ' a line: 10 shirts become 12, with a serial each
         f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)
         f.GetType.GetMethod("dgvDetails_CellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.dgvDetails, New DataGridViewCellEventArgs(0, 0)})
         f.txtQuantity.Text = 12
         Answered(Sub() f.btnSavePart.PerformClick())
         Assert.Equal(12, Stock("SHIRT"))
+        Assert.Equal("17", GetColumnData("COUNT(*)", "StockSerialNo"))
 
         ' the bill: paid 1000 becomes 1500
         f.btnEdit.PerformClick()

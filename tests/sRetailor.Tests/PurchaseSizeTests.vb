@@ -1,4 +1,4 @@
-' Size-wise purchase (frmPurchaseSize): a bill of one design in two sizes saved, found again, edited and deleted; a supplier's bill file imported.
+' Size-wise purchase (frmPurchaseSize): a bill of one design in two sizes saved, found again, printed, edited and deleted; a supplier's bill file imported.
 
 Public Class PurchaseSizeTests
     Implements IDisposable
@@ -69,6 +69,12 @@ Public Class PurchaseSizeTests
         f.cboName.SelectedItem = "RIVERSIDE"
         Assert.Equal("B1", f.cboBillNo.Text)
         Assert.Equal(2500, Val(f.lblGrandtotal.Text))
+
+        ' the bill, not a label, printed after the save's labels
+        InvPrinter = "PDF"
+        Dim text As String = Printed(Sub() f.btnPrint.PerformClick(), "Bill No: B1")
+        Assert.Matches("500 +1000", text)
+        Assert.Contains("Grand total: 2500", text)
 
         ' its size 40 line edited from 2 to 5
         f.cmdEdit.PerformClick()

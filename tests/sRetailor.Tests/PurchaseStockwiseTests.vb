@@ -41,11 +41,13 @@ Public Class PurchaseStockwiseTests
         Buy(0, "10")
         Buy(1, "5")
         Assert.Equal("Total Qty:  15", f.lblTotPurQty.Text)
+        f.txtPaid.Text = 500
         Answered(Sub() f.btnSave.PerformClick())
         Assert.Equal(10, Stock("SHIRT"))
         Assert.Equal(5, Stock("TROUSER"))
         Assert.Equal("2", GetColumnData("COUNT(*)", "PurchaseDetail", "BillNo='B1' AND Name='RIVERSIDE'"))
         Assert.Equal("1500", GetColumnData("Total", "PurchaseInformation"))
+        Assert.Equal("1000", GetColumnData("Balance", "PurchaseInformation"))
         Assert.Equal("15", GetColumnData("COUNT(*)", "StockSerialNo", "JobNo=1"))
         Assert.Equal("", f.txtName.Text)
         Assert.Equal("10", f.dgvStock("gQuantity", 0).Value)
