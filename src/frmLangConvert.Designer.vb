@@ -1171,7 +1171,6 @@ Partial Class frmLangConvert
         Me.btnSave.Text = "&Save"
         Me.btnSave.TextAlign = System.Drawing.ContentAlignment.BottomRight
         Me.btnSave.UseVisualStyleBackColor = True
-        Me.btnSave.Visible = False
         '
         'Button79
         '

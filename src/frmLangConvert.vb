@@ -372,8 +372,8 @@ Public Class frmLangConvert
     End Sub
 
     ''' <summary>
-    ''' Hidden in the designer. Performs the same insert-or-update as Button79, then hands the
-    ''' ProductMaster update to the worker.
+    ''' Performs the same insert-or-update as Button79, then hands the ProductMaster update to the
+    ''' worker.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim cmd As New OleDb.OleDbCommand
@@ -401,6 +401,7 @@ Public Class frmLangConvert
         cmd.Dispose()
         blnSaved = True
         blnEdit = False
+        DisplayData()
         ' RunWorkerAsync throws InvalidOperationException if the worker is still busy. Save or
         ' Adjust during a run then fails at this call, after the row has already been written.
         BackgroundWorker1.RunWorkerAsync()
@@ -532,7 +533,7 @@ Public Class frmLangConvert
                         wrkMsg = "Finding In Description " & UCase(dts.Tables(0).Rows(ii).Item("EngWord").ToString) & " in " & ds2.Tables(0).Rows(j).Item("Description").ToString & " for replacing with " & _
                         dts.Tables(0).Rows(ii).Item("MarWord").ToString & "NOW: " & ds2.Tables(0).Rows(j).Item("MarDescription").ToString
                     Next j
-                    Dim da3 As New OleDb.OleDbDataAdapter("SELECT [Size],ProductID,MarSize FROM ProductMaster WHERE [Size] Like @word", con)
+                    Dim da3 As New OleDb.OleDbDataAdapter("SELECT sSize,ProductID,MarSize FROM ProductMaster WHERE sSize Like @word", con)
                     da3.SelectCommand.Parameters.AddWithValue("@word", "%" & UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString)) & "%")
                     Dim ds3 As New DataSet
                     da3.Fill(ds3)
@@ -544,7 +545,7 @@ Public Class frmLangConvert
                         ' Unlike the other three fields, a write happens here only when the new
                         ' MarSize differs from the English Size text, and wrkCount counts only
                         ' those writes.
-                        If wReplace <> ds3.Tables(0).Rows(k).Item("Size").ToString Then
+                        If wReplace <> ds3.Tables(0).Rows(k).Item("sSize").ToString Then
                             Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarSize=@temp WHERE ProductID = @id", con)
                             cmds.Parameters.Clear()
                             cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -554,7 +555,7 @@ Public Class frmLangConvert
                             wrkCount = Val(wrkCount) + 1
                         End If
 
-                        wrkMsg = "Finding In Size " & UCase(dts.Tables(0).Rows(ii).Item("EngWord").ToString) & " in " & ds3.Tables(0).Rows(k).Item("Size").ToString & " for replacing with " & _
+                        wrkMsg = "Finding In Size " & UCase(dts.Tables(0).Rows(ii).Item("EngWord").ToString) & " in " & ds3.Tables(0).Rows(k).Item("sSize").ToString & " for replacing with " & _
                         dts.Tables(0).Rows(ii).Item("MarWord").ToString & "NOW: " & ds3.Tables(0).Rows(k).Item("MarSize").ToString
                     Next k
                 End If
@@ -642,7 +643,7 @@ Public Class frmLangConvert
             Next k
             da2.Dispose()
             ds2.Dispose()
-            Dim da3 As New OleDb.OleDbDataAdapter("SELECT [ProductID],[Size] FROM ProductMaster WHERE [Size] Like @word", con)
+            Dim da3 As New OleDb.OleDbDataAdapter("SELECT [ProductID],sSize FROM ProductMaster WHERE sSize Like @word", con)
             da3.SelectCommand.Parameters.AddWithValue("@word", "%" & txtExpDate.Text & "%")
             Dim ds3 As New DataSet
             da3.Fill(ds3)
@@ -651,7 +652,7 @@ Public Class frmLangConvert
             For l = 0 To ds3.Tables(0).Rows.Count - 1
                 Dim wReplace3 As String
                 Dim wrking3 = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-                wReplace3 = Regex.Replace(ds3.Tables(0).Rows(l).Item("Size").ToString, wrking3, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+                wReplace3 = Regex.Replace(ds3.Tables(0).Rows(l).Item("sSize").ToString, wrking3, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarSize=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace3
@@ -659,7 +660,7 @@ Public Class frmLangConvert
                 cmds.ExecuteNonQuery()
                 cmds.Dispose()
                 wrkCount = Val(wrkCount) + 1
-                wrkMsg = "Finding in size " & UCase(txtExpDate.Text) & " in " & ds3.Tables(0).Rows(l).Item("Size").ToString & " for replacing with " & txtMarathi.Text
+                wrkMsg = "Finding in size " & UCase(txtExpDate.Text) & " in " & ds3.Tables(0).Rows(l).Item("sSize").ToString & " for replacing with " & txtMarathi.Text
                 BackgroundWorker1.ReportProgress(l)
             Next l
             da3.Dispose()
@@ -747,7 +748,7 @@ Public Class frmLangConvert
 
 
     ''' <summary>
-    ''' The visible save key. It writes the pair the same way as btnSave, then applies it to the
+    ''' The "not for Users" key. It writes the pair the same way as btnSave, then applies it to the
     ''' Author, Publisher, Book and Year fields of LibraryMaster synchronously. The form stays
     ''' unresponsive until all four loops finish.
     ''' </summary>

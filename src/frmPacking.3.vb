@@ -85,7 +85,7 @@ Partial Public Class frmPacking
             ' The serial number is counted within this pack only, and the same value is reused for
             ' the stock serial rows below.
             Dim lngSrNo As String = GetID("PackDetail", "SrNo", "PackNo =" & Val(cboPackNo.Text))
-            SaveDetails("PackDetail", "iPackNo,iSrNo,wProductID,cQuantity,cPurRate,cSaleRate,cShopSalePer,cShopSale,cAmount,iCompanyID,wExpDate,wTaxPer,cTax,wBatchNo,wSGSTPer,cSGST", _
+            SaveDetails("PackDetail", "iPackNo,iSrNo,wProductID,cQuantity,cPurRate,cSaleRate,cShopSalePer,cShopSale,cAmount,iCompanyID,wExpDate,cTaxPer,cTax,wBatchNo,wSGSTPer,cSGST", _
                                   Val(cboPackNo.Text) & "~" & lngSrNo & "~" & strPID & "~" & Val(txtQuantity.Text) & "~" & Val(txtPrice.Text) & "~" & _
                                   Val(txtMRP.Text) & "~" & Val(txtShopSalePer.Text) & "~" & Val(txtShopSale.Text) & "~" & Val(lblAmount.Text) & "~" & strCompanyID & _
                           "~" & txtExpDate.Text & "~" & cboTaxPer.Text & "~" & txtTax.Text & "~" & cboBatchNo.Text & "~" & cboSGST.Text & "~" & txtSGST.Text)
@@ -108,7 +108,7 @@ Partial Public Class frmPacking
                               cboPackNo.Text & "~" & FormatDateTime(dtpDate.Text, DateFormat.ShortDate) & "~" & lblFromProductID.Text & _
                               "~" & lngPart & "~" & txtRemark.Text & "~" & txtFromQty.Text & "~" & strCompanyID & "~" & strUName, "PackNo=" & Val(cboPackNo.Text))
             ' The detail row is matched by product and pack number, not by SrNo.
-            UpdateDetails("PackDetail", "iPackNo,iSrNo,wProductID,cQuantity,cPurRate,cSaleRate,cShopSalePer,cShopSale,cAmount,iCompanyID,wExpDate,wTaxPer,cTax,wBatchNo,wSGSTPer,cSGST", _
+            UpdateDetails("PackDetail", "iPackNo,iSrNo,wProductID,cQuantity,cPurRate,cSaleRate,cShopSalePer,cShopSale,cAmount,iCompanyID,wExpDate,cTaxPer,cTax,wBatchNo,wSGSTPer,cSGST", _
                           Val(cboPackNo.Text) & "~" & cboSrNo.Text & "~" & strPID & "~" & Val(txtQuantity.Text) & "~" & Val(txtPrice.Text) & "~" & _
                           Val(txtMRP.Text) & "~" & Val(txtShopSalePer.Text) & "~" & Val(txtShopSale.Text) & "~" & Val(lblAmount.Text) & "~" & strCompanyID & "~" & txtExpDate.Text & "~" & cboTaxPer.Text & "~" & txtTax.Text & "~" & cboBatchNo.Text & "~" & cboSGST.Text & "~" & txtSGST.Text, _
                           "ProductID='" & SqlText(strPID) & "' AND PackNo=" & Val(cboPackNo.Text) & "")

@@ -34,7 +34,7 @@ Partial Public Class frmPacking
             If Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) <> 0 Then
                 ' With SerialnEAN set and UseSerialNo off, data comes from the pack detail.
                 ' Otherwise it comes from StockSerialNo, with the pack number matched against
-                ' JobNo and the row SrNo against JobSrNo.
+                ' PackNo and the row SrNo against JobSrNo.
                 If SerialnEAN And Not UseSerialNo Then
                     strSQL = "SELECT " & strField & " FROM PackDetail,ProductPriceList WHERE PackDetail.ProductID=ProductPriceList.ProductID AND PackDetail.ProductID=? AND PackNo=? AND SrNo=?"
                     Dim da1 As New OleDb.OleDbDataAdapter(strSQL, con)
@@ -71,7 +71,7 @@ Partial Public Class frmPacking
                     Next
                     p += 1
                 Else
-                    strSQL = "SELECT " & strField & " FROM StockSerialNo WHERE ProductID=? AND JobNo=? AND JobSrNo=?"
+                    strSQL = "SELECT " & strField & " FROM StockSerialNo WHERE ProductID=? AND PackNo=? AND JobSrNo=?"
 
                     Dim da1 As New OleDb.OleDbDataAdapter(strSQL, con)
                     da1.SelectCommand.Parameters.AddWithValue("?", dgvDetails.Item(1, Rowcounter).Value & "")
@@ -192,7 +192,7 @@ Partial Public Class frmPacking
                     Next
                     p += 1
                 Else
-                    strSQL = "SELECT " & strField & " FROM StockSerialNo WHERE ProductID=? AND JobNo=? AND JobSrNo=?"
+                    strSQL = "SELECT " & strField & " FROM StockSerialNo WHERE ProductID=? AND PackNo=? AND JobSrNo=?"
 
                     Dim da1 As New OleDb.OleDbDataAdapter(strSQL, con)
                     da1.SelectCommand.Parameters.AddWithValue("?", dgvDetails.Item("ProductID", e.RowIndex).Value & "")

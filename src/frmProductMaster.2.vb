@@ -346,10 +346,13 @@ Partial Public Class frmProductMaster
             ' Prices are read for the product ID returned by the lookup, not for the scanned text,
             ' so a barcode scan still finds the price row.
             strArray1 = Split(GetColumnDataMulti("[PurRate],[MRP],[ShopSale],[Tax]", "ProductPriceList", "ProductID='" & Replace(lblScanProductID.Text, "'", "''") & "'"), "~")
-            lblPurRate.Text = Math.Round(Convert.ToDecimal(strArray1(0)), 2)
-            lblMRP.Text = Math.Round(Convert.ToDecimal(strArray1(1)), 2)
-            lblShopSale.Text = Math.Round(Convert.ToDecimal(strArray1(2)), 2)
-            lblTax.Text = Math.Round(Convert.ToDecimal(strArray1(3)), 2)
+            ' With no price row the lookup gives one empty field; the four are made up, and Val
+            ' reads an empty one (no tax) as 0.
+            ReDim Preserve strArray1(3)
+            lblPurRate.Text = Math.Round(Val(strArray1(0)), 2)
+            lblMRP.Text = Math.Round(Val(strArray1(1)), 2)
+            lblShopSale.Text = Math.Round(Val(strArray1(2)), 2)
+            lblTax.Text = Math.Round(Val(strArray1(3)), 2)
             ' Clearing the box raises TextChanged again, and that call returns early on the empty
             ' text. The looked-up values stay on screen.
             txtScan.Text = ""

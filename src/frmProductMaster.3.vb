@@ -242,6 +242,10 @@ Partial Public Class frmProductMaster
             Dim da As New OleDb.OleDbDataAdapter("SELECT ProductID,MainCategory,Category,Brand,[Description],StyleCode,Shade,sSize,Quantity,(SELECT top 1 PurRate FROM ProductPriceList WHERE ProductID=ProductMaster.ProductID) AS Price,(SELECT top 1 MRP FROM ProductPriceList WHERE ProductID=ProductMaster.ProductID) AS MRP,(SELECT top 1 ShopSale FROM ProductPriceList WHERE ProductID=ProductMaster.ProductID) AS ShopSale FROM ProductMaster WHERE Quantity<=CutOff", con)
             Dim ds As New DataSet
             da.Fill(ds)
+            dgvProduct.Rows.Clear()
+            dgvProduct.RowCount = 1
+            lblTotalQty.Text = 0
+            lblTotalValue.Text = 0
             mdiMain.PBLoad.Visible = True
             mdiMain.PBLoad.Value = 0
             mdiMain.PBLoad.Maximum = ds.Tables(0).Rows.Count
@@ -260,8 +264,6 @@ Partial Public Class frmProductMaster
                 dgvProduct.Rows(i).Cells("SaleRate").Value = ds.Tables(0).Rows(i).Item("MRP").ToString
                 dgvProduct.Rows(i).Cells("ShopSale").Value = ds.Tables(0).Rows(i).Item("ShopSale").ToString
                 dgvProduct.Rows(i).Cells("Barcode").Value = "Check Barcodes"
-                ' The totals add onto the label values already showing, because nothing in this
-                ' handler resets them.
                 lblTotalQty.Text = Val(lblTotalQty.Text) + Val(ds.Tables(0).Rows(i).Item("Quantity").ToString)
                 ' Stock value is quantity times purchase price, for example 4 × 125 = 500.
                 lblTotalValue.Text = Val(lblTotalValue.Text) + (Val(ds.Tables(0).Rows(i).Item("Quantity").ToString) * Val(ds.Tables(0).Rows(i).Item("Price").ToString))

@@ -1,4 +1,5 @@
-' Packing (frmPacking): a bulk product re-packed into packs, saved, edited and deleted.
+' Packing (frmPacking) in a shop with no tax defined: a bulk product re-packed into packs, saved, edited and deleted,
+' and the packs' labels printed.
 
 Public Class PackingTests
     Implements IDisposable
@@ -10,7 +11,6 @@ Public Class PackingTests
         strCompanyID = GetColumnData("CompanyID", "CompanyName")
         strUName = "admin"
         SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,cQuantity", "000001~GROCERY~RICE~100")
-        SaveDetails("TaxMaster", "iSrNo,wTaxName,cTaxRate", "1~5~0.05")
         f = New frmPacking
         f.Show()
     End Sub
@@ -79,6 +79,28 @@ Public Class PackingTests
         Assert.Equal(100, Stock("RICE"))
         Assert.Equal(0, Stock("RICE 1KG"))
         Assert.Equal("0", GetColumnData("COUNT(*)", "PackInformation"))
+    End Sub
+
+    <Fact>
+    Public Sub PackLabelsPrintOnePerSerial()
+        ' the label: the pack's product and its serial number
+        UpdateDetails("CompanyName", "wBarcodeSetting", "PACK", "CompanyID=1")
+        SaveDetails("BarcodeSetting", "wSettingName,cWidth,cHeight,iLCols,iSrNo,wDType,wLinkedTo,wLFont,cLFontSize,cATop", "PACK~3.8~2.5~1~1~TEXTDATA~(SELECT Category FROM ProductMaster WHERE ProductID=StockSerialNo.ProductID) + ' ' + SerialNo~Arial~8~0.2")
+        SavePack()
+        ' a second line: 2 packs of RICE 5KG
+        f.btnEdit.PerformClick()
+        f.cboMain.Text = "GROCERY"
+        f.cboCategory.Text = "RICE 5KG"
+        f.txtQuantity.Text = 2
+        f.txtPrice.Text = 250
+        f.txtMRP.Text = 300
+        f.txtShopSale.Text = 300
+        Answered(Sub() f.btnSavePart.PerformClick())
+        Answered(Sub() f.btnSave.PerformClick())
+        Assert.Equal(2, Stock("RICE 5KG"))
+
+        Assert.Contains("RICE 5KG 0002", Printed(Sub() f.btnPrint.PerformClick(), "RICE 5KG 0002"))
+        Assert.Equal({"Printing Successful."}, Messages)
     End Sub
 
     <Fact>
