@@ -349,6 +349,9 @@ Public Class frmLangConvert
         Dim ds As New DataSet
         da.Fill(ds)
         Dim row As Integer
+        ' EditOnEnter keeps the current cell in edit; Mono's Rows.Clear leaves such a cell current
+        ' though its row is gone, and the next clear fails on it, so the edit is given up first.
+        Me.dgvDetails.CancelEdit()
         Me.dgvDetails.Rows.Clear()
         ' Row n must exist before its cells are set, so a row is added after each record. This
         ' leaves a blank last row: 3 records give RowCount 4, and an empty table gives a single

@@ -30,11 +30,11 @@ Public Class StockTests
 
     <Fact>
     Public Sub SavedWordsGiveTheProductsTheirMarathiNames()
-        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wDescription,wsSize", "P1~RICE~RICE KING~BASMATI RICE~LARGE")
+        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wDescription,wsSize", "P1~RICE~KING~BASMATI RICE~LARGE")
         SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wDescription,wsSize", "P2~WHEAT~GOLD~SHARBATI~SMALL")
         Using f As New frmLangConvert
             f.Show()
-            For Each pair As String() In {({"RICE", "tMdUL"}), ({"LARGE", "maoza"})}
+            For Each pair As String() In {({"RICE", "tMdUL"}), ({"KING", "raja"}), ({"LARGE", "maoza"})}
                 f.txtExpDate.Text = pair(0)
                 f.txtMarathi.Text = pair(1)
                 f.btnSave.PerformClick()
@@ -42,9 +42,9 @@ Public Class StockTests
                     Application.DoEvents()
                 End While
             Next
-            Assert.Equal({"RICE", "LARGE", Nothing}, f.dgvDetails.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("English").Value))
+            Assert.Equal({"RICE", "KING", "LARGE", Nothing}, f.dgvDetails.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("English").Value))
         End Using
-        Assert.Equal("tMdUL~tMdUL KING~BASMATI tMdUL~maoza", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P1'"))
+        Assert.Equal("tMdUL~raja~BASMATI tMdUL~maoza", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P1'"))
         Assert.Equal("~~~", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P2'"))
     End Sub
 End Class
