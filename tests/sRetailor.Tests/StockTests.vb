@@ -1,0 +1,120 @@
+' Stock tab: price list, scrap, stock verification, brand items, barcode problems and the label design.
+Public Class StockTests
+    Public Sub New()
+        FreshDatabase()
+        strCompanyID = GetColumnData("CompanyID", "CompanyName")
+        strUName = "admin"
+    End Sub
+
+    <Fact>
+    Public Sub PriceListRowIsSavedAndDeleted()
+        SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,wBarcode", "000001~GARMENT~SHIRT~8901")
+        Using f As New frmPriceList
+            f.Show()
+            f.cmdAdd.PerformClick()
+            f.txtScan.Text = "8901"
+            f.txtPurRate.Text = 200
+            f.txtMRP.Text = 250
+            f.txtShopSale.Text = 240
+            Answered(Sub() f.cmdSave.PerformClick())
+            Assert.Equal("000001~200~250~240", GetColumnDataMulti("ProductID,PurRate,MRP,ShopSale", "ProductPriceList"))
+            f.lstProduct.Items(0).Selected = True
+            Answered(Sub() Handle(f, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
+            Assert.Equal("0", GetColumnData("COUNT(*)", "ProductPriceList"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScrapEntryIsSaved()
+        SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,wBrand,wDescription,wStyleCode,wsSize", "000001~GARMENT~SHIRT~CEDAR~FORMAL~CS~40")
+        Using f As New frmScrap
+            f.Show()
+            f.cmdAdd.PerformClick()
+            f.txtScan.Text = "000001"
+            f.txtName.Text = "RAVI"
+            f.txtRemark.Text = "TORN"
+            f.txtQuantity.Text = 2
+            f.txtAmount.Text = 300
+            Answered(Sub() f.cmdSave.PerformClick())
+            Assert.Equal("GARMENT SHIRT CEDAR FORMAL CS 40~RAVI~TORN~2~300", GetColumnDataMulti("Product,ScrapName,Remark,Quantity,Amount", "Scrap", "SrNo=1"))
+            Assert.Equal("2", f.lblTotalQty.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StockVerificationAdjustsStockToTheCountAndResets()
+        SaveDetails("ProductMaster", "wProductID,wCategory,cQuantity", "000001~SHIRT~1")
+        SaveDetails("ProductMaster", "wProductID,wCategory,cQuantity", "000002~JEANS~2")
+        Using f As New frmStockVerification
+            f.Show()
+            f.txtScan.Text = "000001"
+            f.txtScan.Text = "000001"
+            f.txtScan.Text = "000002"
+            Assert.Equal("3", GetColumnData("COUNT(*)", "StockCheck"))
+            Answered(Sub() f.btnAdjust.PerformClick())
+            Assert.Equal(2, Stock("SHIRT"))
+            Assert.Equal(1, Stock("JEANS"))
+            Assert.Equal(1, Val(GetColumnData("Quantity", "PurchaseDetail", "ProductID='000001' AND Name='Stock Verification'")))
+            Assert.Equal(1, Val(GetColumnData("Quantity", "SalesDetail", "ProductID='000002'")))
+            Answered(Sub() f.btnReset.PerformClick())
+            Assert.Equal("0", GetColumnData("COUNT(*)", "StockCheck"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BrandItemIsSavedAndListed()
+        Using f As New frmBrandStock
+            f.Show()
+            f.cmdAdd.PerformClick()
+            f.txtBrand.Text = "CEDAR"
+            f.txtItem.Text = "SHIRT"
+            f.txtColor.Text = "BLUE"
+            f.txtSizes.Text = "38-44"
+            f.txtDetails.Text = "FORMAL"
+            f.txtRate.Text = "899"
+            Answered(Sub() f.cmdSave.PerformClick())
+            Assert.Equal("CEDAR~SHIRT~BLUE~38-44~FORMAL~899", GetColumnDataMulti("Brand,Item,Color,Sizes,Details,Rate", "BrandItemMaster", "BINo=1"))
+            Assert.Equal("CEDAR", f.lstProduct.Items(0).SubItems(1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BarcodeProblemIsLoggedAndDeleted()
+        Using f As New frmBarcodeProblem
+            f.Show()
+            f.btnNew.PerformClick()
+            f.txtScan.Text = "0000010001"
+            f.cboProblem.Text = "LABEL TORN"
+            f.cmdSave.PerformClick()
+            Assert.Equal("0000010001~LABEL TORN", GetColumnDataMulti("Product,Problem", "BarcodeProblem", "BNo=1"))
+            f.lstProduct.Items(0).Selected = True
+            Answered(Sub() Handle(f, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
+            Assert.Equal("0", GetColumnData("COUNT(*)", "BarcodeProblem"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavedLabelDesignIsTheLayoutTheNextLabelPrintsWith()
+        UpdateDetails("CompanyName", "wBarcodeSetting", "LABEL", "CompanyID=1")
+        SaveDetails("StockSerialNo", "wProductID,wSerialNo", "000001~0009")
+        SaveDetails("PriceChange", "iTransaction,wProductID,wSerialNo,wDescription,cMRP,cChanged,dDate,wTime", "1~000001~0009~BLUE SHIRT~250~275~~10:30")
+        Using f As New frmBarcodeSetting
+            f.Show()
+            Dim layout As DataTable = f.dgvSetting.DataSource
+            ' the rows typed into the grid: the text OFFER RS. and, right of it, the changed price
+            Dim part = Sub(srNo As Integer, dType As String, barData As String, priceChange As String, left As Double)
+                           Dim row As DataRow = layout.NewRow
+                           row("SettingName") = "LABEL" : row("Width") = 3.8 : row("Height") = 2.5 : row("LCols") = 1 : row("LFont") = "Arial" : row("LFontSize") = 8 : row("ATop") = 0.2
+                           row("SrNo") = srNo : row("DType") = dType : row("BarData") = barData : row("PriceChange") = priceChange : row("ALeft") = left
+                           layout.Rows.Add(row)
+                       End Sub
+            part(1, "TEXT", "OFFER RS.", "", 0.2)
+            part(2, "TEXTDATA", "", "(SELECT Changed FROM PriceChange WHERE ProductID=StockSerialNo.ProductID AND SerialNo=StockSerialNo.SerialNo)", 2.2)
+            Answered(Sub() f.cmdSave.PerformClick())
+        End Using
+        Using f As New frmPriceChange
+            f.Show()
+            Assert.Matches("OFFER RS\. *275", Printed(Sub() Click(f.cmdPrint), "OFFER RS."))
+        End Using
+    End Sub
+End Class
