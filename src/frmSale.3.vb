@@ -222,7 +222,8 @@ N:
         End If
         Me.dgvDetails.Rows(iKnt).Cells("Amount").Value = (Val(Me.dgvDetails.Rows(iKnt).Cells("Quantity").Value) * Val(Me.dgvDetails.Rows(iKnt).Cells("ShopSale").Value)) - Val(Me.dgvDetails.Rows(iKnt).Cells("Discount").Value)
         Me.dgvDetails.Rows(iKnt).Cells("InShop").Value = Row(0).Item("Quantity").ToString
-        Me.dgvDetails.Rows(iKnt).Cells("EditQty").Value = 0
+        ' A line loaded from the invoice keeps the quantity it was saved with; a new line has none.
+        Me.dgvDetails.Rows(iKnt).Cells("EditQty").Value = Val(Me.dgvDetails.Rows(iKnt).Cells("EditQty").Value)
         If blnGarment = False Then
             ' For non-garment items, the product row's CGSTPer and SGSTPer replace the tax names
             ' set from the rate lookups above.

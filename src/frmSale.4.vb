@@ -164,6 +164,9 @@ Partial Public Class frmSale
         ' From here a failing statement is skipped and the next one runs, so one bad cell leaves
         ' older values in other cells instead of stopping the recalculation.
         On Error Resume Next
+        ' The writes below raise this event again (Mono raises it even for an unchanged value), so the
+        ' handler is unhooked until the row and the totals are done.
+        RemoveHandler dgvDetails.CellValueChanged, AddressOf dgvDetails_CellValueChanged
 
         If dgvDetails.CurrentCell.ColumnIndex = 6 Then
             ' Discount = Quantity × ShopSale × DiscPer / 100, for example 2 × 500 × 10 / 100 =
@@ -227,6 +230,7 @@ Partial Public Class frmSale
 
         CalculateAmount()
         TotalQty()
+        AddHandler dgvDetails.CellValueChanged, AddressOf dgvDetails_CellValueChanged
     End Sub
 
     Private Sub dgvDetails_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvDetails.CurrentCellDirtyStateChanged

@@ -82,6 +82,7 @@ MyCont:
             UpdateDetails("ContactBookDetail", "dDate,wTime,cPoints", FormatDateTime(dtpDate.Value, DateFormat.ShortDate) & "~" & lblTime.Text & "~" & lblGrandtotal.Text, "RefNo='" & SqlLiteral(cboTransaction.Text) & "'")
             SaveEntries(cboTransaction.Text, "Invoice Edited", "SalesInformation")
             For i = 0 To dgvDetails.RowCount - 1
+                strProd = ""
                 If Val(dgvDetails.Rows(i).Cells("SrNo").Value) = 0 Then GoTo MyCont1
                 If dgvDetails.Rows(i).Cells("ProductID").Value.ToString.Length = 10 Then
                     strProd = dgvDetails.Rows(i).Cells("ProductID").Value.ToString.Substring(0, 6)

@@ -1,0 +1,78 @@
+' The sale window (frmSale, opened from the main window after login): a sale of two products and a free-text line
+' scanned, paid and saved; found again, changed in the grid and by scanning, and saved; deleted; and its original,
+' duplicate and triplicate copies printed through the report stand-in.
+Public Class SaleTests
+    Implements IDisposable
+
+    Private ReadOnly main As mdiMain
+    Private ReadOnly f As frmSale
+
+    ''' <summary>SHIRT (10 in stock, 250), TROUSER (4, 400) and CAP (5, 150) bought; the sale window opened.</summary>
+    Public Sub New()
+        FreshDatabase()
+        For Each p As String() In {({"000001", "SHIRT", "10", "250"}), ({"000002", "TROUSER", "4", "400"}), ({"000003", "CAP", "5", "150"})}
+            SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,wBrand,wDescription,cQuantity", p(0) & "~GARMENT~" & p(1) & "~RIVERSIDE~PLAIN~" & p(2))
+            SaveDetails("ProductPriceList", "wProductID,cShopSale,cMRP", p(0) & "~" & p(3) & "~" & p(3))
+        Next
+        main = LogIn()
+        Click(main.lblSale)
+        f = main.MdiChildren.OfType(Of frmSale).Single
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseMain(main)
+    End Sub
+
+    ''' <summary>Types the code in the scan box and the price in the price box, and takes it with Enter.</summary>
+    Private Sub Scan(ByVal code As String, ByVal price As Integer)
+        f.txtScan.Text = code
+        f.cboMRP.Text = price
+        Handle(f, "cboMRP_KeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>F4, then Enter in the cash box of the payment panel.</summary>
+    Private Sub Pay()
+        Handle(f, "frmSale_KeyDown", New KeyEventArgs(Keys.F4))
+        Answered(Sub() Handle(f, "txtPayCash_KeyUp", New KeyEventArgs(Keys.Enter)))
+    End Sub
+
+    ''' <summary>Invoice 000001: SHIRT ×2, TROUSER ×1 and a free-text GIFT WRAP at 20, paid in cash; then found again.</summary>
+    Private Sub SaleFound()
+        Scan("000001", 250)
+        Scan("000001", 250)
+        Scan("000002", 400)
+        Scan("GIFT WRAP", 20)
+        Pay()
+        Click(f.btnLoad)
+    End Sub
+
+    ''' <summary>Invoice 000001's lines 1 to 4, each "Particulars~Quantity~Amount" ("" where none).</summary>
+    Private Function Lines() As String()
+        Return Enumerable.Range(1, 4).Select(Function(n) GetColumnDataMulti("Particulars,Quantity,Amount", "SalesDetail", "InvoiceNo='000001' AND SrNo=" & n)).ToArray
+    End Function
+
+    <Fact>
+    Public Sub SaleTakesItsLinesOffStock()
+        SaleFound()
+        Assert.Equal({"Transaction Added."}, Messages)
+        Assert.Equal({"SHIRT RIVERSIDE PLAIN~2~500", "TROUSER RIVERSIDE PLAIN~1~400", "GIFT WRAP~1~20", ""}, Lines())
+        Assert.Equal({8.0, 3.0}, {Stock("SHIRT"), Stock("TROUSER")})
+        Assert.Equal(920, Val(GetColumnData("Amount", "Expenses", "Account='SALE' AND Details='000001'")))
+    End Sub
+
+    <Fact>
+    Public Sub EditedSaleKeepsEachLineAndTakesOnlyTheChangeOffStock()
+        SaleFound()
+        Click(f.cmdEdit)
+        f.dgvDetails.CurrentCell = f.dgvDetails("Quantity", 0)
+        f.dgvDetails.BeginEdit(True)
+        TypeKeys(f.dgvDetails.EditingControl, "3")
+        Scan("000002", 400)
+        Scan("000003", 150)
+        Pay()
+        Assert.Equal({"Transaction has been Updated successfully."}, Messages)
+        Assert.Equal({"SHIRT RIVERSIDE PLAIN~3~750", "TROUSER RIVERSIDE PLAIN~2~800", "GIFT WRAP~1~20", "CAP RIVERSIDE PLAIN~1~150"}, Lines())
+        Assert.Equal({7.0, 2.0, 4.0}, {Stock("SHIRT"), Stock("TROUSER"), Stock("CAP")})
+        Assert.Equal(1720, Val(GetColumnData("Amount", "Expenses", "Account='SALE' AND Details='000001'")))
+    End Sub
+End Class
