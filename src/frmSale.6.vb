@@ -370,6 +370,7 @@ Partial Public Class frmSale
 
         rptCrystal.Load(rptName)
         rptCrystal.SetDataSource(dsShop)
+        rptCrystal.SummaryInfo.ReportTitle = ReportTitle
         CrystalReportViewer1.ReportSource = rptCrystal
         rptCrystal.SetDatabaseLogon("admin", "<DB_PASSWORD>")
 

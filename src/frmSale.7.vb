@@ -314,17 +314,23 @@ ext:    Return TotPoints
                 mdiMain.PBLoad.PerformStep()
             Next
             mdiMain.PBLoad.Value = 0 : mdiMain.PBLoad.Visible = False
-            ' The sale header and its SALE expense entry are removed by invoice number before the
-            ' grid rows are walked. The grid still holds the deleted invoice's lines at this
-            ' point.
+            ' The sale header, its lines, its points entry and its SALE expense entry are removed by
+            ' invoice number before the grid rows are walked. The grid still holds the deleted
+            ' invoice's lines at this point.
             DeleteDetails("SalesInformation", "InvoiceNo='" & cboTransaction.Text.Replace("'", "''") & "'")
             DeleteDetails("Expenses", "Account='SALE' AND Details='" & cboTransaction.Text.Replace("'", "''") & "'")
+            Dim cmdDel As New OleDbCommand("DELETE FROM SalesDetail WHERE InvoiceNo=@InvoiceNo", con)
+            cmdDel.Parameters.AddWithValue("@InvoiceNo", cboTransaction.Text)
+            cmdDel.ExecuteNonQuery()
+            cmdDel.CommandText = "DELETE FROM ContactBookDetail WHERE RefNo=@InvoiceNo"
+            cmdDel.ExecuteNonQuery()
             Dim lngProdID As String
             For iCtr = 0 To dgvDetails.RowCount - 1
                 ' Rows with SrNo 0 or blank are skipped, so an empty trailing grid row changes no
                 ' stock.
                 If Val(dgvDetails.Rows(iCtr).Cells("SrNo").Value) <> 0 Then
                     Dim SerNo As String
+                    lngProdID = ""
                     ' A 10-character grid ProductID holds a 6-character product ID followed by a
                     ' 4-character serial. For example, "1234560007" gives product "123456" and
                     ' serial "0007". Shorter codes carry no serial.

@@ -1,5 +1,6 @@
 ' Stand-in for the Crystal Reports renderer (CrystalDecisions.CrystalReports.Engine), which can't be had here:
-' it keeps the data set it is given and prints its rows, one line each, through a PrintDocument to the named printer.
+' it keeps the data set it is given and prints its summary title, when set, and its rows, one line each, through a
+' PrintDocument to the named printer.
 ' The .rpt layout named in Load isn't read; only its name is kept as the print job's name.
 Imports System.Drawing.Printing
 
@@ -8,8 +9,13 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Public Property PrinterName As String
     End Class
 
+    Public Class SummaryInfo
+        Public Property ReportTitle As String
+    End Class
+
     Public Class ReportDocument
         Public ReadOnly Property PrintOptions As New PrintOptions
+        Public ReadOnly Property SummaryInfo As New SummaryInfo
         Friend DataSet As DataSet
         Private reportName As String
 
@@ -27,6 +33,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
 
         Private Function Lines() As List(Of String)
             Dim result As New List(Of String)
+            If SummaryInfo.ReportTitle <> "" Then result.Add(SummaryInfo.ReportTitle)
             For Each tbl As DataTable In DataSet.Tables
                 For Each row As DataRow In tbl.Rows
                     result.Add(String.Join("  ", row.ItemArray))

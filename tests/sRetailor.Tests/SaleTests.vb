@@ -75,4 +75,25 @@ Public Class SaleTests
         Assert.Equal({7.0, 2.0, 4.0}, {Stock("SHIRT"), Stock("TROUSER"), Stock("CAP")})
         Assert.Equal(1720, Val(GetColumnData("Amount", "Expenses", "Account='SALE' AND Details='000001'")))
     End Sub
+
+    <Fact>
+    Public Sub DeletedSaleTakesItsLinesAndReturnsTheirStock()
+        SaleFound()
+        Answered(Sub() Click(f.cmdDelete))
+        Assert.Equal({"really delete Sale?", "Transaction Deleted."}, Messages)
+        Assert.Equal("0~0~0~0", GetColumnDataMulti("(SELECT COUNT(*) FROM SalesInformation),(SELECT COUNT(*) FROM SalesDetail),(SELECT COUNT(*) FROM ContactBookDetail),COUNT(*)", "Expenses", "Account='SALE'"))
+        Assert.Equal({10.0, 4.0}, {Stock("SHIRT"), Stock("TROUSER")})
+    End Sub
+
+    <Fact>
+    Public Sub EachCopyPrintsWithItsTitle()
+        UpdateDetails("CompanySetup", "iDuplicateTriplicate,iPrintViaLaser,wOriginalReportTitle,wDupReportTitle,wTripReportTitle", "1~1~ORIGINAL FOR RECIPIENT~DUPLICATE FOR TRANSPORTER~TRIPLICATE FOR SUPPLIER", "CompanyID=1")
+        UpdateDetails("CompanyName", "wSaleFile", "Sale.rpt", "CompanyID=1")
+        SaleFound()
+        Dim titles As New Dictionary(Of Button, String) From {{f.btnOriginalCopy, "ORIGINAL FOR RECIPIENT"}, {f.btnDuplicateCopy, "DUPLICATE FOR TRANSPORTER"}, {f.btnTriplicateCopy, "TRIPLICATE FOR SUPPLIER"}}
+        For Each copy As KeyValuePair(Of Button, String) In titles
+            Click(f.cmdPrint)
+            Assert.Contains("GIFT WRAP", Printed(Sub() Click(copy.Key), copy.Value))
+        Next
+    End Sub
 End Class
