@@ -441,8 +441,8 @@ Public Class frmCashVoucher
             .FullRowSelect = True
             .GridLines = True
             .Columns.Add("Account", 220, HorizontalAlignment.Center)
-            .Columns.Add("CashIn", 50, HorizontalAlignment.Center)
             .Columns.Add("Amount", 75, HorizontalAlignment.Center)
+            .Columns.Add("CashIn", 50, HorizontalAlignment.Center)
         End With
         lblTotalAmount.Text = 0
         For intCtr = 0 To myDS.Tables(0).Rows.Count - 1

@@ -139,7 +139,8 @@ Public Class frmDelete
                 End If
             End If
             ' Renumbering runs only after wrong sales are deleted. PI first gets a copy of each
-            ' InvoiceNo, and every update below finds its row by PI, which no step here changes.
+            ' InvoiceNo, and every header update below finds its row by PI, which no step here
+            ' changes. The lines follow in InvoiceNo order, so no new number is yet held by another.
             If rbSale.Checked And rbWrong.Checked = True Then
                 Dim comrenum As New OleDb.OleDbCommand("UPDATE SalesInformation SET PI=InvoiceNo", con)
                 comrenum.ExecuteNonQuery()
@@ -152,6 +153,7 @@ Public Class frmDelete
                     ' The row's position in InvoiceNo order, padded to six digits, is written to
                     ' wInvoiceNo. For example, the third row gets "000003".
                     UpdateDetails("SalesInformation", "wInvoiceNo", Format(irow + 1, "000000"), "PI='" & dsInvoice.Tables(0).Rows(irow)("InvoiceNo").ToString & "'")
+                    UpdateDetails("SalesDetail", "wInvoiceNo", Format(irow + 1, "000000"), "InvoiceNo='" & dsInvoice.Tables(0).Rows(irow)("InvoiceNo").ToString & "'")
                 Next
             End If
         End If

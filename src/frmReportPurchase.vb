@@ -74,7 +74,7 @@ Public Class frmReportPurchase
                 ' This query has no date condition, so From and To do not affect it, and
                 ' BalanceQty is read from ProductMaster.Quantity. Single quotes in the name are
                 ' doubled so the name stays inside the SQL string literal.
-                ShowOnGrid("SELECT (SELECT Category+' '+Brand+' '+Shade+' '+StyleCode+' '+Description+' '+Barcode FROM ProductMaster,ProductPriceList WHERE ProductMaster.ProductID=ProductPriceList.ProductID AND ProductMaster.ProductID =PurchaseDetail.ProductID) AS Particulars,SUM(PurchaseDetail.Quantity) AS Quantity,(SELECT Quantity FROM ProductMaster WHERE ProductID =PurchaseDetail.ProductID) AS BalanceQty FROM PurchaseDetail WHERE [Name]='" & cboName.Text.Replace("'", "''") & "' GROUP BY [Name],PurchaseDetail.ProductID")
+                ShowOnGrid("SELECT (SELECT Category+' '+Brand+' '+Shade+' '+StyleCode+' '+Description+' '+ProductMaster.Barcode FROM ProductMaster,ProductPriceList WHERE ProductMaster.ProductID=ProductPriceList.ProductID AND ProductMaster.ProductID =PurchaseDetail.ProductID) AS Particulars,SUM(PurchaseDetail.Quantity) AS Quantity,(SELECT Quantity FROM ProductMaster WHERE ProductID =PurchaseDetail.ProductID) AS BalanceQty FROM PurchaseDetail WHERE [Name]='" & cboName.Text.Replace("'", "''") & "' GROUP BY [Name],PurchaseDetail.ProductID")
 
             ElseIf rbName.Checked = True And cboName.Text <> "ALL" Then
                 ' SDate is returned as text in day/month/year form, so sorting the grid on it
@@ -192,7 +192,7 @@ Public Class frmReportPurchase
 
             ElseIf rbReturn.Checked = True And cboName.Text = "ALL" Then
 
-                ShowOnGrid("SELECT PurchaseReturn.PRNo,PRName,format(PRDate,'DD/MM/YYYY') AS SDate,format(PRTime,'HH:MM') AS STime,Grandtotal,(SELECT SUM(Quantity) FROM PurchaseReturn WHERE PRNo=PurchaseReturn.PRNo) AS Quantity FROM PurchaseReturn WHERE PRDate >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND PRDate <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
+                ShowOnGrid("SELECT PurchaseReturn.PRNo,PRName,format(PRDate,'DD/MM/YYYY') AS SDate,format(PRTime,'HH:MM') AS STime,Grandtotal,(SELECT SUM(Quantity) FROM PurchaseReturnDetail WHERE PRNo=PurchaseReturn.PRNo) AS Quantity FROM PurchaseReturn WHERE PRDate >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND PRDate <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
 
 
                 Dim vTotalQty As Integer = 0
@@ -231,7 +231,7 @@ Public Class frmReportPurchase
 
             ElseIf rbReturn.Checked = True And cboName.Text <> "ALL" Then
 
-                ShowOnGrid("SELECT PurchaseReturn.PRNo,PRName,format(PRDate,'DD/MM/YYYY') AS SDate,format(PRTime,'HH:MM') AS STime,Grandtotal,(SELECT SUM(Quantity) FROM PurchaseReturn WHERE PRNo=PurchaseReturn.PRNo) AS Quantity FROM PurchaseReturn WHERE PRName='" & cboName.Text.Replace("'", "''") & "' AND PRDate >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND PRDate <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
+                ShowOnGrid("SELECT PurchaseReturn.PRNo,PRName,format(PRDate,'DD/MM/YYYY') AS SDate,format(PRTime,'HH:MM') AS STime,Grandtotal,(SELECT SUM(Quantity) FROM PurchaseReturnDetail WHERE PRNo=PurchaseReturn.PRNo) AS Quantity FROM PurchaseReturn WHERE PRName='" & cboName.Text.Replace("'", "''") & "' AND PRDate >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND PRDate <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
 
 
                 Dim vTotalQty As Integer = 0
@@ -703,7 +703,6 @@ Public Class frmReportPurchase
         Dim v As Integer = 0
         Dim FONT_10 As New Font("Arial", 6)
         Dim X As Integer = 2
-        g.Dispose()
     End Sub
 
     Private Sub frmReportPurchase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -558,9 +558,10 @@ Public Class frmReportStock
         If dsTmp.Tables(0).Rows.Count = 0 Then Exit Sub
         ' The grid is filled by hand, so the row and column counts are set here and grown one row
         ' per new group.
+        dgvReports.DataSource = Nothing
         dgvReports.Rows.Clear()
-        dgvReports.RowCount = 1
         dgvReports.ColumnCount = 3
+        dgvReports.RowCount = 1
         mdiMain.PBLoad.Visible = True
         mdiMain.PBLoad.Value = 0
         mdiMain.PBLoad.Maximum = dsTmp.Tables(0).Rows.Count

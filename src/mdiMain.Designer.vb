@@ -1109,7 +1109,7 @@ Partial Class mdiMain
         Me.lblNameBal.AutoSize = True
         Me.lblNameBal.BackColor = System.Drawing.Color.SteelBlue
         Me.lblNameBal.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblNameBal.ForeColor = System.Drawing.Color.Transparent
+        Me.lblNameBal.ForeColor = System.Drawing.Color.White
         Me.lblNameBal.Location = New System.Drawing.Point(103, 201)
         Me.lblNameBal.Name = "lblNameBal"
         Me.lblNameBal.Size = New System.Drawing.Size(66, 17)
@@ -1121,7 +1121,7 @@ Partial Class mdiMain
         Me.lblNameGT.AutoSize = True
         Me.lblNameGT.BackColor = System.Drawing.Color.SteelBlue
         Me.lblNameGT.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblNameGT.ForeColor = System.Drawing.Color.Transparent
+        Me.lblNameGT.ForeColor = System.Drawing.Color.White
         Me.lblNameGT.Location = New System.Drawing.Point(103, 176)
         Me.lblNameGT.Name = "lblNameGT"
         Me.lblNameGT.Size = New System.Drawing.Size(90, 17)
@@ -1759,7 +1759,7 @@ Partial Class mdiMain
         Me.btnService.AutoSize = True
         Me.btnService.BackColor = System.Drawing.Color.Olive
         Me.btnService.Font = New System.Drawing.Font("Agency FB", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnService.ForeColor = System.Drawing.Color.Transparent
+        Me.btnService.ForeColor = System.Drawing.Color.White
         Me.btnService.Location = New System.Drawing.Point(197, 21)
         Me.btnService.Name = "btnService"
         Me.btnService.Size = New System.Drawing.Size(138, 54)
@@ -1790,7 +1790,7 @@ Partial Class mdiMain
         '
         Me.btnUDSale.BackColor = System.Drawing.Color.OrangeRed
         Me.btnUDSale.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnUDSale.ForeColor = System.Drawing.Color.Transparent
+        Me.btnUDSale.ForeColor = System.Drawing.Color.White
         Me.btnUDSale.Location = New System.Drawing.Point(102, 94)
         Me.btnUDSale.Name = "btnUDSale"
         Me.btnUDSale.Size = New System.Drawing.Size(96, 56)
@@ -1802,7 +1802,7 @@ Partial Class mdiMain
         '
         Me.btnSApproval.BackColor = System.Drawing.Color.OrangeRed
         Me.btnSApproval.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSApproval.ForeColor = System.Drawing.Color.Transparent
+        Me.btnSApproval.ForeColor = System.Drawing.Color.White
         Me.btnSApproval.Location = New System.Drawing.Point(4, 93)
         Me.btnSApproval.Name = "btnSApproval"
         Me.btnSApproval.Size = New System.Drawing.Size(97, 56)
@@ -1846,7 +1846,7 @@ Partial Class mdiMain
         Me.btnCashBook.AutoSize = True
         Me.btnCashBook.BackColor = System.Drawing.Color.Olive
         Me.btnCashBook.Font = New System.Drawing.Font("Agency FB", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnCashBook.ForeColor = System.Drawing.Color.Transparent
+        Me.btnCashBook.ForeColor = System.Drawing.Color.White
         Me.btnCashBook.Location = New System.Drawing.Point(55, 21)
         Me.btnCashBook.Name = "btnCashBook"
         Me.btnCashBook.Size = New System.Drawing.Size(138, 54)
@@ -1886,7 +1886,7 @@ Partial Class mdiMain
         '
         Me.btnSaleReturn.BackColor = System.Drawing.Color.DarkOrange
         Me.btnSaleReturn.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSaleReturn.ForeColor = System.Drawing.Color.Transparent
+        Me.btnSaleReturn.ForeColor = System.Drawing.Color.White
         Me.btnSaleReturn.Location = New System.Drawing.Point(306, 22)
         Me.btnSaleReturn.Name = "btnSaleReturn"
         Me.btnSaleReturn.Size = New System.Drawing.Size(94, 56)
@@ -1907,7 +1907,7 @@ Partial Class mdiMain
         '
         Me.btnSaleQty.BackColor = System.Drawing.Color.DarkOrange
         Me.btnSaleQty.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSaleQty.ForeColor = System.Drawing.Color.Transparent
+        Me.btnSaleQty.ForeColor = System.Drawing.Color.White
         Me.btnSaleQty.Location = New System.Drawing.Point(206, 22)
         Me.btnSaleQty.Name = "btnSaleQty"
         Me.btnSaleQty.Size = New System.Drawing.Size(94, 56)
@@ -1928,7 +1928,7 @@ Partial Class mdiMain
         '
         Me.btnSaleApproval.BackColor = System.Drawing.Color.DarkOrange
         Me.btnSaleApproval.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSaleApproval.ForeColor = System.Drawing.Color.Transparent
+        Me.btnSaleApproval.ForeColor = System.Drawing.Color.White
         Me.btnSaleApproval.Location = New System.Drawing.Point(106, 22)
         Me.btnSaleApproval.Name = "btnSaleApproval"
         Me.btnSaleApproval.Size = New System.Drawing.Size(94, 56)
@@ -1949,7 +1949,7 @@ Partial Class mdiMain
         '
         Me.btnSaleLoose.BackColor = System.Drawing.Color.DarkOrange
         Me.btnSaleLoose.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSaleLoose.ForeColor = System.Drawing.Color.Transparent
+        Me.btnSaleLoose.ForeColor = System.Drawing.Color.White
         Me.btnSaleLoose.Location = New System.Drawing.Point(6, 22)
         Me.btnSaleLoose.Name = "btnSaleLoose"
         Me.btnSaleLoose.Size = New System.Drawing.Size(94, 56)
@@ -1989,7 +1989,7 @@ Partial Class mdiMain
         '
         Me.Button3.BackColor = System.Drawing.Color.Chocolate
         Me.Button3.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button3.ForeColor = System.Drawing.Color.Transparent
+        Me.Button3.ForeColor = System.Drawing.Color.White
         Me.Button3.Location = New System.Drawing.Point(306, 22)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(94, 56)
@@ -2010,7 +2010,7 @@ Partial Class mdiMain
         '
         Me.btnPurchase.BackColor = System.Drawing.Color.Chocolate
         Me.btnPurchase.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnPurchase.ForeColor = System.Drawing.Color.Transparent
+        Me.btnPurchase.ForeColor = System.Drawing.Color.White
         Me.btnPurchase.Location = New System.Drawing.Point(206, 22)
         Me.btnPurchase.Name = "btnPurchase"
         Me.btnPurchase.Size = New System.Drawing.Size(94, 56)
@@ -2031,7 +2031,7 @@ Partial Class mdiMain
         '
         Me.Button1.BackColor = System.Drawing.Color.Chocolate
         Me.Button1.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.Transparent
+        Me.Button1.ForeColor = System.Drawing.Color.White
         Me.Button1.Location = New System.Drawing.Point(106, 22)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(94, 56)
@@ -2052,7 +2052,7 @@ Partial Class mdiMain
         '
         Me.btnNP.BackColor = System.Drawing.Color.Chocolate
         Me.btnNP.Font = New System.Drawing.Font("Agency FB", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnNP.ForeColor = System.Drawing.Color.Transparent
+        Me.btnNP.ForeColor = System.Drawing.Color.White
         Me.btnNP.Location = New System.Drawing.Point(6, 22)
         Me.btnNP.Name = "btnNP"
         Me.btnNP.Size = New System.Drawing.Size(94, 56)
