@@ -526,8 +526,7 @@ Public Class frmReportSale
             ElseIf rbTax.Checked = True Then
                 ' Each tax column is a per-invoice subquery keyed on the exact TaxPer label text.
                 ' CGST figures come from the Tax column and SGST figures from the SGST column.
-                ' A bracketed name with a period is read as [Table.Column], so 2.5% is called 2_5% there.
-                ShowOnGrid("SELECT s.InvoiceNo,s.[Name],format(Date,'DD/MM/YYYY') AS SDate,Grandtotal,(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 2.5%' AND InvoiceNo=s.InvoiceNo) AS [CGST 2_5%],(SELECT SUM(SGST) FROM SalesDetail WHERE TaxPer='SGST 2.5%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 2_5%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 6%' AND InvoiceNo=s.InvoiceNo) AS [CGST 6%],(SELECT SUM(SGST) FROM SalesDetail WHERE TaxPer='SGST 6%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 6%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='None'  AND InvoiceNo=s.InvoiceNo) AS None FROM SalesInformation s WHERE Date >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND Date <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
+                ShowOnGrid("SELECT s.InvoiceNo,s.[Name],format(Date,'DD/MM/YYYY') AS SDate,Grandtotal,(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 2.5%' AND InvoiceNo=s.InvoiceNo) AS [CGST 2.5%],(SELECT SUM(SGST) FROM SalesDetail WHERE TaxPer='SGST 2.5%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 2.5%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 6%' AND InvoiceNo=s.InvoiceNo) AS [CGST 6%],(SELECT SUM(SGST) FROM SalesDetail WHERE TaxPer='SGST 6%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 6%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='None'  AND InvoiceNo=s.InvoiceNo) AS None FROM SalesInformation s WHERE Date >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND Date <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
 
                 Dim strTotAmt As Integer = 0
                 Dim strTotTax As Integer = 0

@@ -159,8 +159,8 @@ Namespace Global.System.Data.OleDb
                         Continue For
                     Case "Q"c
                         Dim dot As Integer = k.Text.IndexOf("."c)
-                        If dot > 0 AndAlso Not Char.IsDigit(k.Text(0)) Then
-                            ' [Table.Column] names that column; in a select list Jet also calls the result so.
+                        If dot > 0 AndAlso Not Char.IsDigit(k.Text(0)) AndAlso dot + 1 < k.Text.Length AndAlso Not Char.IsDigit(k.Text(dot + 1)) Then
+                            ' [Table.Column] names that column; in a select list Jet also calls the result so. [CGST 2.5%] is one name.
                             out.Add(New SqlTok("Q"c, k.Text.Substring(0, dot)))
                             out.Add(New SqlTok("O"c, "."))
                             out.Add(New SqlTok("Q"c, k.Text.Substring(dot + 1)))

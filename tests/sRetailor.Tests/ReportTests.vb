@@ -28,7 +28,7 @@ Public Class ReportTests
         f.rbTax.Checked = True
         Answered(Sub() Click(f.cmdView))
         Assert.Equal("002201", f.dgvReports(0, 0).Value)
-        Assert.Equal(25, Val(f.dgvReports("CGST 2_5%", 0).Value))
+        Assert.Equal(25, Val(f.dgvReports("CGST 2.5%", 0).Value))
 
         f.rbCashTransaction.Checked = True
         Answered(Sub() Click(f.cmdView))
