@@ -327,9 +327,7 @@ Public Class frmCallReport
         txtAName.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(9).Text
         dtpADate.Value = CDate(lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(10).Text)
         txtATime.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(11).Text
-        ' This date is assigned through Text, while the other dates are converted with CDate
-        ' before being assigned to Value.
-        dtpLDate.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(12).Text
+        dtpLDate.Value = CDate(lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(12).Text)
         txtLTime.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(13).Text
         txtRemark.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(14).Text
         cboType.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(15).Text

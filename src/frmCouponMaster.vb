@@ -263,7 +263,7 @@ Public Class frmCouponMaster
                 If frmFilters.chkColor.Checked = True Then sChkFil = sChkFil & "," & frmFilters.chkColor.Tag : sChkData += "," & frmFilters.cboColor.Text
                 If frmFilters.chkSize.Checked = True Then sChkFil = sChkFil & "," & frmFilters.chkSize.Tag : sChkData += "," & frmFilters.cboSize.Text
                 '-----------------------------------------------------
-                If sChkFil <> "" Then sChkFil = sChkFil.Substring(1)
+                If sChkFil <> "" Then sChkFil = sChkFil.Substring(1) : sChkData = sChkData.Substring(1)
 
                 SaveDetails("Coupon", "iCNo,dFromDate,iValidFor,wMemNo,wName,wPhoneNo,cAmount,wCType,wCSubType,wFilterCriteria,wFilterData,cPercentage,iSaleDiscount", lblCNo.Text & "~" & dtpFromDate.Value & "~" & nudValid.Value & "~" & txtCouponNo.Text & "~" & txtName.Text & "~" & lblPhoneNo.Text & "~" & txtCAmount.Text & "~" & "PRODUCT" & "~" & "GROUPED" & "~" & sChkFil & "~" & sChkData & "~" & txtPercentage.Text & "~" & iSaleDisc)
             ElseIf rbSingle.Checked = True Then

@@ -53,7 +53,7 @@ Public Class frmDiscountMaster
         If cboSName.Text = "ALL" And cboSType.Text = "ALL" Then
             ' Access date literals inside # are read month first, and the escaped slashes stay as
             ' slashes whatever the culture's date separator is. Both bounds apply to FromDate;
-            ' ToDate is not filtered.
+            ' the coupon's end, FromDate plus ValidFor days, is not filtered.
             sSQL = "SELECT * FROM Coupon WHERE FromDate >= CDate( #" & fromDate.ToString("MM\/dd\/yyyy") & "#) AND FromDate <= CDate(#" & toDate.ToString("MM\/dd\/yyyy") & "#)"
         ElseIf cboSName.Text <> "ALL" And cboSType.Text = "ALL" Then
             sSQL = "SELECT * FROM Coupon WHERE [Name]= ? AND FromDate >= CDate( #" & fromDate.ToString("MM\/dd\/yyyy") & "#) AND FromDate <= CDate(#" & toDate.ToString("MM\/dd\/yyyy") & "#)"
@@ -103,7 +103,7 @@ Public Class frmDiscountMaster
                 If ds.Tables(0).Rows(i)("CNo").ToString <> "" Then
                     lstR.Text = ds.Tables(0).Rows(i)("CNo").ToString
                     lstR.SubItems.Add(ds.Tables(0).Rows(i)("FromDate").ToString)
-                    lstR.SubItems.Add(ds.Tables(0).Rows(i)("ToDate").ToString)
+                    lstR.SubItems.Add(CDate(ds.Tables(0).Rows(i)("FromDate")).AddDays(ds.Tables(0).Rows(i)("ValidFor")).ToString)
                     lstR.SubItems.Add(ds.Tables(0).Rows(i)("Name").ToString)
                     lstR.SubItems.Add(ds.Tables(0).Rows(i)("MemNo").ToString)
                     lstR.SubItems.Add(ds.Tables(0).Rows(i)("PhoneNo").ToString)
@@ -291,11 +291,11 @@ Public Class frmDiscountMaster
         ' The first ProductID must convert to a number above zero, or no rows are listed.
         If ds.Tables(0).Rows.Count > 0 AndAlso ds.Tables(0).Rows(0).Item("ProductID").ToString > 0 Then
             For i = 0 To ds.Tables(0).Rows.Count - 1
+                dgvDetails.RowCount += 1
                 dgvDetails.Rows(i).Cells("ProductID").Value = ds.Tables(0).Rows(i).Item("ProductID").ToString
                 dgvDetails.Rows(i).Cells("Particulars").Value = ds.Tables(0).Rows(i).Item("Category").ToString & " " & ds.Tables(0).Rows(i).Item("Brand").ToString
                 dgvDetails.Rows(i).Cells("Qty").Value = ds.Tables(0).Rows(i).Item("Quantity").ToString
 
-                dgvDetails.RowCount += 1
                 mdiMain.PBLoad.PerformStep()
             Next
             ' PerformStep stops at Maximum, so this extra step cannot overflow the bar.

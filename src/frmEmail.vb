@@ -192,9 +192,9 @@ Public Class frmEmail
         Dim pCom As New OleDbCommand
         pCom = New OleDbCommand
         If Not blnEdit Then
-            SaveDetails("EmailMaster", "iSrNo,wRecName,wDetails,wEmailID,wSMS,wIMEI", lblSrNo.Text & "~" & txtName.Text & "~" & cboDetails.Text & "~" & txtEmail.Text & "~" & txtSMS.Text & "~" & txtIMEI.Text)
+            SaveDetails("EmailMaster", "iSrNo,wRecName,wDetails,wSendIt,wEmailID,wSMS,wIMEI", lblSrNo.Text & "~" & txtName.Text & "~" & cboDetails.Text & "~" & cboDetails.Text & "~" & txtEmail.Text & "~" & txtSMS.Text & "~" & txtIMEI.Text)
         Else
-            UpdateDetails("EmailMaster", "iSrNo,wRecName,wDetails,wEmailID,wSMS,wIMEI", lblSrNo.Text & "~" & txtName.Text & "~" & cboDetails.Text & "~" & txtEmail.Text & "~" & txtSMS.Text & "~" & txtIMEI.Text, "SrNo='" & lblSrNo.Text & "'")
+            UpdateDetails("EmailMaster", "iSrNo,wRecName,wDetails,wSendIt,wEmailID,wSMS,wIMEI", lblSrNo.Text & "~" & txtName.Text & "~" & cboDetails.Text & "~" & cboDetails.Text & "~" & txtEmail.Text & "~" & txtSMS.Text & "~" & txtIMEI.Text, "SrNo='" & lblSrNo.Text & "'")
         End If
         If Not blnEdit Then
             MsgBox("New Details has been created successfully.")

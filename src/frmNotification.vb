@@ -151,7 +151,7 @@ Public Class frmNotification
         ' editing both go through here.
         DeleteDetails("Notifications", "NNo=" & Me.lblNNo.Text)
         For I = 0 To dgvNames.Rows.Count - 1
-            If dgvNames.Rows(I).Cells("gNNo").Value <> "" Then
+            If dgvNames.Rows(I).Cells("gSelect").Value = CheckState.Checked Then
                 ' Values are joined by "~" in the same order as the field list: number, message,
                 ' channels, category, contact name.
                 SaveDetails("Notifications", "iNNo,wMessage,wSentBy,wTo,wPerson", Me.lblNNo.Text & "~" & txtMessage.Text & "~" & s.Substring(1) & "~" & cboTo.Text & "~" & dgvNames.Rows(I).Cells("gName").Value)

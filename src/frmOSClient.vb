@@ -315,6 +315,7 @@ Public Class frmOSClient
                 ' The receipt row is removed only after its bills have been reversed, because the
                 ' reversal relies on the receipt number from the selected row.
                 DeleteDetails("VendorOS", "RNo=" & Val(lvDetails.SelectedItems(0).Text) & "")
+                DeleteDetails("VendorOSDetail", "RNo=" & Val(lvDetails.SelectedItems(0).Text) & "")
                 ' Column 3 is Mode. Only receipts saved as "CASH" created a cash-in entry in
                 ' Expenses.
                 If lvDetails.SelectedItems(0).SubItems(3).Text = "CASH" Then

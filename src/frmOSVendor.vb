@@ -353,6 +353,7 @@ Skip:
                 End If
                 ' The header row is removed after every bill has been restored.
                 DeleteDetails("VendorOS", "RNo=" & CStr(Val(lvDetails.SelectedItems(0).Text)) & "")
+                DeleteDetails("VendorOSDetail", "RNo=" & CStr(Val(lvDetails.SelectedItems(0).Text)) & "")
             End If
         End If
     End Sub

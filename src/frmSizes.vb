@@ -265,8 +265,7 @@ Public Class frmSizes
         mdiMain.PBLoad.Value = 0
         mdiMain.PBLoad.Maximum = dsDetails.Tables(0).Rows.Count
         For K = 0 To dsDetails.Tables(0).Rows.Count - 1
-            ' The row count is raised before row K is filled, so K is never the last row and
-            ' dgvSize_CellValueChanged adds no extra rows while loading.
+            ' The row count is raised before row K is filled, so K is never the grid's new row.
             dgvSize.RowCount = dgvSize.RowCount + 1
             dgvSize.Rows(K).Cells("OrderNo").Value = dsDetails.Tables(0).Rows(K).Item("SrNo").ToString
             dgvSize.Rows(K).Cells("Size").Value = dsDetails.Tables(0).Rows(K).Item("sSize").ToString
@@ -280,12 +279,6 @@ Public Class frmSizes
         ' The main category is concatenated into the SQL text, so single quotes are doubled to
         ' keep the literal intact.
         FillCombo(cboCategory, "SELECT DISTINCT [Category] FROM SizeMaster WHERE MainCategory='" & cboMain.Text.Replace("'", "''") & "'", "SizeMaster", 0)
-    End Sub
-
-    Private Sub dgvSize_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSize.CellValueChanged
-        ' Editing the last row appends a fresh one, so a blank row always stays at the bottom for
-        ' the next entry.
-        If e.RowIndex = dgvSize.RowCount - 1 Then dgvSize.Rows.Add()
     End Sub
 
 End Class

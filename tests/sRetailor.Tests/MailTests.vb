@@ -35,9 +35,17 @@ Public Class MailTests
     <Fact>
     Public Sub ClosingMainWindowMailsTheDaysSummaryToTheDailyRecipient()
         Dim owner As String = "owner" & Now.Ticks & "@shop.example"
-        SaveDetails("EmailMaster", "iSrNo,wRecName,wEmailID,wSendIt", "1~OWNER~" & owner & "~DAILY")
         SaveDetails("SalesInformation", "wInvoiceNo,dDate,cGrandtotal,cBalance", "1~" & FormatDateTime(Date.Today, DateFormat.ShortDate) & "~1575~75")
         Dim main As mdiMain = LogIn()
+        ' the recipient saved in Masters > E-mail with DAILY in its Details
+        Click(main.lblEmail)
+        Dim list As frmEmail = Application.OpenForms.OfType(Of frmEmail).Single
+        list.cmdAdd.PerformClick()
+        list.txtName.Text = "OWNER"
+        list.cboDetails.Text = "DAILY"
+        list.txtEmail.Text = owner
+        Answered(Sub() list.cmdSave.PerformClick())
+        list.btclose.PerformClick()
         Dim worker As ComponentModel.BackgroundWorker = main.bwDB
         main.bwDB = Nothing
         While worker.IsBusy

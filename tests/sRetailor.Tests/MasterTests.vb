@@ -1,3 +1,6 @@
+' Masters: the stock list, coupons and the discount master, users' rights and the sizes of a category.
+Imports System.Reflection
+
 Public Class MasterTests
     <Fact>
     Public Sub StockWindowListsTheSavedProductsFilteredByCategory()
@@ -38,5 +41,62 @@ Public Class MasterTests
         Answered(Sub() users.cmdSave.PerformClick())
         Assert.Equal("1~0~0", GetColumnDataMulti("Invoice,Purchase,Masters", "Users", "UserName='clerk'"))
         users.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub DiscountMasterListsTheCouponsAndTheDeadStock()
+        FreshDatabase()
+        SaveDetails("Coupon", "iCNo,dFromDate,iValidFor,wName,wCType", "1~" & Date.Today & "~30~ASHA~AMOUNT")
+        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,cQuantity", "101~SHIRT~CEDAR~4")
+        Dim main As mdiMain = LogIn()
+        Click(main.lblDiscount)
+        Dim discount As frmDiscountMaster = Application.OpenForms.OfType(Of frmDiscountMaster).Single
+        Assert.Equal(Date.Today.AddDays(30), CDate(discount.lstProduct.Items(0).SubItems(2).Text))
+        discount.cmdAdd.PerformClick()
+        discount.btnDeadstock.PerformClick()
+        Assert.Equal("101", discount.dgvDetails.Rows(0).Cells("ProductID").Value)
+        discount.cmdAdd.PerformClick()
+        discount.lstProduct.Items(0).Selected = True
+        Answered(Sub() Handle(discount, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "Coupon"))
+    End Sub
+
+    <Fact>
+    Public Sub EverySizeTypedIntoTheGridIsSaved()
+        FreshDatabase()
+        Dim main As mdiMain = LogIn()
+        Click(main.lblSizes)
+        Dim sizes As frmSizes = Application.OpenForms.OfType(Of frmSizes).Single
+        sizes.cmdAdd.PerformClick()
+        sizes.cboMain.Text = "GARMENT"
+        sizes.cboCategory.Text = "SHIRT"
+        ' each value typed into a cell of the grid and left with Tab
+        Dim tabKey As MethodInfo = GetType(DataGridView).GetMethod("ProcessTabKey", BindingFlags.NonPublic Or BindingFlags.Instance)
+        sizes.dgvSize.CurrentCell = sizes.dgvSize(0, 0)
+        For Each typed As String In {"1", "S", "2", "M", "3", "L", "4", "XL"}
+            sizes.dgvSize.BeginEdit(True)
+            TypeKeys(CType(sizes.dgvSize.EditingControl, TextBox), typed)
+            tabKey.Invoke(sizes.dgvSize, {Keys.Tab})
+        Next
+        Answered(Sub() sizes.cmdSave.PerformClick())
+        Assert.Equal("4~S,M,L,XL", GetColumnDataMulti("COUNT(*),GROUP_CONCAT(sSize)", "SizeMaster", "MainCategory='GARMENT' AND Category='SHIRT'"))
+    End Sub
+
+    <Fact>
+    Public Sub GroupedCouponSavesEachFilterWithItsData()
+        FreshDatabase()
+        SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory", "101~GARMENT~SHIRT")
+        Dim main As mdiMain = LogIn()
+        Click(main.lblCouponMaster)
+        Dim coupon As frmCouponMaster = Application.OpenForms.OfType(Of frmCouponMaster).Single
+        coupon.cmdAdd.PerformClick()
+        coupon.rbProduct.Checked = True
+        coupon.rbGrouped.Checked = True
+        Dim filters As frmFilters = Application.OpenForms.OfType(Of frmFilters).Single
+        filters.chkCategory.Checked = True
+        filters.cboCategory.Text = "SHIRT"
+        coupon.txtPercentage.Text = "10"
+        Answered(Sub() coupon.cmdSave.PerformClick())
+        Assert.Equal("Category~SHIRT~10", GetColumnDataMulti("FilterCriteria,FilterData,Percentage", "Coupon"))
     End Sub
 End Class

@@ -1,0 +1,46 @@
+' Outstanding: a payment to a supplier (frmOSVendor) and one from a customer (frmOSClient) deleted, and the next one,
+' under the same receipt number, deleted again.
+Public Class OutstandingTests
+    <Fact>
+    Public Sub DeletedSupplierPaymentIsNotReversedAgainByTheNext()
+        FreshDatabase()
+        SaveDetails("PurchaseInformation", "iTransaction,wBillNo,dDate,wName,cGrandtotal,cPaid,cBalance", "1~B1~01-11-2026~CEDAR~1000~0~1000")
+        SaveDetails("PurchaseInformation", "iTransaction,wBillNo,dDate,wName,cGrandtotal,cPaid,cBalance", "2~B2~02-11-2026~CEDAR~500~0~500")
+        Dim main As mdiMain = LogIn()
+        Click(main.lblVendorOS)
+        Dim os As frmOSVendor = Application.OpenForms.OfType(Of frmOSVendor).Single
+        os.cboName.SelectedItem = "CEDAR"
+        ' a cheque paying both bills, deleted; then one paying the first bill, deleted
+        For Each amount As String In {"1500", "1000"}
+            os.btnNew.PerformClick()
+            os.rbCheque.Checked = True
+            os.txtAmount.Text = amount
+            Answered(Sub() os.btnSave.PerformClick())
+            os.lvDetails.Items(0).Selected = True
+            Answered(Sub() Handle(os, "lvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
+        Next
+        Assert.Equal("1000~0~500~0", GetColumnDataMulti("Balance,Paid", "PurchaseInformation", "BillNo='B1'") & "~" & GetColumnDataMulti("Balance,Paid", "PurchaseInformation", "BillNo='B2'"))
+    End Sub
+
+    <Fact>
+    Public Sub DeletedCustomerReceiptIsNotReversedAgainByTheNext()
+        FreshDatabase()
+        SaveDetails("SalesInformation", "wInvoiceNo,dDate,wName,cGrandtotal,cPaid,cBalance", "000001~01-11-2026~ASHA~1000~0~1000")
+        SaveDetails("SalesInformation", "wInvoiceNo,dDate,wName,cGrandtotal,cPaid,cBalance", "000002~02-11-2026~ASHA~500~0~500")
+        Dim main As mdiMain = LogIn()
+        Click(main.lblClientOS)
+        Dim os As frmOSClient = Application.OpenForms.OfType(Of frmOSClient).Single
+        os.cboName.SelectedItem = "ASHA"
+        For Each amount As String In {"1500", "1000"}
+            os.btnNew.PerformClick()
+            os.rbCheque.Checked = True
+            os.txtAmount.Text = amount
+            Answered(Sub() os.btnSave.PerformClick())
+            ' the name picked again, to list the receipt
+            Handle(os, "cboName_SelectedIndexChanged")
+            os.lvDetails.Items(0).Selected = True
+            Answered(Sub() Handle(os, "lvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
+        Next
+        Assert.Equal("1000~0~500~0", GetColumnDataMulti("Balance,Paid", "SalesInformation", "InvoiceNo='000001'") & "~" & GetColumnDataMulti("Balance,Paid", "SalesInformation", "InvoiceNo='000002'"))
+    End Sub
+End Class

@@ -1,0 +1,18 @@
+' Programs: a job card (frmCallReport) saved and opened again for editing.
+Public Class ProgramTests
+    <Fact>
+    Public Sub SavedJobCardOpensForEditing()
+        FreshDatabase()
+        Dim main As mdiMain = LogIn()
+        Click(main.lblJobCard)
+        Dim card As frmCallReport = Application.OpenForms.OfType(Of frmCallReport).Single
+        card.cmdAdd.PerformClick()
+        card.txtName.Text = "ASHA"
+        card.dtpLDate.Value = New Date(2013, 11, 1, 12, 16, 5)
+        Answered(Sub() card.cmdSave.PerformClick())
+        card.lstProduct.Items(0).Focused = True
+        Handle(card, "lstProduct_DoubleClick")
+        Assert.Equal("ASHA", card.txtName.Text)
+        Assert.Equal(New Date(2013, 11, 1, 12, 16, 5), card.dtpLDate.Value)
+    End Sub
+End Class
