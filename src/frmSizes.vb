@@ -284,8 +284,8 @@ Public Class frmSizes
 
     Private Sub dgvSize_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSize.CellValueChanged
         ' Editing the last row appends a fresh one, so a blank row always stays at the bottom for
-        ' the next entry.
-        If e.RowIndex = dgvSize.RowCount - 1 Then dgvSize.Rows.Add()
+        ' the next entry; the grid's own new row, being typed in, is followed by the grid itself.
+        If e.RowIndex = dgvSize.RowCount - 1 AndAlso Not dgvSize.Rows(e.RowIndex).IsNewRow Then dgvSize.Rows.Add()
     End Sub
 
 End Class

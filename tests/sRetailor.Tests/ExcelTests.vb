@@ -25,7 +25,7 @@ Public Class ExcelTests
         If IO.Directory.Exists(day) Then IO.Directory.Delete(day, True)
 
         Dim main As mdiMain = LogIn()
-        Answered(Sub() main.Close())
+        CloseMain(main, True)
 
         Assert.Equal({"ProductID" & vbTab & "Pattern" & vbTab & "Color" & vbTab & "Cup" & vbTab & "32" & vbTab & "34",
                       vbTab & "A10" & vbTab & "BLACK" & vbTab & "B" & vbTab & "5" & vbTab & "3",

@@ -35,15 +35,18 @@ Public Class MailTests
     <Fact>
     Public Sub ClosingMainWindowMailsTheDaysSummaryToTheDailyRecipient()
         Dim owner As String = "owner" & Now.Ticks & "@shop.example"
-        SaveDetails("EmailMaster", "iSrNo,wRecName,wEmailID,wSendIt", "1~OWNER~" & owner & "~DAILY")
         SaveDetails("SalesInformation", "wInvoiceNo,dDate,cGrandtotal,cBalance", "1~" & FormatDateTime(Date.Today, DateFormat.ShortDate) & "~1575~75")
         Dim main As mdiMain = LogIn()
-        Dim worker As ComponentModel.BackgroundWorker = main.bwDB
-        main.bwDB = Nothing
-        While worker.IsBusy
-            Application.DoEvents()
-        End While
-        Answered(Sub() main.Close())
+        ' the recipient saved in Masters > E-mail with DAILY in its Details
+        Click(main.lblEmail)
+        Dim list As frmEmail = Application.OpenForms.OfType(Of frmEmail).Single
+        list.cmdAdd.PerformClick()
+        list.txtName.Text = "OWNER"
+        list.cboDetails.Text = "DAILY"
+        list.txtEmail.Text = owner
+        Answered(Sub() list.cmdSave.PerformClick())
+        list.btclose.PerformClick()
+        CloseMain(main, True)
         Dim sent As MimeMessage = Mailbox(owner).Single
         Assert.StartsWith("s-Retailor Today's Summary: ", sent.Subject)
         Assert.Contains("Total Sale: Grandtotal: 1575 Balance: 75", sent.TextBody)

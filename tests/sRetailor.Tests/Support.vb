@@ -57,15 +57,15 @@ Module Support
         Return Application.OpenForms.OfType(Of mdiMain).Single
     End Function
 
-    ''' <summary>Closes the main window without its closing jobs; its dashboard worker, which queues itself again
-    ''' each time it ends, is unhooked first and let finish.</summary>
-    Sub CloseMain(ByVal main As mdiMain)
+    ''' <summary>Closes the main window, with its closing jobs (as the user closes it) or without; its dashboard worker,
+    ''' which queues itself again each time it ends, is unhooked first and let finish.</summary>
+    Sub CloseMain(ByVal main As mdiMain, Optional ByVal closingJobs As Boolean = False)
         Dim worker As ComponentModel.BackgroundWorker = main.bwDB
         main.bwDB = Nothing
         While worker.IsBusy
             Application.DoEvents()
         End While
-        main.Dispose()
+        If closingJobs Then Answered(Sub() main.Close()) Else main.Dispose()
     End Sub
 
     ''' <summary>Raises a control's event (Click, GotFocus...) as the user's action does.</summary>
