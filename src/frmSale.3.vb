@@ -138,7 +138,7 @@ N:
         ' A product missing from dtProd stops here, after SrNo and ProductID have been filled and
         ' before the price and total steps.
         If Row.Count = 0 Then Exit Sub
-        Me.dgvDetails.Rows(iKnt).Cells("Particulars").Value = Row(0).Item(0).ToString
+        Me.dgvDetails.Rows(iKnt).Cells("Particulars").Value = Row(0).Item("Particulars").ToString
         Me.dgvDetails.Rows(iKnt).Cells("gBarcode").Value = txtScan.Text
         Me.dgvDetails.Rows(iKnt).Cells("gTaxChangeAfter").Value = Row(0).Item("TaxChangeAfter").ToString
 

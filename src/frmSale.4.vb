@@ -47,6 +47,8 @@ Partial Public Class frmSale
                 ' on this branch.
                 Dim strSQLProd As String = "SELECT " & strSetupParticulars(0) & " AS Particulars,Quantity,CutOff,ProductID,MainCategory,Category,Brand,Description,StyleCode,sSize,Shade,TaxChangeAfter,CGSTPer,CGST,SGSTPer,SGST,CGSTPerAfter,CGSTAfter,SGSTPerAfter,SGSTAfter FROM ProductMaster"
                 Dim ocmdProd As New OleDbDataAdapter(strSQLProd, con)
+                ' dtProd is shared with packing and the counter, so it is cleared as they clear it.
+                dtProd.Clear()
                 ocmdProd.Fill(dtProd)
                 pnlSaleParticular.Visible = False
             End If

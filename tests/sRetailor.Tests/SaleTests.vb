@@ -5,7 +5,7 @@ Public Class SaleTests
     Implements IDisposable
 
     Private ReadOnly main As mdiMain
-    Private ReadOnly f As frmSale
+    Private f As frmSale
 
     ''' <summary>SHIRT (10 in stock, 250), TROUSER (4, 400) and CAP (5, 150) bought; the sale window opened.</summary>
     Public Sub New()
@@ -58,6 +58,16 @@ Public Class SaleTests
         Assert.Equal({"SHIRT RIVERSIDE PLAIN~2~500", "TROUSER RIVERSIDE PLAIN~1~400", "GIFT WRAP~1~20", ""}, Lines())
         Assert.Equal({8.0, 3.0}, {Stock("SHIRT"), Stock("TROUSER")})
         Assert.Equal(920, Val(GetColumnData("Amount", "Expenses", "Account='SALE' AND Details='000001'")))
+    End Sub
+
+    <Fact>
+    Public Sub SaleOpenedAfterPackingNamesTheScannedProduct()
+        f.Close()
+        Click(main.lblPacking)
+        Click(main.lblSale)
+        f = main.MdiChildren.OfType(Of frmSale).Single
+        Scan("000001", 250)
+        Assert.Equal("SHIRT RIVERSIDE PLAIN", f.dgvDetails("Particulars", 0).Value)
     End Sub
 
     <Fact>
