@@ -102,6 +102,7 @@ Public Class MasterTests
         discount.lstProduct.Items(0).Selected = True
         Answered(Sub() Handle(discount, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
         Assert.Equal("0", GetColumnData("COUNT(*)", "Coupon"))
+        CloseMain(main)
     End Sub
 
     <Fact>
@@ -123,6 +124,7 @@ Public Class MasterTests
         Next
         Answered(Sub() sizes.cmdSave.PerformClick())
         Assert.Equal("4~S,M,L,XL", GetColumnDataMulti("COUNT(*),GROUP_CONCAT(sSize)", "SizeMaster", "MainCategory='GARMENT' AND Category='SHIRT'"))
+        CloseMain(main)
     End Sub
 
     <Fact>
@@ -141,5 +143,6 @@ Public Class MasterTests
         coupon.txtPercentage.Text = "10"
         Answered(Sub() coupon.cmdSave.PerformClick())
         Assert.Equal("Category~SHIRT~10", GetColumnDataMulti("FilterCriteria,FilterData,Percentage", "Coupon"))
+        CloseMain(main)
     End Sub
 End Class

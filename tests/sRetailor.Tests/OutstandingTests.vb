@@ -20,6 +20,7 @@ Public Class OutstandingTests
             Answered(Sub() Handle(os, "lvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
         Next
         Assert.Equal("1000~0~500~0", GetColumnDataMulti("Balance,Paid", "PurchaseInformation", "BillNo='B1'") & "~" & GetColumnDataMulti("Balance,Paid", "PurchaseInformation", "BillNo='B2'"))
+        CloseMain(main)
     End Sub
 
     <Fact>
@@ -42,5 +43,6 @@ Public Class OutstandingTests
             Answered(Sub() Handle(os, "lvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
         Next
         Assert.Equal("1000~0~500~0", GetColumnDataMulti("Balance,Paid", "SalesInformation", "InvoiceNo='000001'") & "~" & GetColumnDataMulti("Balance,Paid", "SalesInformation", "InvoiceNo='000002'"))
+        CloseMain(main)
     End Sub
 End Class

@@ -14,5 +14,6 @@ Public Class ProgramTests
         Handle(card, "lstProduct_DoubleClick")
         Assert.Equal("ASHA", card.txtName.Text)
         Assert.Equal(New Date(2013, 11, 1, 12, 16, 5), card.dtpLDate.Value)
+        CloseMain(main)
     End Sub
 End Class

@@ -16,5 +16,6 @@ Public Class UtilityTests
         notice.txtMessage.Text = "SALE ON SUNDAY"
         Answered(Sub() notice.cmdSave.PerformClick())
         Assert.Equal("2~ASHA,RAVI", GetColumnDataMulti("COUNT(*),GROUP_CONCAT(Person)", "Notifications", "Message='SALE ON SUNDAY' AND SentBy='App' AND [To]='Customer'"))
+        CloseMain(main)
     End Sub
 End Class
