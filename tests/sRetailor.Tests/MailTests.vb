@@ -1,36 +1,16 @@
 ' Mail: the daily summary sent when the main window closes, and a supplier's bill imported from the mailbox, both through
 ' the loopback servers that .ci/services.sh starts (SMTP on port 25, POP3 on 110, no TLS).
-Imports MailKit.Net.Pop3
 Imports MimeKit
 
 Public Class MailTests
     Private ReadOnly mail As Global.sRetailor.My.MySettings = Global.sRetailor.My.MySettings.Default
 
     Public Sub New()
-        mail("SmtpHost") = "127.0.0.1"
-        mail("SmtpPort") = 25
-        mail("SmtpSsl") = False
-        mail("PopHost") = "127.0.0.1"
-        mail("PopPort") = 110
-        mail("PopSsl") = False
+        LoopbackMail()
         FreshDatabase()
         strCompanyID = GetColumnData("CompanyID", "CompanyName")
         strUName = "admin"
     End Sub
-
-    ''' <summary>The messages in the user's POP3 mailbox, waiting up to 10 seconds for the first to arrive.</summary>
-    Private Function Mailbox(ByVal user As String) As List(Of MimeMessage)
-        Using pop As New Pop3Client()
-            For wait As Integer = 1 To 50
-                pop.Connect(mail.PopHost, mail.PopPort, mail.PopSsl)
-                pop.Authenticate(user, "any")
-                If pop.Count > 0 Then Return pop.GetMessages(0, pop.Count).ToList
-                pop.Disconnect(True)
-                Threading.Thread.Sleep(200)
-            Next
-        End Using
-        Return New List(Of MimeMessage)
-    End Function
 
     <Fact>
     Public Sub ClosingMainWindowMailsTheDaysSummaryToTheDailyRecipient()
@@ -38,8 +18,7 @@ Public Class MailTests
         SaveDetails("SalesInformation", "wInvoiceNo,dDate,cGrandtotal,cBalance", "1~" & FormatDateTime(Date.Today, DateFormat.ShortDate) & "~1575~75")
         Dim main As mdiMain = LogIn()
         ' the recipient saved in Masters > E-mail with DAILY in its Details
-        Click(main.lblEmail)
-        Dim list As frmEmail = Application.OpenForms.OfType(Of frmEmail).Single
+        Dim list As frmEmail = Opened(Of frmEmail)(main.lblEmail)
         list.cmdAdd.PerformClick()
         list.txtName.Text = "OWNER"
         list.cboDetails.Text = "DAILY"

@@ -44,8 +44,7 @@ Public Class MainWindowTests
         Dim main As mdiMain = LogIn()
         Try
             main.tbMenus.SelectedTab = main.tbMasters
-            Click(main.lblTax)
-            Assert.True(main.MdiChildren.OfType(Of frmTaxMaster).Single.Visible)
+            Assert.True(Opened(Of frmTaxMaster)(main.lblTax).Visible)
         Finally
             CloseMain(main)
         End Try

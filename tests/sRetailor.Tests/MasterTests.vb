@@ -92,8 +92,7 @@ Public Class MasterTests
         SaveDetails("Coupon", "iCNo,dFromDate,iValidFor,wName,wCType", "1~" & Date.Today & "~30~ASHA~AMOUNT")
         SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,cQuantity", "101~SHIRT~CEDAR~4")
         Dim main As mdiMain = LogIn()
-        Click(main.lblDiscount)
-        Dim discount As frmDiscountMaster = Application.OpenForms.OfType(Of frmDiscountMaster).Single
+        Dim discount As frmDiscountMaster = Opened(Of frmDiscountMaster)(main.lblDiscount)
         Assert.Equal(Date.Today.AddDays(30), CDate(discount.lstProduct.Items(0).SubItems(2).Text))
         discount.cmdAdd.PerformClick()
         discount.btnDeadstock.PerformClick()
@@ -109,8 +108,7 @@ Public Class MasterTests
     Public Sub EverySizeTypedIntoTheGridIsSaved()
         FreshDatabase()
         Dim main As mdiMain = LogIn()
-        Click(main.lblSizes)
-        Dim sizes As frmSizes = Application.OpenForms.OfType(Of frmSizes).Single
+        Dim sizes As frmSizes = Opened(Of frmSizes)(main.lblSizes)
         sizes.cmdAdd.PerformClick()
         sizes.cboMain.Text = "GARMENT"
         sizes.cboCategory.Text = "SHIRT"
@@ -132,8 +130,7 @@ Public Class MasterTests
         FreshDatabase()
         SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory", "101~GARMENT~SHIRT")
         Dim main As mdiMain = LogIn()
-        Click(main.lblCouponMaster)
-        Dim coupon As frmCouponMaster = Application.OpenForms.OfType(Of frmCouponMaster).Single
+        Dim coupon As frmCouponMaster = Opened(Of frmCouponMaster)(main.lblCouponMaster)
         coupon.cmdAdd.PerformClick()
         coupon.rbProduct.Checked = True
         coupon.rbGrouped.Checked = True

@@ -7,8 +7,7 @@ Public Class OutstandingTests
         SaveDetails("PurchaseInformation", "iTransaction,wBillNo,dDate,wName,cGrandtotal,cPaid,cBalance", "1~B1~01-11-2026~CEDAR~1000~0~1000")
         SaveDetails("PurchaseInformation", "iTransaction,wBillNo,dDate,wName,cGrandtotal,cPaid,cBalance", "2~B2~02-11-2026~CEDAR~500~0~500")
         Dim main As mdiMain = LogIn()
-        Click(main.lblVendorOS)
-        Dim os As frmOSVendor = Application.OpenForms.OfType(Of frmOSVendor).Single
+        Dim os As frmOSVendor = Opened(Of frmOSVendor)(main.lblVendorOS)
         os.cboName.SelectedItem = "CEDAR"
         ' a cheque paying both bills, deleted; then one paying the first bill, deleted
         For Each amount As String In {"1500", "1000"}
@@ -29,8 +28,7 @@ Public Class OutstandingTests
         SaveDetails("SalesInformation", "wInvoiceNo,dDate,wName,cGrandtotal,cPaid,cBalance", "000001~01-11-2026~ASHA~1000~0~1000")
         SaveDetails("SalesInformation", "wInvoiceNo,dDate,wName,cGrandtotal,cPaid,cBalance", "000002~02-11-2026~ASHA~500~0~500")
         Dim main As mdiMain = LogIn()
-        Click(main.lblClientOS)
-        Dim os As frmOSClient = Application.OpenForms.OfType(Of frmOSClient).Single
+        Dim os As frmOSClient = Opened(Of frmOSClient)(main.lblClientOS)
         os.cboName.SelectedItem = "ASHA"
         For Each amount As String In {"1500", "1000"}
             os.btnNew.PerformClick()

@@ -4,8 +4,7 @@ Public Class ProgramTests
     Public Sub SavedJobCardOpensForEditing()
         FreshDatabase()
         Dim main As mdiMain = LogIn()
-        Click(main.lblJobCard)
-        Dim card As frmCallReport = Application.OpenForms.OfType(Of frmCallReport).Single
+        Dim card As frmCallReport = Opened(Of frmCallReport)(main.lblJobCard)
         card.cmdAdd.PerformClick()
         card.txtName.Text = "ASHA"
         card.dtpLDate.Value = New Date(2013, 11, 1, 12, 16, 5)

@@ -14,12 +14,6 @@ Public Class ReportTests
         CloseMain(main)
     End Sub
 
-    ''' <summary>Clicks the main window's menu label and returns the window it opens.</summary>
-    Private Function Opened(Of T As Form)(ByVal menu As Label) As T
-        Click(menu)
-        Return main.MdiChildren.OfType(Of T).Single
-    End Function
-
     <Fact>
     Public Sub SaleReportListsTheTaxViewAndPrintsTheCashTransactions()
         SaveDetails("SalesInformation", "wInvoiceNo,dDate,wTime,wName,cGrandtotal,cPaid", "002201~" & Today & "~10:30~RAVI~1050~1050")

@@ -15,8 +15,7 @@ Public Class SaleTests
             SaveDetails("ProductPriceList", "wProductID,cShopSale,cMRP", p(0) & "~" & p(3) & "~" & p(3))
         Next
         main = LogIn()
-        Click(main.lblSale)
-        f = main.MdiChildren.OfType(Of frmSale).Single
+        f = Opened(Of frmSale)(main.lblSale)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -64,8 +63,7 @@ Public Class SaleTests
     Public Sub SaleOpenedAfterPackingNamesTheScannedProduct()
         f.Close()
         Click(main.lblPacking)
-        Click(main.lblSale)
-        f = main.MdiChildren.OfType(Of frmSale).Single
+        f = Opened(Of frmSale)(main.lblSale)
         Scan("000001", 250)
         Assert.Equal("SHIRT RIVERSIDE PLAIN", f.dgvDetails("Particulars", 0).Value)
     End Sub

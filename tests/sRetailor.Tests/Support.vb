@@ -1,10 +1,12 @@
 ' What the tests share: a fresh copy of the program's database in the program folder, and answers to the
 ' program's message and input boxes, whose texts are kept.
 Imports System.Reflection
+Imports MailKit.Net.Pop3
 
 Module Support
     Public Messages As New List(Of String)
     Private InputAnswer As String
+    Private ReadOnly mail As Global.sRetailor.My.MySettings = Global.sRetailor.My.MySettings.Default
     Private WithEvents Closer As New Timer With {.Interval = 50}
 
     ''' <summary>Closes the forms left open and makes Database.mdb anew from Database.sql beside the program and connects to it; the update
@@ -57,6 +59,31 @@ Module Support
         Return Application.OpenForms.OfType(Of mdiMain).Single
     End Function
 
+    ''' <summary>Points the program's mail settings at this machine's loopback servers that .ci/services.sh starts (SMTP on
+    ''' port 25, POP3 on 110, no TLS).</summary>
+    Sub LoopbackMail()
+        mail("SmtpHost") = "127.0.0.1"
+        mail("SmtpPort") = 25
+        mail("SmtpSsl") = False
+        mail("PopHost") = "127.0.0.1"
+        mail("PopPort") = 110
+        mail("PopSsl") = False
+    End Sub
+
+    ''' <summary>The messages in the user's POP3 mailbox, waiting up to 10 seconds for the first to arrive.</summary>
+    Function Mailbox(ByVal user As String) As List(Of MimeKit.MimeMessage)
+        Using pop As New Pop3Client()
+            For wait As Integer = 1 To 50
+                pop.Connect(mail.PopHost, mail.PopPort, mail.PopSsl)
+                pop.Authenticate(user, "any")
+                If pop.Count > 0 Then Return pop.GetMessages(0, pop.Count).ToList
+                pop.Disconnect(True)
+                Threading.Thread.Sleep(200)
+            Next
+        End Using
+        Return New List(Of MimeKit.MimeMessage)
+    End Function
+
     ''' <summary>Closes the main window, with its closing jobs (as the user closes it) or without; its dashboard worker,
     ''' which queues itself again each time it ends, is unhooked first and let finish.</summary>
     Sub CloseMain(ByVal main As mdiMain, Optional ByVal closingJobs As Boolean = False)
@@ -89,6 +116,12 @@ Module Support
     Sub Click(ByVal target As Control)
         Fire(target, "Click")
     End Sub
+
+    ''' <summary>Clicks the main window's menu label and returns the window it opens in the main window.</summary>
+    Function Opened(Of T As Form)(ByVal menu As Label) As T
+        Click(menu)
+        Return menu.FindForm.MdiChildren.OfType(Of T).Single
+    End Function
 
     ''' <summary>Runs a print action with its dialogs answered and returns the text of the PDF that the queue
     ''' writes for it, found by a mark it holds; "" when none comes within 20 seconds.</summary>

@@ -7,8 +7,7 @@ Public Class UtilityTests
         SaveDetails("ContactBook", "iSrNo,wClientName,wCategory", "2~RAVI~Customer")
         SaveDetails("ContactBook", "iSrNo,wClientName,wCategory", "3~CEDAR~Vendor")
         Dim main As mdiMain = LogIn()
-        Click(main.lblNotification)
-        Dim notice As frmNotification = Application.OpenForms.OfType(Of frmNotification).Single
+        Dim notice As frmNotification = Opened(Of frmNotification)(main.lblNotification)
         notice.cmdAdd.PerformClick()
         notice.cboTo.SelectedItem = "Customer"
         notice.chkAll.Checked = True
