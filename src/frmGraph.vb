@@ -30,7 +30,7 @@ Public Class frmGraph
             For I As Integer = 1 To 12
                 Chart1.Series("Purchase").Points.AddXY(I, Val(GetColumnData("SUM(Grandtotal)", "PurchaseInformation", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & "")))
                 Chart1.Series("Sale").Points.AddXY(I, Val(GetColumnData("SUM(Grandtotal)", "SalesInformation", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & "")))
-                Chart1.Series("Expenses").Points.AddXY(I, Val(GetColumnData("SUM(Amount)", "Expenses", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & "")))
+                Chart1.Series("Expenses").Points.AddXY(I, Val(GetColumnData("SUM(Amount)", "Expenses", "Month(Date) =" & I & " AND Year(Date)=" & CInt(Val(cboYear.Text)) & " AND CashIn=0")))
             Next
         End If
 

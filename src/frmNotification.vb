@@ -344,9 +344,10 @@ Public Class frmNotification
         If cboTo.Text <> "ALL" Then da.SelectCommand.Parameters.AddWithValue("@Category", cboTo.Text)
         Dim ds As New DataSet
         da.Fill(ds)
+        dgvNames.Rows.Clear()
 
-        ' When the category has no contacts, the grid, the count and the progress bar keep their
-        ' earlier values.
+        ' When the category has no contacts, the count and the progress bar keep their earlier
+        ' values.
         If ds.Tables(0).Rows.Count = 0 Then Exit Sub
 
         mdiMain.PBLoad.Visible = True
@@ -356,8 +357,7 @@ Public Class frmNotification
         mdiMain.PBLoad.Maximum = ds.Tables(0).Rows.Count
         lblCount.Text = 0
         For a As Integer = 0 To ds.Tables(0).Rows.Count - 1
-            ' Rows are appended one per contact and row a is filled, so the grid is expected to
-            ' start with no rows.
+            ' Rows are appended one per contact to the cleared grid and row a is filled.
             dgvNames.RowCount = dgvNames.RowCount + 1
             dgvNames.Rows(a).Cells("gName").Value = ds.Tables(0).Rows(a)("ClientName").ToString
             mdiMain.PBLoad.PerformStep()

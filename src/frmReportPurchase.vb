@@ -334,9 +334,9 @@ Public Class frmReportPurchase
                 On Error Resume Next
                 For k = 0 To dgvReports.RowCount - 2
                     For l = 0 To dgvReports.ColumnCount - 1
-                        If dgvReports.Columns(l).HeaderText = "Amount" Then
+                        If dgvReports.Columns(l).HeaderText = "PurAmt" Then
                             vTotalPaid = vTotalPaid + Val(dgvReports.Item(l, k).Value)
-                        ElseIf dgvReports.Columns(l).HeaderText = "Quantity" Then
+                        ElseIf dgvReports.Columns(l).HeaderText = "PurQty" Then
                             vTotalBalance = vTotalBalance + Val(dgvReports.Item(l, k).Value)
                         ElseIf dgvReports.Columns(l).HeaderText = "SaleQty" Then
                             vTotalAmount = vTotalAmount + Val(dgvReports.Item(l, k).Value)
@@ -381,9 +381,9 @@ Public Class frmReportPurchase
                 On Error Resume Next
                 For k = 0 To dgvReports.RowCount - 2
                     For l = 0 To dgvReports.ColumnCount - 1
-                        If dgvReports.Columns(l).HeaderText = "Amount" Then
+                        If dgvReports.Columns(l).HeaderText = "PurAmt" Then
                             vTotalPaid = vTotalPaid + Val(dgvReports.Item(l, k).Value)
-                        ElseIf dgvReports.Columns(l).HeaderText = "Quantity" Then
+                        ElseIf dgvReports.Columns(l).HeaderText = "PurQty" Then
                             vTotalBalance = vTotalBalance + Val(dgvReports.Item(l, k).Value)
                         ElseIf dgvReports.Columns(l).HeaderText = "SaleQty" Then
                             vTotalAmount = vTotalAmount + Val(dgvReports.Item(l, k).Value)

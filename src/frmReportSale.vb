@@ -1,4 +1,4 @@
-Imports System.IO.Directory
+﻿Imports System.IO.Directory
 Imports Microsoft.Office.Interop
 
 Public Class frmReportSale
@@ -524,16 +524,16 @@ Public Class frmReportSale
                 lblV1.Visible = True
                 lblV2.Visible = True
             ElseIf rbTax.Checked = True Then
-                ' Each tax column is a per-invoice subquery keyed on the exact TaxPer label text.
+                ' Each tax column is a per-invoice subquery keyed on the exact TaxPer (CGST) or SGSTPer (SGST) label text.
                 ' CGST figures come from the Tax column and SGST figures from the SGST column.
-                ShowOnGrid("SELECT s.InvoiceNo,s.[Name],format(Date,'DD/MM/YYYY') AS SDate,Grandtotal,(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 2.5%' AND InvoiceNo=s.InvoiceNo) AS [CGST 2.5%],(SELECT SUM(SGST) FROM SalesDetail WHERE TaxPer='SGST 2.5%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 2.5%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 6%' AND InvoiceNo=s.InvoiceNo) AS [CGST 6%],(SELECT SUM(SGST) FROM SalesDetail WHERE TaxPer='SGST 6%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 6%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='None'  AND InvoiceNo=s.InvoiceNo) AS None FROM SalesInformation s WHERE Date >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND Date <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
+                ShowOnGrid("SELECT s.InvoiceNo,s.[Name],format(Date,'DD/MM/YYYY') AS SDate,Grandtotal,(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 2.5%' AND InvoiceNo=s.InvoiceNo) AS [CGST 2.5%],(SELECT SUM(SGST) FROM SalesDetail WHERE SGSTPer='SGST 2.5%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 2.5%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='CGST 6%' AND InvoiceNo=s.InvoiceNo) AS [CGST 6%],(SELECT SUM(SGST) FROM SalesDetail WHERE SGSTPer='SGST 6%'  AND InvoiceNo=s.InvoiceNo) AS [SGST 6%],(SELECT SUM(Tax) FROM SalesDetail WHERE TaxPer='None'  AND InvoiceNo=s.InvoiceNo) AS None FROM SalesInformation s WHERE Date >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND Date <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#)")
 
                 Dim strTotAmt As Integer = 0
                 Dim strTotTax As Integer = 0
 
                 For r As Integer = 0 To dgvReports.RowCount - 2
                     For c As Integer = 0 To dgvReports.ColumnCount - 1
-                        If dgvReports.Columns(c).HeaderText = "Grandtotal" Then
+                        If dgvReports.Columns(c).HeaderText = "GrandTotal" Then
                             strTotAmt = strTotAmt + Val(dgvReports(c, r).Value)
 
                         End If

@@ -547,8 +547,8 @@ Public Class frmReportStock
         End If
     End Function
     ''' <summary>
-    ''' Groups every ProductMaster row by the given column, summing Quantity into column 1 with a
-    ''' purchase-rate value in column 2. FindInGrid checks for an existing group row before a new
+    ''' Groups every ProductMaster row by the given column, summing Quantity into column 1 and
+    ''' each product's Quantity times its purchase rate into column 2. FindInGrid checks for an existing group row before a new
     ''' one is added.
     ''' </summary>
     Private Sub ShowCurrent(ByVal str As String)
@@ -574,11 +574,11 @@ Public Class frmReportStock
                 dgvReports.RowCount = dgvReports.RowCount + 1
                 dgvReports.Rows(nRow).Cells(0).Value = dsTmp.Tables(0).Rows(row).Item(str).ToString
                 dgvReports.Rows(nRow).Cells(1).Value = Val(dgvReports.Rows(nRow).Cells(1).Value) + Val(dsTmp.Tables(0).Rows(row).Item(1).ToString)
-                dgvReports.Rows(nRow).Cells(2).Value = Val(dgvReports.Rows(nRow).Cells(1).Value) * Val(GetColumnData("PurRate", "ProductPriceList", "ProductID='" & SqlText(dsTmp.Tables(0).Rows(row).Item(0).ToString) & "'"))
+                dgvReports.Rows(nRow).Cells(2).Value = Val(dgvReports.Rows(nRow).Cells(2).Value) + Val(dsTmp.Tables(0).Rows(row).Item(1).ToString) * Val(GetColumnData("PurRate", "ProductPriceList", "ProductID='" & SqlText(dsTmp.Tables(0).Rows(row).Item(0).ToString) & "'"))
                 nRow = nRow + 1
             Else
                 dgvReports.Rows(fRow).Cells(1).Value = Val(dgvReports.Rows(fRow).Cells(1).Value) + Val(dsTmp.Tables(0).Rows(row).Item(1).ToString)
-                dgvReports.Rows(fRow).Cells(2).Value = Val(dgvReports.Rows(fRow).Cells(1).Value) * Val(GetColumnData("PurRate", "ProductPriceList", "ProductID='" & SqlText(dsTmp.Tables(0).Rows(row).Item(0).ToString) & "'"))
+                dgvReports.Rows(fRow).Cells(2).Value = Val(dgvReports.Rows(fRow).Cells(2).Value) + Val(dsTmp.Tables(0).Rows(row).Item(1).ToString) * Val(GetColumnData("PurRate", "ProductPriceList", "ProductID='" & SqlText(dsTmp.Tables(0).Rows(row).Item(0).ToString) & "'"))
             End If
             mdiMain.PBLoad.PerformStep()
         Next

@@ -1,4 +1,4 @@
-' Graph (frmGraph): the View button's daily columns of a month from the saved purchases, sales and expenses.
+' Graph (frmGraph): the View button's daily columns of a month, then its monthly ones, from the saved purchases, sales and expenses.
 Public Class GraphTests
 
     <Fact>
@@ -24,6 +24,10 @@ Public Class GraphTests
             Assert.Equal(1500, f.Chart1.Series("Sale").Points(4).YValues(0))
             Assert.Equal(0, f.Chart1.Series("Sale").Points(5).YValues(0))
             Assert.Equal(150, f.Chart1.Series("Expenses").Points(19).YValues(0))
+
+            f.rbMonthly.Checked = True
+            f.cmdSave.PerformClick()
+            Assert.Equal(150, f.Chart1.Series("Expenses").Points(2).YValues(0))
         End Using
     End Sub
 End Class

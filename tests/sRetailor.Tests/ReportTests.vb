@@ -17,12 +17,13 @@ Public Class ReportTests
     <Fact>
     Public Sub SaleReportListsTheTaxViewAndPrintsTheCashTransactions()
         SaveDetails("SalesInformation", "wInvoiceNo,dDate,wTime,wName,cGrandtotal,cPaid", "002201~" & Today & "~10:30~RAVI~1050~1050")
-        SaveDetails("SalesDetail", "wInvoiceNo,iSrNo,wProductID,cQuantity,cAmount,wTaxPer,cTax", "002201~1~P1~2~1050~CGST 2.5%~25")
+        SaveDetails("SalesDetail", "wInvoiceNo,iSrNo,wProductID,cQuantity,cAmount,wTaxPer,cTax,wSGSTPer,cSGST", "002201~1~P1~2~1050~CGST 2.5%~25~SGST 2.5%~25")
         Dim f As frmReportSale = Opened(Of frmReportSale)(main.lblReportSale)
         f.rbTax.Checked = True
         Answered(Sub() Click(f.cmdView))
         Assert.Equal("002201", f.dgvReports(0, 0).Value)
-        Assert.Equal(25, Val(f.dgvReports("CGST 2.5%", 0).Value))
+        Assert.Equal({25, 25}, {Val(f.dgvReports("CGST 2.5%", 0).Value), Val(f.dgvReports("SGST 2.5%", 0).Value)})
+        Assert.Equal("1050", f.lblV1.Text)
 
         f.rbCashTransaction.Checked = True
         Answered(Sub() Click(f.cmdView))
@@ -33,7 +34,7 @@ Public Class ReportTests
     <Fact>
     Public Sub PurchaseReportListsVendorStockAndReturnsAndPrints()
         SaveDetails("PurchaseInformation", "iTransaction,wName,wBillNo,dDate,cGrandtotal", "1~RIVERSIDE~B1~" & Today & "~2000")
-        SaveDetails("PurchaseDetail", "iTransaction,wName,wBillNo,wProductID,cQuantity,cPurRate", "1~RIVERSIDE~B1~P1~10~200")
+        SaveDetails("PurchaseDetail", "iTransaction,wName,wBillNo,wProductID,cQuantity,cPurRate,cAmount", "1~RIVERSIDE~B1~P1~10~200~2000")
         SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wShade,wStyleCode,wDescription,wBarcode,cQuantity", "P1~SHIRT~ACE~BLUE~S1~COTTON~8901~7")
         SaveDetails("ProductPriceList", "wProductID,wBarcode,cPurRate", "P1~8901~200")
         SaveDetails("PurchaseReturn", "iPRNo,wPRName,dPRDate,wPRTime,cGrandtotal", "1~RIVERSIDE~" & Today & "~10:30~600")
@@ -51,6 +52,10 @@ Public Class ReportTests
             Answered(Sub() Click(f.cmdView))
             Assert.Equal(3, Val(f.dgvReports("Quantity", 0).Value))
         Next
+        f.cboName.Text = "RIVERSIDE"
+        f.rbSale.Checked = True
+        Answered(Sub() Click(f.cmdView))
+        Assert.Equal({"2000", "10"}, {f.lblV1.Text, f.lblV2.Text})
 
         Answered(Sub() Click(f.btnPrintReciept))
         Assert.Empty(Messages)
@@ -62,6 +67,8 @@ Public Class ReportTests
         SaveDetails("ProductMaster", "wProductID,wCategory,cQuantity", "P1~SHIRT~4")
         SaveDetails("ProductMaster", "wProductID,wCategory,cQuantity", "P2~SHIRT~2")
         SaveDetails("ProductMaster", "wProductID,wCategory,cQuantity", "P3~JEANS~-1")
+        SaveDetails("ProductPriceList", "wProductID,cPurRate", "P1~100")
+        SaveDetails("ProductPriceList", "wProductID,cPurRate", "P2~50")
         Dim f As frmReportStock = Opened(Of frmReportStock)(main.lblReportStock)
         Dim groups As Func(Of String) = Function() String.Join(" ", f.dgvReports.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value))
         f.chkCategory.Checked = True
@@ -69,6 +76,7 @@ Public Class ReportTests
         Answered(Sub() Click(f.cmdView))
         f.dgvReports.Refresh()
         Assert.Equal("SHIRT=6 JEANS=-1 =", groups())
+        Assert.Equal(500, Val(f.dgvReports(2, 0).Value))
 
         f.rbQty0.Checked = True
         Answered(Sub() Click(f.cmdView))

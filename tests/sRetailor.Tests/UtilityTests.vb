@@ -1,4 +1,4 @@
-' Utility: a notification to the ticked contacts of a group (frmNotification).
+' Utility: a notification to the ticked contacts of a group (frmNotification), the group chosen after another.
 Public Class UtilityTests
     <Fact>
     Public Sub NotificationIsSavedForEachTickedContact()
@@ -9,6 +9,7 @@ Public Class UtilityTests
         Dim main As mdiMain = LogIn()
         Dim notice As frmNotification = Opened(Of frmNotification)(main.lblNotification)
         notice.cmdAdd.PerformClick()
+        notice.cboTo.SelectedItem = "Vendor"
         notice.cboTo.SelectedItem = "Customer"
         notice.chkAll.Checked = True
         notice.chkBy.SetItemChecked(0, True)
