@@ -10,9 +10,6 @@ Imports System.Windows.Forms
 
 Public Class frmPurchaseReturn
 
-    Public Shared gblScan As TextBox
-    Public Shared gblMRP As ComboBox
-
     Dim blnMRP As Boolean
     Dim blnEdit As Boolean
     Dim MSoldT As String
@@ -262,6 +259,7 @@ exitNo:
             Exit Sub
         ElseIf e.KeyCode = Keys.F12 And btnProduct.Enabled Then
             SaleFilter = True
+            gblScan = txtScan : gblMRP = cboMRP
             frmFilters.Show()
         End If
     End Sub
@@ -270,9 +268,6 @@ exitNo:
         DisplayData()
         ChangeName(txtName, "SELECT DISTINCT [Name] FROM PurchaseInformation", "Name")
         LoadForm()
-
-        gblScan = txtScan
-        gblMRP = cboMRP
 
         mdiMain.pnlInfo.Visible = True
     End Sub
@@ -556,6 +551,7 @@ exitNo:
     End Sub
     Private Sub btnProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProduct.Click
         SaleFilter = True
+        gblScan = txtScan : gblMRP = cboMRP
         frmFilters.Show()
     End Sub
 
@@ -680,7 +676,11 @@ exitNo:
         If cmdAdd.Text = "&Add" Then
             Exit Sub
         End If
+        Dim strPRNo As String = cboTransaction.Text
         Save()
+        ' Save reloads the window on the first supplier's first return, so the one saved is shown again to be printed.
+        cboTransaction.Text = strPRNo
+        cboTransaction_SelectedIndexChanged(cboTransaction, EventArgs.Empty)
         PrintReport()
         Add()
     End Sub
@@ -920,19 +920,21 @@ exitNo:
     End Sub
     ''' <summary>
     ''' Draws the purchase-return note of the return on the form: the company, the return's number, date,
-    ''' supplier and action, a line per item with its quantity, rate and amount, and the totals. The page
+    ''' supplier and action, a line per item with its quantity, rate and amount, and the totals. Each cell is cut to
+    ''' its column's width and to whole lines, so a long name does not run over the next column. The page
     ''' is in points, in which Mono places text whatever the PageUnit; each line is 10 points below the last.
     ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
         g.PageUnit = GraphicsUnit.Point
         Dim ft As New Font("Arial", 7, FontStyle.Bold)
+        Dim sf As New StringFormat(StringFormatFlags.LineLimit)
         CurrentY = 2
         For Each strLine As String In {strCompanyName, strAddress1, "Purchase Return No.: " & cboTransaction.Text & "  Date: " & lblDate.Text, "To: " & txtName.Text & "  " & cboAction.Text}
             g.DrawString(strLine, ft, BlackBrush, 2, CurrentY)
             CurrentY = CurrentY + 10
         Next
-        Dim x() As Integer = {2, 130, 160, 200}
+        Dim x() As Integer = {2, 130, 160, 200, 260}
         Dim rows As New List(Of String())
         rows.Add({"Particulars", "Qty", "Rate", "Amount"})
         For i As Integer = 0 To dgvDetails.RowCount - 1
@@ -941,7 +943,7 @@ exitNo:
         rows.Add({"Total", lblTotalQty.Text, "", txtTotal.Text})
         For Each strRow As String() In rows
             For c As Integer = 0 To 3
-                g.DrawString(strRow(c), ft, BlackBrush, x(c), CurrentY)
+                g.DrawString(strRow(c), ft, BlackBrush, New RectangleF(x(c), CurrentY, x(c + 1) - x(c), 10), sf)
             Next
             CurrentY = CurrentY + 10
         Next

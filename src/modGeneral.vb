@@ -576,12 +576,14 @@ Module modGeneral
     End Sub
     ''' <summary>
     ''' Draws a purchase bill on the receipt printer, a line every 9 points: the shop, the supplier, bill no and date,
-    ''' each line of the bill grid (Particulars, Quantity, the rate column named rateColumn, Amount) and the totals.
+    ''' each line of the bill grid (Particulars, Quantity, the rate column named rateColumn, Amount; each cell cut to its
+    ''' column's width and to whole lines) and the totals.
     ''' The page is in points, in which Mono places text whatever the PageUnit.
     ''' </summary>
     Public Sub DrawPurchaseBill(ByVal g As Graphics, ByVal dgv As DataGridView, ByVal rateColumn As String, ByVal supplier As String, ByVal billNo As String, ByVal billDate As String, ByVal total As String, ByVal discount As String, ByVal other As String, ByVal grandTotal As String, ByVal paid As String, ByVal balance As String)
         g.PageUnit = GraphicsUnit.Point
         Dim ft As New Font("Arial", 6, FontStyle.Bold)
+        Dim sf As New StringFormat(StringFormatFlags.LineLimit)
         Dim iVPos As Integer = 0
         For Each strLine As String In {strCompanyName, strAddress1, supplier & "  Bill No: " & billNo & "  " & billDate}
             g.DrawString(strLine, ft, Brushes.Black, 0, iVPos)
@@ -593,9 +595,9 @@ Module modGeneral
         g.DrawString("Amount", ft, Brushes.Black, 158, iVPos)
         For i As Integer = 0 To dgv.RowCount - 1
             iVPos = iVPos + 9
-            g.DrawString(dgv.Rows(i).Cells("Particulars").Value & "", ft, Brushes.Black, 0, iVPos)
-            g.DrawString(dgv.Rows(i).Cells("Quantity").Value & "", ft, Brushes.Black, 108, iVPos)
-            g.DrawString(dgv.Rows(i).Cells(rateColumn).Value & "", ft, Brushes.Black, 130, iVPos)
+            g.DrawString(dgv.Rows(i).Cells("Particulars").Value & "", ft, Brushes.Black, New RectangleF(0, iVPos, 108, 9), sf)
+            g.DrawString(dgv.Rows(i).Cells("Quantity").Value & "", ft, Brushes.Black, New RectangleF(108, iVPos, 22, 9), sf)
+            g.DrawString(dgv.Rows(i).Cells(rateColumn).Value & "", ft, Brushes.Black, New RectangleF(130, iVPos, 28, 9), sf)
             g.DrawString(dgv.Rows(i).Cells("Amount").Value & "", ft, Brushes.Black, 158, iVPos)
         Next
         For Each strLine As String In {"Total: " & total, "Discount: " & discount, "Other: " & other, "Grand total: " & grandTotal, "Paid: " & paid, "Balance: " & balance}
