@@ -30,13 +30,13 @@ Public Class frmFilters
             ' leading comma plus six characters; any other length makes Enter do nothing here.
             If lblProduct.Text.Length = 7 Then
                 Me.Visible = False
-                ' Mid from position 2 drops the leading comma before the ID goes to the
-                ' window that opened the filter.
-                gblScan.Text = Mid(lblProduct.Text, 2)
+                ' Mid from position 2 drops the leading comma before the ID goes to the sale
+                ' screen.
+                frmSale.gblScan.Text = Mid(lblProduct.Text, 2)
                 ' The ShopSale text is sent as the price, and it can still be "ALL" if no price
                 ' was picked.
-                gblMRP.Text = cboShop.Text
-                gblMRP.Focus()
+                frmSale.gblMRP.Text = cboShop.Text
+                frmSale.gblMRP.Focus()
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         ElseIf e.KeyData = Keys.Escape Then
@@ -311,8 +311,8 @@ Public Class frmFilters
         If e.KeyCode = Keys.Return AndAlso lstProduct.SelectedItems.Count > 0 Then
             ' Unlike the combo Enter path, this sends only the ID and leaves gblMRP and
             ' DialogResult unchanged.
-            gblScan.Text = lstProduct.SelectedItems(0).SubItems(0).Text
-            gblScan.Focus()
+            frmSale.gblScan.Text = lstProduct.SelectedItems(0).SubItems(0).Text
+            frmSale.gblScan.Focus()
             Me.Visible = False
         ElseIf e.KeyData = Keys.Escape Then
             Me.Visible = False

@@ -10,6 +10,9 @@ Imports System.Windows.Forms
 
 Public Class frmPurchaseReturn
 
+    Public Shared gblScan As TextBox
+    Public Shared gblMRP As ComboBox
+
     Dim blnMRP As Boolean
     Dim blnEdit As Boolean
     Dim MSoldT As String
@@ -259,7 +262,7 @@ exitNo:
             Exit Sub
         ElseIf e.KeyCode = Keys.F12 And btnProduct.Enabled Then
             SaleFilter = True
-            gblScan = txtScan : gblMRP = cboMRP
+            frmSale.gblScan = txtScan : frmSale.gblMRP = cboMRP
             frmFilters.Show()
         End If
     End Sub
@@ -268,6 +271,9 @@ exitNo:
         DisplayData()
         ChangeName(txtName, "SELECT DISTINCT [Name] FROM PurchaseInformation", "Name")
         LoadForm()
+
+        gblScan = txtScan
+        gblMRP = cboMRP
 
         mdiMain.pnlInfo.Visible = True
     End Sub
@@ -551,7 +557,7 @@ exitNo:
     End Sub
     Private Sub btnProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProduct.Click
         SaleFilter = True
-        gblScan = txtScan : gblMRP = cboMRP
+        frmSale.gblScan = txtScan : frmSale.gblMRP = cboMRP
         frmFilters.Show()
     End Sub
 

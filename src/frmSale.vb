@@ -5,6 +5,12 @@ Partial Public Class frmSale
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Shared fields hold one reference for every frmSale instance. If two sale forms are open,
+    ''' whichever assigned gblScan or gblMRP last is the one all of them see.
+    ''' </summary>
+    Public Shared gblScan As TextBox
+    Public Shared gblMRP As ComboBox
+    ''' <summary>
     ''' A class-level Dim is Private. Boolean fields like these start as False until set.
     ''' </summary>
     Dim blnMRP, blnEdit As Boolean

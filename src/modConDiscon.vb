@@ -38,9 +38,6 @@ Module modConDiscon
     Public strPublicFilter As String
     Public iSaleWin As Integer
     Public SaleFilter As Boolean
-    ' The scan box and price of the window that frmFilters fills: the last sale loaded, or the purchase return that opened it.
-    Public gblScan As TextBox
-    Public gblMRP As ComboBox
     Public blnHide As Boolean = False
 
     Public Sub Connect(ByVal strpath As String)
