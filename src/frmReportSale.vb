@@ -1,4 +1,4 @@
-﻿Imports System.IO.Directory
+Imports System.IO.Directory
 Imports Microsoft.Office.Interop
 
 Public Class frmReportSale
