@@ -184,12 +184,12 @@ Partial Public Class frmPurchaseSize
         If ar(0) = 1 Then dgvSize.Columns("Shade").Visible = True Else If ar(0) = 0 _
             Then dgvSize.Columns("Shade").Visible = False
         ' These offsets count back from the last column. With ten trailing columns, ColumnCount -
-        ' 8 is ShopSale % and ColumnCount - 9 is M.R.P., so adding or moving a trailing column
-        ' shifts which column each flag controls.
-        If ar(1) = 1 Then dgvSize.Columns(dgvSize.ColumnCount - 8).Visible = True Else If ar(1) = 0 _
-            Then dgvSize.Columns(dgvSize.ColumnCount - 8).Visible = False
-        If ar(2) = 1 Then dgvSize.Columns(dgvSize.ColumnCount - 9).Visible = True Else If ar(2) = 0 _
+        ' 9 is M.R.P. (PMRP) and ColumnCount - 8 is ShopSale % (PShopSalePer), so adding or moving a
+        ' trailing column shifts which column each flag controls.
+        If ar(1) = 1 Then dgvSize.Columns(dgvSize.ColumnCount - 9).Visible = True Else If ar(1) = 0 _
             Then dgvSize.Columns(dgvSize.ColumnCount - 9).Visible = False
+        If ar(2) = 1 Then dgvSize.Columns(dgvSize.ColumnCount - 8).Visible = True Else If ar(2) = 0 _
+            Then dgvSize.Columns(dgvSize.ColumnCount - 8).Visible = False
     End Sub
     Private Sub cntrl_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboBrand.KeyPress, cboCategory.KeyPress, cboDescription.KeyPress, txtName.KeyPress, cboPONo.KeyPress, cboMain.KeyPress
         e.KeyChar = UCase(e.KeyChar)

@@ -207,6 +207,9 @@ Partial Public Class frmPurchaseSize
         If pnlMultiSize.Visible = True Then Exit Sub
         ' Only cells before the last seven columns start the recalculation.
         If e.ColumnIndex < dgvSize.ColumnCount - 7 Then
+            ' The writes below raise this event again (Mono raises it even for an unchanged value), so the
+            ' handler is unhooked until the row and the totals are done.
+            RemoveHandler dgvSize.CellValueChanged, AddressOf dgvSize_CellValueChanged
             dgvSize.CurrentCell.Style.BackColor = Color.Aqua
             dgvSize.Rows(dgvSize.CurrentRow.Index).Cells("Quantity").Value = 0
             dgvSize.Rows(dgvSize.CurrentRow.Index).Cells("SizeSrNo").Value = dgvSize.CurrentRow.Index + 1
@@ -264,6 +267,7 @@ Partial Public Class frmPurchaseSize
             If e.RowIndex = dgvSize.RowCount - 1 Then
                 dgvSize.Rows.Add()
             End If
+            AddHandler dgvSize.CellValueChanged, AddressOf dgvSize_CellValueChanged
         End If
     End Sub
 

@@ -17,8 +17,8 @@ Partial Public Class frmPurchaseSize
         'Current Balance
         DBBal = GetColumnData("SUM(Balance)", "PurchaseInformation", "[Name]='" & Replace(txtName.Text, "'", "''") & "'")
         ' These two return totals are not filtered by supplier name.
-        DBGR = GetColumnData("SUM(Amount)", "PurchaseReturn", "[Action]='CREDIT NOTES' AND [Status]='UNRETURNED'")
-        DBGRRep = GetColumnData("SUM(Amount)", "PurchaseReturn", "[Action]='REPLACEMENT' AND [Status]='UNRETURNED'")
+        DBGR = GetColumnData("SUM(Grandtotal)", "PurchaseReturn", "[Action]='CREDIT NOTES' AND [Status]='UNRETURNED'")
+        DBGRRep = GetColumnData("SUM(Grandtotal)", "PurchaseReturn", "[Action]='REPLACEMENT' AND [Status]='UNRETURNED'")
         Dim arrR As String() = Split(GetColumnDataMulti("BillNo,[Date],Grandtotal,Balance,Transaction", "PurchaseInformation", "[Name]='" & Replace(txtName.Text, "'", "''") & "' Order By [Date] Desc"), "~")
         ' GetColumnDataMulti joins fields with "~". More than one element means a row was found,
         ' and with Date Desc ordering that row is the latest bill.
@@ -50,6 +50,7 @@ Partial Public Class frmPurchaseSize
         If txtName.Text = "" Then
             Exit Sub
         End If
+        mdiMain.lblPTBalance.Text = DBBal
         mdiMain.lblPGRAmt.Text = DBGR
         mdiMain.lblPGRRep.Text = DBGRRep
         mdiMain.lblPBillNo.Text = DBLast
@@ -356,7 +357,7 @@ ByVal args As System.ResolveEventArgs) As System.Reflection.Assembly
         ' Columns 0 to 2 hold serial, design and shade as text; later columns are sizes and
         ' amounts and must be numeric.
         If e.ColumnIndex > 2 Then
-            If Not IsNumeric(e.FormattedValue.ToString()) And Convert.ToString(dgvSize.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) <> "" Then
+            If Not IsNumeric(e.FormattedValue.ToString()) And e.FormattedValue.ToString() <> "" Then
                 e.Cancel = True
                 MsgBox("Enter Numeric Only")
             End If

@@ -1,20 +1,28 @@
-' Size-wise purchase (frmPurchaseSize): a bill of one design in two sizes saved, found again, printed, edited and deleted; a supplier's bill file imported.
+' Size-wise purchase (frmPurchaseSize), opened from the main window: a bill of one design in two sizes typed, saved, found again, printed, edited and deleted; a supplier's bill file imported.
 
 Public Class PurchaseSizeTests
     Implements IDisposable
 
-    Private ReadOnly f As frmPurchaseSize
+    Private ReadOnly main As mdiMain
+    Private f As frmPurchaseSize
 
     Public Sub New()
         FreshDatabase()
-        strCompanyID = GetColumnData("CompanyID", "CompanyName")
-        strUName = "admin"
-        f = New frmPurchaseSize
-        f.Show()
+        main = LogIn()
+        f = Opened(Of frmPurchaseSize)(main.lblPurchaseSize)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        CloseMain(main)
         f.Dispose()
+    End Sub
+
+    ''' <summary>Types the text into the cell of the sizes grid, as the user does.</summary>
+    Private Sub Type(ByVal col As Object, ByVal row As Integer, ByVal text As String)
+        f.dgvSize.CurrentCell = f.dgvSize(col, row)
+        f.dgvSize.BeginEdit(True)
+        f.dgvSize.EditingControl.Text = text
+        f.dgvSize.EndEdit()
     End Sub
 
     ''' <summary>Runs one of the form's event handlers, as its control raises it.</summary>
@@ -35,13 +43,19 @@ Public Class PurchaseSizeTests
         f.cboCategory.Text = "SHIRT"
         f.cboBrand.Text = "CEDAR"
         f.cboDescription.Text = "FORMAL"
+        UpdateDetails("CompanySetup", "iPMRP", "1", "CompanyID=1")
         Handle(f, "cboCategory_LostFocus")
-        f.dgvSize("DesignNo", 0).Value = "D1"
-        f.dgvSize(3, 0).Value = 2
-        f.dgvSize(4, 0).Value = 3
-        f.dgvSize("C.P.", 0).Value = 500
-        f.dgvSize("M.R.P.", 0).Value = 999
+        Type("DesignNo", 0, "D1")
+        Type(3, 0, "2")
+        Type(4, 0, "3")
+        Type("C.P.", 0, "500")
+        Type("M.R.P.", 0, "999")
         f.dgvSize("ShopSale", 0).Value = 899
+        Assert.Equal({"5", "2500", "5", "2500"}, {f.dgvSize("Quantity", 0).Value.ToString, f.dgvSize("Amount", 0).Value.ToString, f.lblTQty.Text, f.lblTAmt.Text})
+        ' a letter in a size cell is refused, and given up
+        Answered(Sub() Type(3, 1, "x"))
+        Assert.Equal({"Enter Numeric Only"}, Messages)
+        f.dgvSize.CancelEdit()
         Answered(Sub() f.cmdSavePart.PerformClick())
     End Sub
 
@@ -56,6 +70,13 @@ Public Class PurchaseSizeTests
         Assert.Equal(2, Val(GetColumnData("Quantity", "ProductMaster", "sSize='40'")))
         Assert.Equal(3, Val(GetColumnData("Quantity", "ProductMaster", "sSize='42'")))
         Assert.Equal("5", GetColumnData("COUNT(*)", "StockSerialNo"))
+        Assert.Equal(999, Val(GetColumnData("SaleRate", "PurchaseDetail", "SrNo=1")))
+
+        ' the main window's panel shows the supplier's balance and the credit notes not yet returned
+        SaveDetails("PurchaseReturn", "iPRNo,wStatus,wAction,cGrandtotal", "1~UNRETURNED~CREDIT NOTES~300")
+        Handle(f, "txtName_LostFocus")
+        Do While f.bwDetails.IsBusy : Application.DoEvents() : Loop
+        Assert.Equal({2500, 300}, {Val(main.lblPTBalance.Text), Val(main.lblPGRAmt.Text)})
     End Sub
 
     <Fact>
@@ -94,6 +115,9 @@ Public Class PurchaseSizeTests
 
     <Fact>
     Public Sub SupplierBillFileIsImported()
+        ' a window of its own: Mono's file dialog hangs when shown from a child of the main window
+        f = New frmPurchaseSize
+        f.Show()
         f.btnImport.PerformClick()
         f.ofdOpen.FileName = IO.Path.Combine(Application.StartupPath, "data", "supplier-bill.txt")
         Answered(Sub() f.btnManual.PerformClick())
