@@ -25,7 +25,6 @@ Public Class PurchaseSizeTests
         f.dgvSize.EndEdit()
     End Sub
 
-    ''' <summary>Runs one of the form's event handlers, as its control raises it.</summary>
     ''' <summary>Enters bill B1 of RIVERSIDE in the form and saves its part: design D1, 2 of size 40 and 3 of size 42 at 500,
     ''' labels printed.</summary>
     Private Sub EnterBillOfTwoSizes()
