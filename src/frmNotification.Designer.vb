@@ -43,6 +43,7 @@ Partial Class frmNotification
         Me.cboTo = New System.Windows.Forms.ComboBox()
         Me.chkAll = New System.Windows.Forms.CheckBox()
         Me.dgvNames = New System.Windows.Forms.DataGridView()
+        Me.gSrNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.gSelect = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.gName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -288,11 +289,18 @@ Partial Class frmNotification
         'dgvNames
         '
         Me.dgvNames.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvNames.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.gSelect, Me.gName})
+        Me.dgvNames.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.gSrNo, Me.gSelect, Me.gName})
         Me.dgvNames.Location = New System.Drawing.Point(437, 30)
         Me.dgvNames.Name = "dgvNames"
         Me.dgvNames.Size = New System.Drawing.Size(408, 331)
         Me.dgvNames.TabIndex = 62
+        '
+        'gSrNo
+        '
+        Me.gSrNo.HeaderText = "Sr.No"
+        Me.gSrNo.Name = "gSrNo"
+        Me.gSrNo.ReadOnly = True
+        Me.gSrNo.Width = 40
         '
         'gSelect
         '
@@ -437,6 +445,7 @@ Partial Class frmNotification
     Friend WithEvents lblLength As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents dgvNames As System.Windows.Forms.DataGridView
+    Friend WithEvents gSrNo As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents gSelect As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents gName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -214,12 +214,13 @@ Public Class frmNotification
 
         Dim sql As String
         sql = ""
-        sql = "SELECT ClientName FROM ContactBook WHERE NNo=" & lblNNo.Text
+        sql = "SELECT Person AS ClientName FROM Notifications WHERE NNo=" & lblNNo.Text
         Dim da As New OleDbDataAdapter(sql, con)
         Dim ds As New DataSet
         da.Fill(ds)
+        dgvNames.Rows.Clear()
 
-        ' When no contact is found, the grid and the progress bar are left as they were.
+        ' When no contact is found, the progress bar is left as it was.
         If ds.Tables(0).Rows.Count = 0 Then Exit Sub
 
         mdiMain.PBLoad.Visible = True
@@ -227,8 +228,7 @@ Public Class frmNotification
         mdiMain.PBLoad.Maximum = ds.Tables(0).Rows.Count
 
         For a As Integer = 0 To ds.Tables(0).Rows.Count - 1
-            ' Each contact adds one grid row and fills row a, so the grid is expected to start
-            ' with no rows.
+            ' Each contact adds one grid row to the cleared grid and fills row a.
             dgvNames.RowCount = dgvNames.RowCount + 1
             dgvNames.Rows(a).Cells("gSrNo").Value = (a) + 1
             dgvNames.Rows(a).Cells("gName").Value = ds.Tables(0).Rows(a)("ClientName").ToString

@@ -926,9 +926,9 @@ exitNo:
     End Sub
     ''' <summary>
     ''' Draws the purchase-return note of the return on the form: the company, the return's number, date,
-    ''' supplier and action, a line per item with its quantity, rate and amount, and the totals. Each cell is cut to
-    ''' its column's width and to whole lines, so a long name does not run over the next column. The page
-    ''' is in points, in which Mono places text whatever the PageUnit; each line is 10 points below the last.
+    ''' supplier and action, a line per item with its quantity, rate and amount, and the totals. Each cell wraps
+    ''' within its column's width, so a long name does not run over the next column. The page is in points, in
+    ''' which Mono places text whatever the PageUnit; each line starts 10 points, or its tallest cell, below the last.
     ''' </summary>
     Private Sub prnDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
@@ -948,10 +948,14 @@ exitNo:
         Next
         rows.Add({"Total", lblTotalQty.Text, "", txtTotal.Text})
         For Each strRow As String() In rows
+            Dim iHeight As Integer = 10
             For c As Integer = 0 To 3
-                g.DrawString(strRow(c), ft, BlackBrush, New RectangleF(x(c), CurrentY, x(c + 1) - x(c), 10), sf)
+                iHeight = Math.Max(iHeight, CInt(Math.Ceiling(g.MeasureString(strRow(c), ft, x(c + 1) - x(c)).Height)))
             Next
-            CurrentY = CurrentY + 10
+            For c As Integer = 0 To 3
+                g.DrawString(strRow(c), ft, BlackBrush, New RectangleF(x(c), CurrentY, x(c + 1) - x(c), iHeight), sf)
+            Next
+            CurrentY = CurrentY + iHeight
         Next
     End Sub
 

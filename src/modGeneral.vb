@@ -576,8 +576,8 @@ Module modGeneral
     End Sub
     ''' <summary>
     ''' Draws a purchase bill on the receipt printer, a line every 9 points: the shop, the supplier, bill no and date,
-    ''' each line of the bill grid (Particulars, Quantity, the rate column named rateColumn, Amount; each cell cut to its
-    ''' column's width and to whole lines) and the totals.
+    ''' each line of the bill grid (Particulars, Quantity, the rate column named rateColumn, Amount; each cell wrapped
+    ''' within its column's width, the next line starting below the tallest cell) and the totals.
     ''' The page is in points, in which Mono places text whatever the PageUnit.
     ''' </summary>
     Public Sub DrawPurchaseBill(ByVal g As Graphics, ByVal dgv As DataGridView, ByVal rateColumn As String, ByVal supplier As String, ByVal billNo As String, ByVal billDate As String, ByVal total As String, ByVal discount As String, ByVal other As String, ByVal grandTotal As String, ByVal paid As String, ByVal balance As String)
@@ -593,13 +593,22 @@ Module modGeneral
         g.DrawString("Qty", ft, Brushes.Black, 108, iVPos)
         g.DrawString("Rate", ft, Brushes.Black, 130, iVPos)
         g.DrawString("Amount", ft, Brushes.Black, 158, iVPos)
+        Dim iLeft() As Integer = {0, 108, 130}
+        Dim iWidth() As Integer = {108, 22, 28}
+        Dim iHeight As Integer = 9
         For i As Integer = 0 To dgv.RowCount - 1
-            iVPos = iVPos + 9
-            g.DrawString(dgv.Rows(i).Cells("Particulars").Value & "", ft, Brushes.Black, New RectangleF(0, iVPos, 108, 9), sf)
-            g.DrawString(dgv.Rows(i).Cells("Quantity").Value & "", ft, Brushes.Black, New RectangleF(108, iVPos, 22, 9), sf)
-            g.DrawString(dgv.Rows(i).Cells(rateColumn).Value & "", ft, Brushes.Black, New RectangleF(130, iVPos, 28, 9), sf)
+            iVPos = iVPos + iHeight
+            Dim strCells() As String = {dgv.Rows(i).Cells("Particulars").Value & "", dgv.Rows(i).Cells("Quantity").Value & "", dgv.Rows(i).Cells(rateColumn).Value & ""}
+            iHeight = 9
+            For c As Integer = 0 To 2
+                iHeight = Math.Max(iHeight, CInt(Math.Ceiling(g.MeasureString(strCells(c), ft, iWidth(c)).Height)))
+            Next
+            For c As Integer = 0 To 2
+                g.DrawString(strCells(c), ft, Brushes.Black, New RectangleF(iLeft(c), iVPos, iWidth(c), iHeight), sf)
+            Next
             g.DrawString(dgv.Rows(i).Cells("Amount").Value & "", ft, Brushes.Black, 158, iVPos)
         Next
+        iVPos = iVPos + iHeight - 9
         For Each strLine As String In {"Total: " & total, "Discount: " & discount, "Other: " & other, "Grand total: " & grandTotal, "Paid: " & paid, "Balance: " & balance}
             iVPos = iVPos + 9
             g.DrawString(strLine, ft, Brushes.Black, 108, iVPos)

@@ -34,7 +34,7 @@ Public Class PurchaseItemTests
         f.txtName.Text = "RIVERSIDE"
         f.cboBillNo.Text = "B1"
         AddProduct("SHIRT", 10, 200)
-        f.cboDescription.Text = "WIDE LEG STRETCH DENIM"
+        f.cboDescription.Text = "WIDE LEG STRETCH DENIM MIDNIGHT RELAXED"
         AddProduct("TROUSER", 5, 300)
         f.txtPaid.Text = 1000
         Answered(Sub() f.btnSave.PerformClick())
@@ -65,7 +65,7 @@ Public Class PurchaseItemTests
         InvPrinter = "PDF"
         Dim bill As String = Printed(Sub() f.btnPrint.PerformClick(), "Bill No: B1")
         Assert.Contains("Balance: 2500", bill)
-        Assert.Matches("GARMENT TROUSER +5 +300 +1500", bill)
+        Assert.Matches("GARMENT TROUSER +5 +300 +1500\s+WIDE LEG STRETCH DENIM\s+MIDNIGHT RELAXED\s", bill)
 
         ' a line: 10 shirts become 12, with a serial each
         f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)

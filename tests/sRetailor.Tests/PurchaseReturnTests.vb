@@ -31,7 +31,7 @@ Public Class PurchaseReturnTests
     Public Sub F5PrintsTheNewReturnWithTheProductPickedInTheFilter()
         FreshDatabase()
         SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wsSize,wStyleCode,wDescription,wShade,cQuantity", "000001~SHIRT~ACME~40~S1~COTTON~BLUE~10")
-        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wsSize,wStyleCode,wDescription,wShade,cQuantity", "000002~TROUSER~ACME~32~T1~WIDE LEG STRETCH DENIM~BLACK~5")
+        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wsSize,wStyleCode,wDescription,wShade,cQuantity", "000002~TROUSER~ACME~32~T1~WIDE LEG STRETCH DENIM MIDNIGHT RELAXED~BLACK~5")
         SaveDetails("ProductPriceList", "iPNo,wProductID,cPurRate,iTransaction", "1~000001~200~1")
         SaveDetails("ProductPriceList", "iPNo,wProductID,cPurRate,iTransaction", "2~000002~300~2")
         Dim main As mdiMain = LogIn()
@@ -48,7 +48,7 @@ Public Class PurchaseReturnTests
         Handle(filters, "lstProduct_KeyDown", New KeyEventArgs(Keys.Return))
         InvPrinter = "PDF"
         Dim note As String = Printed(Sub() Handle(f, "frmPurchaseReturn_KeyDown", New KeyEventArgs(Keys.F5)), "Purchase Return No.: 2")
-        Assert.Matches("TROUSER ACME WIDE LEG +1 +300 +300", note)
+        Assert.Matches("TROUSER ACME WIDE LEG +1 +300 +300\s+STRETCH DENIM\s+MIDNIGHT RELAXED T1\s+BLACK 32\s", note)
         CloseMain(main)
     End Sub
 End Class

@@ -1,4 +1,4 @@
-' Utility: a notification to the ticked contacts of a group (frmNotification), the group chosen after another.
+' Utility: a notification to the ticked contacts of a group (frmNotification), the group chosen after another, then edited.
 Public Class UtilityTests
     <Fact>
     Public Sub NotificationIsSavedForEachTickedContact()
@@ -16,6 +16,19 @@ Public Class UtilityTests
         notice.txtMessage.Text = "SALE ON SUNDAY"
         Answered(Sub() notice.cmdSave.PerformClick())
         Assert.Equal("2~ASHA,RAVI", GetColumnDataMulti("COUNT(*),GROUP_CONCAT(Person)", "Notifications", "Message='SALE ON SUNDAY' AND SentBy='App' AND [To]='Customer'"))
+
+        ' edited: a double-click lists exactly the saved contacts, and the changed message is saved to them
+        notice.lstProduct.Items(0).Focused = True
+        Fire(notice.lstProduct, "DoubleClick")
+        Assert.Equal({"1 ASHA", "2 RAVI"}, notice.dgvNames.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("gSrNo").Value & " " & r.Cells("gName").Value))
+        notice.chkAll.Checked = False
+        notice.chkAll.Checked = True
+        notice.txtMessage.Text = "SALE ON MONDAY"
+        Answered(Sub() notice.cmdSave.PerformClick())
+        Assert.Equal({"Details has been Updated successfully."}, Messages)
+        Assert.Equal("2~ASHA,RAVI", GetColumnDataMulti("COUNT(*),GROUP_CONCAT(Person)", "Notifications", "Message='SALE ON MONDAY' AND NNo=1"))
+        Assert.Equal("0", GetColumnData("COUNT(*)", "Notifications", "Message='SALE ON SUNDAY'"))
+        Assert.Equal("SALE ON MONDAY", notice.lstProduct.Items(0).SubItems(4).Text)
         CloseMain(main)
     End Sub
 End Class
