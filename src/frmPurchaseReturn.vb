@@ -934,7 +934,6 @@ exitNo:
         Dim g As Graphics = e.Graphics
         g.PageUnit = GraphicsUnit.Point
         Dim ft As New Font("Arial", 7, FontStyle.Bold)
-        Dim sf As New StringFormat(StringFormatFlags.LineLimit)
         CurrentY = 2
         For Each strLine As String In {strCompanyName, strAddress1, "Purchase Return No.: " & cboTransaction.Text & "  Date: " & lblDate.Text, "To: " & txtName.Text & "  " & cboAction.Text}
             g.DrawString(strLine, ft, BlackBrush, 2, CurrentY)
@@ -948,14 +947,7 @@ exitNo:
         Next
         rows.Add({"Total", lblTotalQty.Text, "", txtTotal.Text})
         For Each strRow As String() In rows
-            Dim iHeight As Integer = 10
-            For c As Integer = 0 To 3
-                iHeight = Math.Max(iHeight, CInt(Math.Ceiling(g.MeasureString(strRow(c), ft, x(c + 1) - x(c)).Height)))
-            Next
-            For c As Integer = 0 To 3
-                g.DrawString(strRow(c), ft, BlackBrush, New RectangleF(x(c), CurrentY, x(c + 1) - x(c), iHeight), sf)
-            Next
-            CurrentY = CurrentY + iHeight
+            CurrentY = CurrentY + DrawWrappedLine(g, strRow, ft, x, CurrentY, 10)
         Next
     End Sub
 

@@ -583,7 +583,6 @@ Module modGeneral
     Public Sub DrawPurchaseBill(ByVal g As Graphics, ByVal dgv As DataGridView, ByVal rateColumn As String, ByVal supplier As String, ByVal billNo As String, ByVal billDate As String, ByVal total As String, ByVal discount As String, ByVal other As String, ByVal grandTotal As String, ByVal paid As String, ByVal balance As String)
         g.PageUnit = GraphicsUnit.Point
         Dim ft As New Font("Arial", 6, FontStyle.Bold)
-        Dim sf As New StringFormat(StringFormatFlags.LineLimit)
         Dim iVPos As Integer = 0
         For Each strLine As String In {strCompanyName, strAddress1, supplier & "  Bill No: " & billNo & "  " & billDate}
             g.DrawString(strLine, ft, Brushes.Black, 0, iVPos)
@@ -593,19 +592,10 @@ Module modGeneral
         g.DrawString("Qty", ft, Brushes.Black, 108, iVPos)
         g.DrawString("Rate", ft, Brushes.Black, 130, iVPos)
         g.DrawString("Amount", ft, Brushes.Black, 158, iVPos)
-        Dim iLeft() As Integer = {0, 108, 130}
-        Dim iWidth() As Integer = {108, 22, 28}
         Dim iHeight As Integer = 9
         For i As Integer = 0 To dgv.RowCount - 1
             iVPos = iVPos + iHeight
-            Dim strCells() As String = {dgv.Rows(i).Cells("Particulars").Value & "", dgv.Rows(i).Cells("Quantity").Value & "", dgv.Rows(i).Cells(rateColumn).Value & ""}
-            iHeight = 9
-            For c As Integer = 0 To 2
-                iHeight = Math.Max(iHeight, CInt(Math.Ceiling(g.MeasureString(strCells(c), ft, iWidth(c)).Height)))
-            Next
-            For c As Integer = 0 To 2
-                g.DrawString(strCells(c), ft, Brushes.Black, New RectangleF(iLeft(c), iVPos, iWidth(c), iHeight), sf)
-            Next
+            iHeight = DrawWrappedLine(g, {dgv.Rows(i).Cells("Particulars").Value & "", dgv.Rows(i).Cells("Quantity").Value & "", dgv.Rows(i).Cells(rateColumn).Value & ""}, ft, {0, 108, 130, 158}, iVPos, 9)
             g.DrawString(dgv.Rows(i).Cells("Amount").Value & "", ft, Brushes.Black, 158, iVPos)
         Next
         iVPos = iVPos + iHeight - 9
@@ -614,4 +604,19 @@ Module modGeneral
             g.DrawString(strLine, ft, Brushes.Black, 108, iVPos)
         Next
     End Sub
+    ''' <summary>
+    ''' Draws one printed line from top: cell c wrapped within its column, from x(c) to x(c + 1), cut to whole lines.
+    ''' Returns the line's height, that of its tallest cell but at least minHeight.
+    ''' </summary>
+    Public Function DrawWrappedLine(ByVal g As Graphics, ByVal cells() As String, ByVal ft As Font, ByVal x() As Integer, ByVal top As Integer, ByVal minHeight As Integer) As Integer
+        Dim iHeight As Integer = minHeight
+        For c As Integer = 0 To cells.Length - 1
+            iHeight = Math.Max(iHeight, CInt(Math.Ceiling(g.MeasureString(cells(c), ft, x(c + 1) - x(c)).Height)))
+        Next
+        Dim sf As New StringFormat(StringFormatFlags.LineLimit)
+        For c As Integer = 0 To cells.Length - 1
+            g.DrawString(cells(c), ft, Brushes.Black, New RectangleF(x(c), top, x(c + 1) - x(c), iHeight), sf)
+        Next
+        Return iHeight
+    End Function
 End Module
