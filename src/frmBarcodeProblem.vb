@@ -182,6 +182,7 @@ Public Class frmBarcodeProblem
                 cmd.Parameters.AddWithValue("@BNo", CLng(lstProduct.SelectedItems(0).Text))
                 cmd.Connection = con
                 cmd.ExecuteNonQuery()
+                If blnEdit AndAlso lstProduct.SelectedItems(0).Text = lblBNo.Text Then blnEdit = False
                 MsgBox("Deleted")
                 DisplayData()
             End If
