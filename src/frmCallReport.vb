@@ -51,6 +51,7 @@ Public Class frmCallReport
         Dim sSQL As String = ""
         Dim lvItemList As List(Of ListViewItem) = New List(Of ListViewItem)
         Dim iCount As Integer = 0
+        Dim dTotalAmount As Decimal = 0
 
         ' The text "ALL" in a filter box means that filter is not applied. In this branch the date
         ' range is not applied either.
@@ -154,6 +155,9 @@ Public Class frmCallReport
                 item.SubItems.Add(ds.Tables(0).Rows(iCounter).Item("Paid").ToString)
                 item.SubItems.Add(ds.Tables(0).Rows(iCounter).Item("Balance").ToString)
                 item.SubItems.Add(ds.Tables(0).Rows(iCounter).Item("Expense").ToString)
+                If Not IsDBNull(ds.Tables(0).Rows(iCounter).Item("Amount")) Then
+                    dTotalAmount += CDec(ds.Tables(0).Rows(iCounter).Item("Amount"))
+                End If
 
                 item.SubItems.Add(ds.Tables(0).Rows(iCounter).Item("Address").ToString)
                 item.SubItems.Add(ds.Tables(0).Rows(iCounter).Item("PhoneNo").ToString)
@@ -163,6 +167,7 @@ Public Class frmCallReport
                 lvItemList.Add(item)
             End If
         Next iCounter
+        lblTotalAmount.Text = dTotalAmount
         ' All items are added at once, so the list redraws once rather than once per row.
         lstProduct.Items.AddRange(lvItemList.ToArray())
     End Sub
@@ -235,7 +240,7 @@ Public Class frmCallReport
             cmdExit.Enabled = False
             ' This number goes back to the database as the call number when the record is saved.
             lblCNo.Text = GetID("JobCard", "CNo", "")
-            dtpCDate.Value = Format(Date.Today, "dd/MM/yyyy")
+            dtpCDate.Value = Date.Today
             txtCTime.Text = FormatDateTime(TimeOfDay.ToString, DateFormat.ShortTime)
             dtpExpDate.Value = Date.Today
             ' The promised date defaults to the day after the call.
@@ -422,6 +427,12 @@ Public Class frmCallReport
         Dim sVal() As String
         ' The looked-up values come back joined by "~" and are split on it.
         sVal = Split(sAddress_EmailID_PhoneNO, "~")
+        If UBound(sVal) >= 3 Then
+            txtAddress.Text = sVal(0)
+            txtEmail.Text = sVal(1)
+            txtPhoneNo.Text = sVal(2)
+            txtLocation.Text = sVal(3)
+        End If
         BackColorL(txtName)
     End Sub
 End Class
