@@ -13,9 +13,8 @@ Public Class frmCompanyMaster
     Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
 
     Private Sub frmCompanyMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Any failing step here, such as opening the database, moves on to the next statement
-        ' instead of stopping the load.
-        On Error Resume Next
+        ' A failing step here, such as opening the database, stops the load and is reported.
+        Try
         blnEdit = False
 
         Me.cmdSave.Enabled = False
@@ -66,6 +65,9 @@ Public Class frmCompanyMaster
         Me.cboSetting.AutoCompleteSource = AutoCompleteSource.ListItems
 
         Call DisplayData()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub DisplayData()
@@ -200,13 +202,13 @@ Public Class frmCompanyMaster
     Private Sub btsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
 
         If blnEdit = False Then
-            ' The seventeen field names and the "~"-joined values must stay in the same order and
+            ' The eighteen field names and the "~"-joined values must stay in the same order and
             ' count, so a new column goes into both lists at the same position.
-            Call SaveDetails("CompanyName", "wCompanyID,wCompanyName,wAddress,wTelephone,wEmail,wVAT,wCST,wSignatory,wBarcodePrinter,wBarcodeSetting,wInvoicePrinter,wPC,wPath,wReportPath,wInvoicePrinter2,wSaleFile,wPOPrinter", Me.lblCompanyID.Text & "~" & Me.txtName.Text & "~" & Me.txtAddress.Text & "~" & Me.txtPhoneNo.Text & "~" & Me.txtEmail.Text & "~" & Me.txtVAT.Text & "~" & Me.txtCST.Text & "~" & Me.txtSignatory.Text & "~" & Me.cboPrinter.Text & "~" & Me.cboSetting.Text & "~" & Me.cboInvoicePrinter.Text & "~" & Me.txtPC.Text & "~" & Me.txtPath.Text & "~" & Me.txtReportPath.Text & "~" & Me.cboInvoicePrinter2.Text & "~" & Me.txtSaleFile.Text & "~" & Me.cboPOPrinter.Text)
+            Call SaveDetails("CompanyName", "wCompanyID,wCompanyName,wAddress,wTelephone,wEmail,wVAT,wCST,wSignatory,wBarcodePrinter,wBarcodeSetting,wInvoicePrinter,wPC,wPath,wReportPath,wInvoicePrinter2,wSaleFile,wPOPrinter,wWebsite", Me.lblCompanyID.Text & "~" & Me.txtName.Text & "~" & Me.txtAddress.Text & "~" & Me.txtPhoneNo.Text & "~" & Me.txtEmail.Text & "~" & Me.txtVAT.Text & "~" & Me.txtCST.Text & "~" & Me.txtSignatory.Text & "~" & Me.cboPrinter.Text & "~" & Me.cboSetting.Text & "~" & Me.cboInvoicePrinter.Text & "~" & Me.txtPC.Text & "~" & Me.txtPath.Text & "~" & Me.txtReportPath.Text & "~" & Me.cboInvoicePrinter2.Text & "~" & Me.txtSaleFile.Text & "~" & Me.cboPOPrinter.Text & "~" & Me.txtWebsite.Text)
         Else
             ' Uses the same name and value lists as the insert. The row is matched on Val of the
             ' ID label, so text that is not a number gives CompanyID=0.
-            Call modGeneral.UpdateDetails("CompanyName", "wCompanyID,wCompanyName,wAddress,wTelephone,wEmail,wVAT,wCST,wSignatory,wBarcodePrinter,wBarcodeSetting,wInvoicePrinter,wPC,wPath,wReportPath,wInvoicePrinter2,wSaleFile,wPOPrinter", Me.lblCompanyID.Text & "~" & Me.txtName.Text & "~" & Me.txtAddress.Text & "~" & Me.txtPhoneNo.Text & "~" & Me.txtEmail.Text & "~" & Me.txtVAT.Text & "~" & Me.txtCST.Text & "~" & Me.txtSignatory.Text & "~" & Me.cboPrinter.Text & "~" & Me.cboSetting.Text & "~" & Me.cboInvoicePrinter.Text & "~" & Me.txtPC.Text & "~" & Me.txtPath.Text & "~" & Me.txtReportPath.Text & "~" & Me.cboInvoicePrinter2.Text & "~" & Me.txtSaleFile.Text & "~" & Me.cboPOPrinter.Text, "CompanyID=" & Val(Me.lblCompanyID.Text))
+            Call modGeneral.UpdateDetails("CompanyName", "wCompanyID,wCompanyName,wAddress,wTelephone,wEmail,wVAT,wCST,wSignatory,wBarcodePrinter,wBarcodeSetting,wInvoicePrinter,wPC,wPath,wReportPath,wInvoicePrinter2,wSaleFile,wPOPrinter,wWebsite", Me.lblCompanyID.Text & "~" & Me.txtName.Text & "~" & Me.txtAddress.Text & "~" & Me.txtPhoneNo.Text & "~" & Me.txtEmail.Text & "~" & Me.txtVAT.Text & "~" & Me.txtCST.Text & "~" & Me.txtSignatory.Text & "~" & Me.cboPrinter.Text & "~" & Me.cboSetting.Text & "~" & Me.cboInvoicePrinter.Text & "~" & Me.txtPC.Text & "~" & Me.txtPath.Text & "~" & Me.txtReportPath.Text & "~" & Me.cboInvoicePrinter2.Text & "~" & Me.txtSaleFile.Text & "~" & Me.cboPOPrinter.Text & "~" & Me.txtWebsite.Text, "CompanyID=" & Val(Me.lblCompanyID.Text))
         End If
 
         If blnEdit = False Then
@@ -217,9 +219,14 @@ Public Class frmCompanyMaster
             blnEdit = False
         End If
         cmdAdd.Text = "&Add"
+        Me.lstProduct.Visible = True
         Call DisplayData()
         btclose.Enabled = True
         cmdSave.Enabled = False
+    End Sub
+
+    Private Sub frmCompanyMaster_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        con.Close()
     End Sub
 
     Private Sub btclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btclose.Click
