@@ -24,11 +24,11 @@ Public Class frmCompanySetup
             Dim sTemp As String
             ' Only the CompanyID=1 row of CompanySetup is read, one column per grid row.
             sTemp = GetColumnData(dgvSetup.Rows(i).Cells("gShortName").Value, "CompanySetup", "CompanyID=1")
-            ' "0" and "1" become No and Yes, whatever the column's type. Any other value,
+            ' "0" and "1" become No and Yes for rows whose Details is locked. Any other value,
             ' including an empty one, goes into Details as text.
-            If sTemp = "0" Then
+            If sTemp = "0" AndAlso dgvSetup.Rows(i).Cells("gDetails").ReadOnly Then
                 dgvSetup.Rows(i).Cells("gSelect").Value = "No"
-            ElseIf sTemp = "1" Then
+            ElseIf sTemp = "1" AndAlso dgvSetup.Rows(i).Cells("gDetails").ReadOnly Then
                 dgvSetup.Rows(i).Cells("gSelect").Value = "Yes"
             Else
                 dgvSetup.Rows(i).Cells("gDetails").Value = sTemp
