@@ -35,7 +35,7 @@ Public Class frmCounter
                 .GridLines = True
                 .Columns.Add("ProductID", 50, HorizontalAlignment.Center)
                 .Columns.Add("Product", 300, HorizontalAlignment.Center)
-                .Columns.Add("Quantity", 50, HorizontalAlignment.Center)
+                .Columns.Add("Rate", 50, HorizontalAlignment.Center)
             End With
 
             ' Prefix match on name or short name; single quotes are doubled for the filter
@@ -93,7 +93,7 @@ Public Class frmCounter
         End If
 
         dgvDetails.Rows(iRow).Cells("SrNo").Value = iRow + 1
-        dgvDetails.Rows(iRow).Cells("ProductID").Value = txtScan.Text
+        dgvDetails.Rows(iRow).Cells("ProductID").Value = strProductID
         ' The scan box may hold a short name that was typed or a product ID picked from the list,
         ' so both are matched.
         Dim drRow() As DataRow = dtProd.Select("ShortName ='" & txtScan.Text.Replace("'", "''") & "' OR ProductID ='" & Replace(strProductID, "'", "''") & "'")
