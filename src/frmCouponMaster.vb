@@ -35,10 +35,9 @@ Public Class frmCouponMaster
         ' runs DisplayData several times before the month range below is set.
         dtpFrom.Value = dtpFrom.Value.AddDays(-15)
         DisplayData()
-        ' The string is built day first, so it reads as the first of the current month only under
-        ' a day-first short date culture.
-        dtpFrom.Value = FormatDateTime(CDate("01" & "/" & Date.Today.Month & "/" & Date.Today.Year), vbShortDate)
-        dtpTo.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' The range opens on the first of the current month.
+        dtpFrom.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
+        dtpTo.Value = Date.Today
 
     End Sub
     Private Sub DisplayData()
@@ -114,12 +113,14 @@ Public Class frmCouponMaster
                 objItem.SubItems.Add(ds.Tables(0).Rows(dRows)("PhoneNo").ToString)
                 objItem.SubItems.Add(ds.Tables(0).Rows(dRows)("Amount").ToString)
                 objItem.SubItems.Add(ds.Tables(0).Rows(dRows)("CType").ToString)
-                ' SubType is derived from Product alone. Every row without a product, including
-                ' amount, percentage and point coupons, shows "Grouped".
-                If ds.Tables(0).Rows(dRows)("Product").ToString = "" Then
+                ' SubType follows the stored CSubType. Rows without one, such as amount, percentage
+                ' and point coupons, show it empty.
+                If ds.Tables(0).Rows(dRows)("CSubType").ToString = "GROUPED" Then
                     objItem.SubItems.Add("Grouped")
-                Else
+                ElseIf ds.Tables(0).Rows(dRows)("CSubType").ToString = "SINGLE" Then
                     objItem.SubItems.Add("Single")
+                Else
+                    objItem.SubItems.Add(ds.Tables(0).Rows(dRows)("CSubType").ToString)
                 End If
                 objItem.SubItems.Add(ds.Tables(0).Rows(dRows)("Offer").ToString)
                 objItem.SubItems.Add(ds.Tables(0).Rows(dRows)("Percentage").ToString)
@@ -153,6 +154,7 @@ Public Class frmCouponMaster
             'get the subsequent columns of the reader as subItems
             For lCtr = 1 To myData.FieldCount - 1
                 If myData.IsDBNull(lCtr) = True Then
+                    objItem.SubItems.Add("")
                     Continue For
                 End If
                 objItem.SubItems.Add(myData.GetValue(lCtr))
@@ -234,6 +236,11 @@ Public Class frmCouponMaster
 
         Dim iSaleDisc As Integer = 0
         If chkSaleDiscount.Checked = True Then iSaleDisc = 1 Else iSaleDisc = 0
+
+        If Not (rbAmountwise.Checked OrElse rbPercentage.Checked OrElse rbPoints.Checked OrElse (rbProduct.Checked AndAlso (rbGrouped.Checked OrElse rbSingle.Checked))) Then
+            MsgBox("Select the coupon type.")
+            Exit Sub
+        End If
 
         If blnEdit = False Then
         Else
@@ -363,30 +370,35 @@ Public Class frmCouponMaster
 
                 Dim sFil As String() = Split(iCount(12), ",")
                 Dim sDt As String() = Split(iCount(13), ",")
-                ' Only the first matching branch runs, so at most one filter is restored. Each
-                ' criterion is looked for only at its fixed position in the list.
-                If sFil(0) = "MainCategory" Then
-                    frmFilters.chkMainCat.Checked = True
-                    frmFilters.cboMainCat.Text = sDt(0)
-                ElseIf UBound(sFil) >= 1 AndAlso sFil(1) = "Category" Then
-                    frmFilters.chkCategory.Checked = True
-                    frmFilters.cboCategory.Text = sDt(1)
-                ElseIf UBound(sFil) >= 2 AndAlso sFil(2) = "Brand" Then
-                    frmFilters.chkBrand.Checked = True
-                    frmFilters.cboBrand.Text = sDt(2)
-                ElseIf UBound(sFil) >= 3 AndAlso sFil(3) = "Description" Then
-                    frmFilters.chkDescription.Checked = True
-                    frmFilters.cboDescription.Text = sDt(3)
-                ElseIf UBound(sFil) >= 4 AndAlso sFil(4) = "StyleCode" Then
-                    frmFilters.chkStyleCode.Checked = True
-                    frmFilters.cboStyleCode.Text = sDt(4)
-                ElseIf UBound(sFil) >= 5 AndAlso sFil(5) = "Color" Then
-                    frmFilters.chkColor.Checked = True
-                    frmFilters.cboColor.Text = sDt(5)
-                ElseIf UBound(sFil) >= 6 AndAlso sFil(6) = "Size" Then
-                    frmFilters.chkSize.Checked = True
-                    frmFilters.cboSize.Text = sDt(6)
-                End If
+                ' Every criterion in the list is restored, matched by name wherever it sits. Its
+                ' value is read from the same position in the data.
+                For iFil As Integer = 0 To UBound(sFil)
+                    Dim sVal As String = ""
+                    If iFil <= UBound(sDt) Then sVal = sDt(iFil)
+                    Select Case sFil(iFil)
+                        Case "MainCategory"
+                            frmFilters.chkMainCat.Checked = True
+                            frmFilters.cboMainCat.Text = sVal
+                        Case "Category"
+                            frmFilters.chkCategory.Checked = True
+                            frmFilters.cboCategory.Text = sVal
+                        Case "Brand"
+                            frmFilters.chkBrand.Checked = True
+                            frmFilters.cboBrand.Text = sVal
+                        Case "Description"
+                            frmFilters.chkDescription.Checked = True
+                            frmFilters.cboDescription.Text = sVal
+                        Case "StyleCode"
+                            frmFilters.chkStyleCode.Checked = True
+                            frmFilters.cboStyleCode.Text = sVal
+                        Case "Color"
+                            frmFilters.chkColor.Checked = True
+                            frmFilters.cboColor.Text = sVal
+                        Case "sSize"
+                            frmFilters.chkSize.Checked = True
+                            frmFilters.cboSize.Text = sVal
+                    End Select
+                Next
                 txtMultiple.Text = iCount(14)
                 txtMultiPoint.Text = iCount(15)
                 cboMainCat.Text = iCount(16)
@@ -427,7 +439,7 @@ Public Class frmCouponMaster
         Call DisplayData()
     End Sub
 
-    Private Sub cboSName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSName.Click
+    Private Sub cboSName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSName.SelectedIndexChanged, cboSType.SelectedIndexChanged
         DisplayData()
     End Sub
 
@@ -437,7 +449,7 @@ Public Class frmCouponMaster
         lstProduct.Width = Me.Width - 20
         pnlFilter.Left = lstProduct.Left
         pnlButton.Left = lstProduct.Width - pnlButton.Width
-        pnlFilterDate.Left = (lstProduct.Width / 2) - (pnlButton.Width / 2)
+        pnlFilterDate.Left = (lstProduct.Width / 2) - (pnlFilterDate.Width / 2)
     End Sub
 
     Private Sub txtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtName.TextChanged
@@ -459,11 +471,11 @@ Public Class frmCouponMaster
     End Sub
 
     ''' <summary>
-    ''' This fires when rbGrouped is checked or unchecked. Switching to Single while Product is
-    ''' selected therefore also opens the filters form.
+    ''' This fires when rbGrouped is checked or unchecked, and opens the filters form only when
+    ''' it is checked while Product is selected.
     ''' </summary>
     Private Sub rbGrouped_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbGrouped.CheckedChanged
-        If rbProduct.Checked = True Then
+        If rbProduct.Checked = True AndAlso rbGrouped.Checked = True Then
             frmFilters.MdiParent = mdiMain
             frmFilters.StartPosition = FormStartPosition.CenterParent
             frmFilters.Show()
