@@ -160,8 +160,8 @@ Public Class frmDiscountItemwise
             Dim lvi As New ListViewItem
             Dim strCol As String
 
-            ' A null first field becomes an empty string. Null later fields are skipped, so the
-            ' subitems after a null shift one column left.
+            ' A null field becomes an empty string, so the subitems after a null keep their
+            ' columns.
             strCol = IIf(myData.IsDBNull(0), "", myData.GetValue(0))
 
             lvi.Text = strCol
@@ -169,6 +169,7 @@ Public Class frmDiscountItemwise
             For i As Integer = 1 To myData.FieldCount - 1
 
                 If myData.IsDBNull(i) Then
+                    lvi.SubItems.Add("")
                     Continue For
                 End If
 
@@ -298,18 +299,18 @@ Public Class frmDiscountItemwise
         ' Date, 6 Amount, 7 CashIn.
         lblDNo.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(0).Text
         txtTitle.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(1).Text
-        dtpFrom.Value = CDate(lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(2).Text)
         txtAmount.Text = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(6).Text
         If lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(7).Text = "YES" Then
             rbCashIn.Checked = True
         Else
             rbCashOut.Checked = True
         End If
+        dtpFrom.Value = CDate(lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(2).Text)
 
     End Sub
 
     Private Sub lstProduct_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstProduct.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso Me.lstProduct.SelectedItems.Count > 0 Then
             Dim caption As String = "Confirm"
             Dim message As String = "really delete row?"
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OKCancel
@@ -319,7 +320,7 @@ Public Class frmDiscountItemwise
 
                 Dim cmd As New OleDbCommand
                 ' This needs a selected row. With MultiSelect off there is at most one, and with
-                ' none SelectedItems.Item(0) raises an error.
+                ' none the key is ignored above.
                 cmd.CommandText = "DELETE FROM Expenses WHERE ExpNo=" & Me.lstProduct.SelectedItems.Item(0).Text & ""
                 cmd.Parameters.Clear()
                 cmd.Connection = con
