@@ -28,10 +28,10 @@ Public Class frmDiscountMaster
         ' and reloads the list. The last load uses the range from the first of the month to today.
         dtpFrom.Value = dtpFrom.Value.AddDays(-15)
         DisplayData()
-        ' This depends on the current culture reading "01/month/year" as day first. For example, 1
-        ' March gives "01/3/yyyy".
-        dtpFrom.Value = FormatDateTime("01" & "/" & Date.Today.Month & "/" & Date.Today.Year, DateFormat.ShortDate)
-        dtpTo.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' The range starts on the first day of the current month, whatever the culture's date
+        ' order is.
+        dtpFrom.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
+        dtpTo.Value = Date.Today
     End Sub
 
     Private Sub DisplayData()
@@ -146,10 +146,13 @@ Public Class frmDiscountMaster
             itmX.Text = itmT 'Value for first column
 
             For i = 1 To myData.FieldCount - 1
-                ' A null field is skipped rather than added as an empty entry, so the values after
-                ' it move left into earlier columns.
-                If myData.IsDBNull(i) = True Then Continue For
-                itmX.SubItems.Add(myData.GetValue(i))
+                ' A null field is added as an empty entry, so the values after it stay in their
+                ' own columns.
+                If myData.IsDBNull(i) = True Then
+                    itmX.SubItems.Add("")
+                Else
+                    itmX.SubItems.Add(myData.GetValue(i))
+                End If
             Next
             lvTempList.Add(itmX)
         End While
@@ -252,7 +255,7 @@ Public Class frmDiscountMaster
         DisplayData()
     End Sub
 
-    Private Sub cboSName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSName.Click
+    Private Sub cboSName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSName.SelectedIndexChanged, cboSType.SelectedIndexChanged
         DisplayData()
     End Sub
 
@@ -262,7 +265,7 @@ Public Class frmDiscountMaster
         lstProduct.Width = Me.Width - 20
         pnlFilter.Left = lstProduct.Left
         pnlButton.Left = lstProduct.Width - pnlButton.Width
-        pnlFilterDate.Left = (lstProduct.Width / 2) - (pnlButton.Width / 2)
+        pnlFilterDate.Left = (lstProduct.Width / 2) - (pnlFilterDate.Width / 2)
     End Sub
 
     Private Sub txtScan_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtScan.TextChanged
@@ -277,8 +280,8 @@ Public Class frmDiscountMaster
     Private Sub btnDeadstock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeadstock.Click
 
         Dim ds As New DataSet
-        ' This excludes every product that has any sale dated on or before dtpDS.
-        Dim da As New OleDbDataAdapter("SELECT ProductID,Category,Brand,Quantity FROM ProductMaster WHERE ProductID NOT IN (SELECT DISTINCT ProductID FROM SalesDetail,SalesInformation WHERE SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND Date <= CDate(#" & dtpDS.Value.ToString("MM\/dd\/yyyy") & "#))", con)
+        ' This excludes every product that has any sale dated on or after dtpDS.
+        Dim da As New OleDbDataAdapter("SELECT ProductID,Category,Brand,Quantity FROM ProductMaster WHERE ProductID NOT IN (SELECT DISTINCT ProductID FROM SalesDetail,SalesInformation WHERE SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND Date >= CDate(#" & dtpDS.Value.ToString("MM\/dd\/yyyy") & "#))", con)
         da.Fill(ds)
 
         dgvDetails.Rows.Clear()
