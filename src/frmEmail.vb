@@ -126,6 +126,7 @@ Public Class frmEmail
 
             For i As Integer = 1 To myData.FieldCount - 1
                 If myData.IsDBNull(i) Then
+                    lvlsVleItem.SubItems.Add("")
                     Continue For
                 End If
                 lvlsVleItem.SubItems.Add(myData.GetValue(i))
