@@ -102,20 +102,20 @@ Public Class frmFilters
         If FromFill(Index) <> "ALL" Then
             For J = 0 To Index
                 If FromFill(J) <> "ALL" Then
-                    If J = 0 Then FV = FV & ",MainCategory = '" & Replace(FromFill(J), "'", "''") & "'"
-                    If J = 1 Then FV = FV & ",Category = '" & Replace(FromFill(J), "'", "''") & "'"
-                    If J = 2 Then FV = FV & ",Trim(Description) = '" & Replace(FromFill(J), "'", "''") & "'"
-                    If J = 3 Then FV = FV & ",Brand = '" & Replace(FromFill(J), "'", "''") & "'"
-                    If J = 4 Then FV = FV & ",[sSize] = '" & Replace(FromFill(J), "'", "''") & "'"
-                    If J = 5 Then FV = FV & ",Stylecode = '" & Replace(FromFill(J), "'", "''") & "'"
-                    If J = 6 Then FV = FV & ",[Shade] = '" & Replace(FromFill(J), "'", "''") & "'"
+                    If J = 0 Then FV = FV & vbNullChar & "MainCategory = '" & Replace(FromFill(J), "'", "''") & "'"
+                    If J = 1 Then FV = FV & vbNullChar & "Category = '" & Replace(FromFill(J), "'", "''") & "'"
+                    If J = 2 Then FV = FV & vbNullChar & "Trim(Description) = '" & Replace(FromFill(J), "'", "''") & "'"
+                    If J = 3 Then FV = FV & vbNullChar & "Brand = '" & Replace(FromFill(J), "'", "''") & "'"
+                    If J = 4 Then FV = FV & vbNullChar & "[sSize] = '" & Replace(FromFill(J), "'", "''") & "'"
+                    If J = 5 Then FV = FV & vbNullChar & "Stylecode = '" & Replace(FromFill(J), "'", "''") & "'"
+                    If J = 6 Then FV = FV & vbNullChar & "[Shade] = '" & Replace(FromFill(J), "'", "''") & "'"
                 End If
             Next
 
-            ' Each condition starts with a comma, so element 0 of the split is empty and the loop
-            ' starts at 1. For example, ",Category = 'X',Brand = 'Y'" becomes " AND Category = 'X'
-            ' AND Brand = 'Y'".
-            SplitV = Split(FV, ",")
+            ' Each condition starts with a vbNullChar separator, so element 0 of the split is empty
+            ' and the loop starts at 1. For example, conditions Category = 'X' and Brand = 'Y'
+            ' become " AND Category = 'X' AND Brand = 'Y'".
+            SplitV = Split(FV, vbNullChar)
             For J = 1 To UBound(SplitV)
                 MyH = MyH & " AND " & SplitV(J)
             Next
@@ -199,18 +199,18 @@ Public Class frmFilters
 
         For J = 0 To Fv.Count - 1
             If Trim(Fv(J)) <> "ALL" Then
-                If J = 0 Then MyH = MyH & ",MainCategory = '" & Replace(MainCategory, "'", "''") & "'"
-                If J = 1 Then MyH = MyH & ",Category = '" & Replace(Category, "'", "''") & "'"
-                If J = 2 Then MyH = MyH & ",Description = '" & Replace(Description, "'", "''") & "'"
-                If J = 3 Then MyH = MyH & ",Brand = '" & Replace(Brand, "'", "''") & "'"
-                If J = 4 Then MyH = MyH & ",[sSize] = '" & Replace(sSize, "'", "''") & "'"
-                If J = 5 Then MyH = MyH & ",[StyleCode] = '" & Replace(StyleCode, "'", "''") & "'"
-                If J = 6 Then MyH = MyH & ",Shade = '" & Replace(Shade, "'", "''") & "'"
+                If J = 0 Then MyH = MyH & vbNullChar & "MainCategory = '" & Replace(MainCategory, "'", "''") & "'"
+                If J = 1 Then MyH = MyH & vbNullChar & "Category = '" & Replace(Category, "'", "''") & "'"
+                If J = 2 Then MyH = MyH & vbNullChar & "Description = '" & Replace(Description, "'", "''") & "'"
+                If J = 3 Then MyH = MyH & vbNullChar & "Brand = '" & Replace(Brand, "'", "''") & "'"
+                If J = 4 Then MyH = MyH & vbNullChar & "[sSize] = '" & Replace(sSize, "'", "''") & "'"
+                If J = 5 Then MyH = MyH & vbNullChar & "[StyleCode] = '" & Replace(StyleCode, "'", "''") & "'"
+                If J = 6 Then MyH = MyH & vbNullChar & "Shade = '" & Replace(Shade, "'", "''") & "'"
             End If
         Next
 
-        ' Same leading-comma split and " AND " trim as in FilterData.
-        M = Split(MyH, ",")
+        ' Same leading-separator split and " AND " trim as in FilterData.
+        M = Split(MyH, vbNullChar)
         For I = 1 To UBound(M)
             FinalV = FinalV & " AND " & M(I)
         Next
@@ -281,6 +281,8 @@ Public Class frmFilters
                 LIT.Text = ds.Tables(0).Rows(I)("ProductID").ToString
                 LIT.SubItems.Add(ds.Tables(0).Rows(I)("MainCategory").ToString & " " & ds.Tables(0).Rows(I)("Category").ToString & " " & ds.Tables(0).Rows(I)("Brand").ToString & " " & ds.Tables(0).Rows(I)("Description").ToString & " " & ds.Tables(0).Rows(I)("StyleCode").ToString & " " & ds.Tables(0).Rows(I)("Shade").ToString)
                 LIT.SubItems.Add(ds.Tables(0).Rows(I)("Quantity").ToString)
+                LIT.SubItems.Add("")
+                LIT.SubItems.Add("")
                 LIT.SubItems.Add(ds.Tables(0).Rows(I)("Barcode").ToString)
 
                 lblProduct.Text = lblProduct.Text & "," & ds.Tables(0).Rows(I)("ProductID").ToString
