@@ -15,8 +15,8 @@ Public Class frmGraph
             Dim lastDate As Integer = DateTime.DaysInMonth(CInt(Val(cboYear.Text)), cboTransaction.SelectedIndex + 1)
             For I As Integer = 1 To lastDate
                 Dim xDate As Date
-                ' The string is day/month/year, so CDate must run under a day-first culture.
-                xDate = FormatDateTime(CDate(CStr(I) & "/" & CStr(cboTransaction.SelectedIndex + 1) & "/" & cboYear.Text), vbShortDate)
+                ' The date is built from its year, month and day parts, so the culture does not matter.
+                xDate = New Date(CInt(Val(cboYear.Text)), cboTransaction.SelectedIndex + 1, I)
 
                 ' The escaped slash keeps the date literal month-first with "/" separators
                 ' whatever the culture's date separator is.
