@@ -21,6 +21,12 @@ Public Class frmLangConvert
     ''' instead of an INSERT, even if the word was retyped since the click.
     ''' </summary>
     Dim blnEdit As Boolean
+    ''' <summary>
+    ''' The English and Marathi text of the grid row last clicked. An UPDATE finds the stored pair
+    ''' by these values.
+    ''' </summary>
+    Dim strOldEng As String
+    Dim strOldMar As String
     Private Sub Button65_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button65.Click
         ' The key face shows this sign drawn on a sample letter, but only the character appended
         ' here is stored. The string, not the button text, decides the result. The same holds for
@@ -396,8 +402,8 @@ Public Class frmLangConvert
         ' Date.Today stores the date with a midnight time.
         cmd.Parameters.Add("@Date", OleDb.OleDbType.Date).Value = Date.Today
         If blnEdit Then
-            cmd.Parameters.Add("@OldEngWord", OleDb.OleDbType.WChar).Value = Me.txtExpDate.Text
-            cmd.Parameters.Add("@OldMarWord", OleDb.OleDbType.WChar).Value = Me.txtMarathi.Text
+            cmd.Parameters.Add("@OldEngWord", OleDb.OleDbType.WChar).Value = strOldEng
+            cmd.Parameters.Add("@OldMarWord", OleDb.OleDbType.WChar).Value = strOldMar
         End If
         cmd.Connection = con
         cmd.ExecuteNonQuery()
@@ -415,6 +421,7 @@ Public Class frmLangConvert
     ''' handler returns as soon as the worker starts.
     ''' </summary>
     Private Sub btnAdjust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdjust.Click
+        If BackgroundWorker1.IsBusy Then Exit Sub
         mdiMain.PBLoad.Value = 0
         mdiMain.PBLoad.Visible = False
         blnSaved = False
@@ -477,16 +484,15 @@ Public Class frmLangConvert
                     da.Fill(ds)
                     Dim i As Integer
                     wrkCount = 0
-                    mdiMain.lblCount.Text = 0
+                    Me.Invoke(New MethodInvoker(AddressOf ResetCount))
                     For i = 0 To ds.Tables(0).Rows.Count - 1
-                        wrkWord = String.Format("\b{0}\b", UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString)))
+                        wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString))))
                         ' The pattern wraps the English word in \b anchors with IgnoreCase, so
                         ' only whole words match. With EngWord "oil", "HAIR OIL" becomes "HAIR "
-                        ' followed by MarWord, while "OILY" is left alone. EngWord goes into the
-                        ' pattern unescaped, so a character such as "." or "+" in it acts as regex
-                        ' syntax. MarWord is the replacement string, so sequences in it such as
-                        ' "$&" or "$`" are substitution tokens rather than literal text.
-                        wReplace = Regex.Replace(ds.Tables(0).Rows(i).Item("MarCategory").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString), RegexOptions.IgnoreCase)
+                        ' followed by MarWord, while "OILY" is left alone. EngWord is escaped, so
+                        ' a character such as "." or "+" in it matches itself. Every "$" in
+                        ' MarWord is doubled, so it is inserted as literal text.
+                        wReplace = Regex.Replace(ds.Tables(0).Rows(i).Item("MarCategory").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString).Replace("$", "$$"), RegexOptions.IgnoreCase)
                         Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarCategory=@temp WHERE ProductID = @id", con)
                         cmds.Parameters.Clear()
                         cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -496,7 +502,7 @@ Public Class frmLangConvert
                         wrkCount = Val(wrkCount) + 1
                         ' The "NOW:" part shows MarCategory as read before this row's update.
                         wrkMsg = "Finding In Category " & UCase(dts.Tables(0).Rows(ii).Item("EngWord").ToString) & " in " & ds.Tables(0).Rows(i).Item("Category").ToString & " for replacing with " & dts.Tables(0).Rows(ii).Item("MarWord").ToString & "NOW: " & ds.Tables(0).Rows(i).Item("MarCategory").ToString
-                        mdiMain.Refresh()
+                        Me.Invoke(New MethodInvoker(AddressOf RefreshMain))
                     Next i
                     Dim da1 As New OleDb.OleDbDataAdapter("SELECT BRAND,ProductID,MarBRAND FROM ProductMaster WHERE BRAND Like @word", con)
                     da1.SelectCommand.Parameters.AddWithValue("@word", "%" & UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString)) & "%")
@@ -504,8 +510,8 @@ Public Class frmLangConvert
                     da1.Fill(ds1)
                     wrkCount = 0
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
-                        wrkWord = String.Format("\b{0}\b", UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString)))
-                        wReplace = Regex.Replace(ds1.Tables(0).Rows(i).Item("MarBRand").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString), RegexOptions.IgnoreCase)
+                        wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString))))
+                        wReplace = Regex.Replace(ds1.Tables(0).Rows(i).Item("MarBRand").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString).Replace("$", "$$"), RegexOptions.IgnoreCase)
                         Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarBrand=@temp WHERE ProductID = @id", con)
                         cmds.Parameters.Clear()
                         cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -514,7 +520,7 @@ Public Class frmLangConvert
                         cmds.Dispose()
                         wrkCount = Val(wrkCount) + 1
                         wrkMsg = "Finding In Brand " & UCase(dts.Tables(0).Rows(ii).Item("EngWord").ToString) & " in " & ds1.Tables(0).Rows(i).Item("Brand").ToString & " for replacing with " & dts.Tables(0).Rows(ii).Item("MarWord").ToString & "NOW: " & ds1.Tables(0).Rows(i).Item("MarBrand").ToString
-                        mdiMain.Refresh()
+                        Me.Invoke(New MethodInvoker(AddressOf RefreshMain))
                     Next i
 
                     Dim da2 As New OleDb.OleDbDataAdapter("SELECT Description,ProductID,MarDescription FROM ProductMaster WHERE Description Like @word", con)
@@ -524,8 +530,8 @@ Public Class frmLangConvert
                     Dim j As Integer
                     wrkCount = 0
                     For j = 0 To ds2.Tables(0).Rows.Count - 1
-                        wrkWord = String.Format("\b{0}\b", UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString)))
-                        wReplace = Regex.Replace(ds2.Tables(0).Rows(j).Item("MarDescription").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString), RegexOptions.IgnoreCase)
+                        wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString))))
+                        wReplace = Regex.Replace(ds2.Tables(0).Rows(j).Item("MarDescription").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString).Replace("$", "$$"), RegexOptions.IgnoreCase)
                         Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarDescription=@temp WHERE ProductID = @id", con)
                         cmds.Parameters.Clear()
                         cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -543,8 +549,8 @@ Public Class frmLangConvert
                     Dim k As Integer
                     wrkCount = 0
                     For k = 0 To ds3.Tables(0).Rows.Count - 1
-                        wrkWord = String.Format("\b{0}\b", UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString)))
-                        wReplace = Regex.Replace(ds3.Tables(0).Rows(k).Item("MarSize").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString), RegexOptions.IgnoreCase)
+                        wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(dts.Tables(0).Rows(ii).Item("EngWord").ToString))))
+                        wReplace = Regex.Replace(ds3.Tables(0).Rows(k).Item("MarSize").ToString, wrkWord, Trim(dts.Tables(0).Rows(ii).Item("MarWord").ToString).Replace("$", "$$"), RegexOptions.IgnoreCase)
                         ' Unlike the other three fields, a write happens here only when the new
                         ' MarSize differs from the English Size text, and wrkCount counts only
                         ' those writes.
@@ -578,13 +584,13 @@ Public Class frmLangConvert
             Dim i As Integer
             wrkCount = 0
             For i = 0 To dts.Tables(0).Rows.Count - 1
-                Dim wrking = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
+                Dim wrking = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
                 ' This branch starts from the English Category text, not from MarCategory. The
                 ' stored result therefore holds only this one word's replacement and overwrites
                 ' whatever MarCategory held before. Example: Category "HAIR OIL" with the pair oil
                 ' to X gives MarCategory "HAIR X". Adjust works from the Mar* columns, so it lays
                 ' the full list on top of this result.
-                wReplace = Regex.Replace(dts.Tables(0).Rows(i).Item("Category").ToString, wrking, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+                wReplace = Regex.Replace(dts.Tables(0).Rows(i).Item("Category").ToString, wrking, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarCategory=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -610,8 +616,8 @@ Public Class frmLangConvert
             wrkCount = 0
             For j = 0 To ds1.Tables(0).Rows.Count - 1
                 Dim wReplace1 As String
-                Dim wrking1 = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-                wReplace1 = Regex.Replace(ds1.Tables(0).Rows(j).Item("Brand").ToString, wrking1, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+                Dim wrking1 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+                wReplace1 = Regex.Replace(ds1.Tables(0).Rows(j).Item("Brand").ToString, wrking1, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarBrand=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace1
@@ -632,8 +638,8 @@ Public Class frmLangConvert
             wrkCount = 0
             For k = 0 To ds2.Tables(0).Rows.Count - 1
                 Dim wReplace2 As String
-                Dim wrking2 = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-                wReplace2 = Regex.Replace(ds2.Tables(0).Rows(k).Item("Description").ToString, wrking2, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+                Dim wrking2 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+                wReplace2 = Regex.Replace(ds2.Tables(0).Rows(k).Item("Description").ToString, wrking2, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarDescription=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace2
@@ -654,8 +660,8 @@ Public Class frmLangConvert
             wrkCount = 0
             For l = 0 To ds3.Tables(0).Rows.Count - 1
                 Dim wReplace3 As String
-                Dim wrking3 = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-                wReplace3 = Regex.Replace(ds3.Tables(0).Rows(l).Item("sSize").ToString, wrking3, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+                Dim wrking3 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+                wReplace3 = Regex.Replace(ds3.Tables(0).Rows(l).Item("sSize").ToString, wrking3, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarSize=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace3
@@ -683,7 +689,19 @@ Public Class frmLangConvert
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            mdiMain.PBLoad.Value = 0
+            mdiMain.PBLoad.Visible = False
+            MsgBox(e.Error.Message)
+        End If
+    End Sub
 
+    Private Sub ResetCount()
+        mdiMain.lblCount.Text = 0
+    End Sub
+
+    Private Sub RefreshMain()
+        mdiMain.Refresh()
     End Sub
 
     Private Sub Button75_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button75.Click
@@ -704,7 +722,7 @@ Public Class frmLangConvert
             Dim strPrompt = "really delete row?"
             Dim strButtons As MessageBoxButtons = MessageBoxButtons.OKCancel
             Dim iResult As DialogResult = MessageBox.Show(strPrompt, strTitle, strButtons)
-            If iResult = Windows.Forms.DialogResult.OK Then
+            If iResult = Windows.Forms.DialogResult.OK AndAlso Me.dgvDetails.Rows(Me.dgvDetails.CurrentRow.Index).Cells("ID").Value IsNot Nothing Then
 
                 Dim cmd As New OleDb.OleDbCommand
                 ' Parameters are bound by position, so the AddWithValue order must stay ID,
@@ -731,6 +749,8 @@ Public Class frmLangConvert
     Private Sub dgvDetails_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDetails.CellContentClick
         txtExpDate.Text = Me.dgvDetails.Rows(Me.dgvDetails.CurrentRow.Index).Cells("English").Value
         txtMarathi.Text = Me.dgvDetails.Rows(Me.dgvDetails.CurrentRow.Index).Cells("Marathi").Value
+        strOldEng = txtExpDate.Text
+        strOldMar = txtMarathi.Text
         blnEdit = True
 
     End Sub
@@ -769,8 +789,8 @@ Public Class frmLangConvert
         cmd.Parameters.Add("@MarWord", OleDb.OleDbType.WChar).Value = Me.txtMarathi.Text
         cmd.Parameters.Add("@Date", OleDb.OleDbType.Date).Value = Date.Today
         If blnEdit Then
-            cmd.Parameters.Add("@OldEngWord", OleDb.OleDbType.WChar).Value = Me.txtExpDate.Text
-            cmd.Parameters.Add("@OldMarWord", OleDb.OleDbType.WChar).Value = Me.txtMarathi.Text
+            cmd.Parameters.Add("@OldEngWord", OleDb.OleDbType.WChar).Value = strOldEng
+            cmd.Parameters.Add("@OldMarWord", OleDb.OleDbType.WChar).Value = strOldMar
         End If
         cmd.Connection = con
         cmd.ExecuteNonQuery()
@@ -792,8 +812,8 @@ Public Class frmLangConvert
         mdiMain.PBLoad.Maximum = ds.Tables(0).Rows.Count
         mdiMain.lblCount.Text = 0
         For i = 0 To ds.Tables(0).Rows.Count - 1
-            wrkWord = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-            wReplace = Regex.Replace(UCase(ds.Tables(0).Rows(i).Item("MarAuthor").ToString), wrkWord, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+            wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+            wReplace = Regex.Replace(ds.Tables(0).Rows(i).Item("MarAuthor").ToString, wrkWord, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
             ' Rows are keyed by author text, not by an ID, so every row with that author in any
             ' letter case receives this value. Where several rows share an author, the last one
             ' processed decides.
@@ -822,8 +842,8 @@ Public Class frmLangConvert
         mdiMain.PBLoad.Maximum = ds1.Tables(0).Rows.Count
         mdiMain.lblCount.Text = 0
         For j = 0 To ds1.Tables(0).Rows.Count - 1
-            wrkWord = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-            wReplace = Regex.Replace(UCase(ds1.Tables(0).Rows(j).Item("MarPublisher").ToString), wrkWord, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+            wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+            wReplace = Regex.Replace(ds1.Tables(0).Rows(j).Item("MarPublisher").ToString, wrkWord, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
             Dim cmds As New OleDb.OleDbCommand("UPDATE LibraryMaster SET MarPublisher=@temp WHERE UCASE(Publisher) = @key", con)
             cmds.Parameters.Clear()
             cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -847,8 +867,8 @@ Public Class frmLangConvert
         mdiMain.PBLoad.Maximum = ds2.Tables(0).Rows.Count
         mdiMain.lblCount.Text = 0
         For k = 0 To ds2.Tables(0).Rows.Count - 1
-            wrkWord = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-            wReplace = Regex.Replace(UCase(ds2.Tables(0).Rows(k).Item("MarBook").ToString), wrkWord, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+            wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+            wReplace = Regex.Replace(ds2.Tables(0).Rows(k).Item("MarBook").ToString, wrkWord, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
             Dim cmds As New OleDb.OleDbCommand("UPDATE LibraryMaster SET MarBook=@temp WHERE UCASE(Book) = @key", con)
             cmds.Parameters.Clear()
             cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -871,8 +891,8 @@ Public Class frmLangConvert
         mdiMain.PBLoad.Maximum = ds3.Tables(0).Rows.Count
         mdiMain.lblCount.Text = 0
         For l = 0 To ds3.Tables(0).Rows.Count - 1
-            wrkWord = String.Format("\b{0}\b", UCase(Trim(txtExpDate.Text)))
-            wReplace = Regex.Replace(UCase(ds3.Tables(0).Rows(l).Item("MarYear").ToString), wrkWord, Trim(txtMarathi.Text), RegexOptions.IgnoreCase)
+            wrkWord = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+            wReplace = Regex.Replace(ds3.Tables(0).Rows(l).Item("MarYear").ToString, wrkWord, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
             Dim cmds As New OleDb.OleDbCommand("UPDATE LibraryMaster SET MarYear=@temp WHERE UCASE([Year]) = @key", con)
             cmds.Parameters.Clear()
             cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
