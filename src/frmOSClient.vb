@@ -49,6 +49,11 @@ Public Class frmOSClient
         ElseIf cboStatus.Text = "ALL" Then
             strSQL = "SELECT [Date],InvoiceNo,[Discount],[Grandtotal],[Paid],[Balance] FROM SalesInformation WHERE [Name]=? Order By [Date] Desc"
         End If
+        If strSQL = "" Then
+            lstProduct.Items.Clear()
+            lblBalance.Text = 0
+            Exit Sub
+        End If
         Dim da As New OleDb.OleDbDataAdapter(strSQL, con)
         da.SelectCommand.Parameters.AddWithValue("@Name", cboName.Text)
         Dim ds As New DataSet
@@ -263,11 +268,11 @@ Public Class frmOSClient
             If Val(lvPartPayment.Items(c).SubItems(5).Text) <> 0 Then
                 SaveDetails("VendorOSDetail", "iRNo,iTransaction,cGrandtotal,cBalance,cAmount", lblRNo.Text & "~" & lvPartPayment.Items(c).SubItems(2).Text & "~" & lvPartPayment.Items(c).SubItems(3).Text & "~" & lvPartPayment.Items(c).SubItems(4).Text & "~" & lvPartPayment.Items(c).SubItems(5).Text)
                 Dim cmdUpd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                cmdUpd.CommandText = "UPDATE SalesInformation SET Paid=@Paid,Balance=@Balance WHERE InvoiceNo=@InvoiceNo"
-                ' The new Paid is the Paid loaded with the list plus this allocation. Balance is
-                ' taken from Est.Bal rather than recomputed from the database.
-                cmdUpd.Parameters.Add("@Paid", OleDb.OleDbType.Currency).Value = Val(lvPartPayment.Items(c).SubItems(7).Text) + Val(lvPartPayment.Items(c).SubItems(5).Text)
-                cmdUpd.Parameters.Add("@Balance", OleDb.OleDbType.Currency).Value = Val(lvPartPayment.Items(c).SubItems(6).Text)
+                cmdUpd.CommandText = "UPDATE SalesInformation SET Paid=Paid+@Paid,Balance=Balance-@Balance WHERE InvoiceNo=@InvoiceNo"
+                ' This allocation is added to the stored Paid and taken off the stored Balance,
+                ' the same amounts a delete later moves back.
+                cmdUpd.Parameters.Add("@Paid", OleDb.OleDbType.Currency).Value = Val(lvPartPayment.Items(c).SubItems(5).Text)
+                cmdUpd.Parameters.Add("@Balance", OleDb.OleDbType.Currency).Value = Val(lvPartPayment.Items(c).SubItems(5).Text)
                 cmdUpd.Parameters.AddWithValue("@InvoiceNo", lvPartPayment.Items(c).SubItems(2).Text)
                 cmdUpd.Connection = con
                 cmdUpd.ExecuteNonQuery()
@@ -283,10 +288,11 @@ Public Class frmOSClient
         MsgBox("Record Saved,")
         pnlPartPayment.Visible = False
         ShowBill()
+        PartPayment()
     End Sub
 
     Private Sub lvDetails_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles lvDetails.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso lvDetails.SelectedItems.Count > 0 Then
             Dim caption As String = "Confirm"
             Dim message As String = "Really Delete This Details?"
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OKCancel
@@ -321,7 +327,7 @@ Public Class frmOSClient
                 If lvDetails.SelectedItems(0).SubItems(3).Text = "CASH" Then
                     DeleteDetails("Expenses", "Details='" & Val(lvDetails.SelectedItems(0).Text) & "' AND Account='SALE OUTSTANDING' AND OB=0 AND CashIn=1")
                 End If
-                SaveEntries(lblRNo.Text, "Sale OutstandingEntry Deleted. At " & FormatDateTime(Date.Today, DateFormat.ShortDate) & ": " & FormatDateTime(TimeOfDay.ToString(), DateFormat.ShortTime), "VendorOS")
+                SaveEntries(lvDetails.SelectedItems(0).Text, "Sale OutstandingEntry Deleted. At " & FormatDateTime(Date.Today, DateFormat.ShortDate) & ": " & FormatDateTime(TimeOfDay.ToString(), DateFormat.ShortTime), "VendorOS")
             End If
         End If
     End Sub
