@@ -116,17 +116,17 @@ Partial Public Class frmPacking
             End If
         Next
         For j = 0 To i
-            ' Each clause is written with a leading comma, so the Split below yields an empty
-            ' first element. That is why the joining loop starts at 1.
-            If j = 0 Then strWhere = strWhere & ",MainCategory = '" & strVals(j) & "'"
-            If j = 1 Then strWhere = strWhere & ",Category = '" & strVals(j) & "'"
-            If j = 2 Then strWhere = strWhere & ",Trim(Brand) = '" & strVals(j) & "'"
-            If j = 3 Then strWhere = strWhere & ",Description = '" & strVals(j) & "'"
-            If j = 4 Then strWhere = strWhere & ",sSize = '" & strVals(j) & "'"
-            If j = 5 Then strWhere = strWhere & ",StyleCode = '" & strVals(j) & "'"
-            If j = 6 Then strWhere = strWhere & ",Shade = '" & strVals(j) & "'"
+            ' Each clause is written with a leading null character, so the Split below yields an
+            ' empty first element. That is why the joining loop starts at 1.
+            If j = 0 Then strWhere = strWhere & vbNullChar & "MainCategory = '" & strVals(j) & "'"
+            If j = 1 Then strWhere = strWhere & vbNullChar & "Category = '" & strVals(j) & "'"
+            If j = 2 Then strWhere = strWhere & vbNullChar & "Trim(Brand) = '" & strVals(j) & "'"
+            If j = 3 Then strWhere = strWhere & vbNullChar & "Description = '" & strVals(j) & "'"
+            If j = 4 Then strWhere = strWhere & vbNullChar & "sSize = '" & strVals(j) & "'"
+            If j = 5 Then strWhere = strWhere & vbNullChar & "StyleCode = '" & strVals(j) & "'"
+            If j = 6 Then strWhere = strWhere & vbNullChar & "Shade = '" & strVals(j) & "'"
         Next
-        strFil = Split(strWhere, ",")
+        strFil = Split(strWhere, vbNullChar)
         For j = 1 To UBound(strFil)
             strFilters = strFilters & " AND " & strFil(j)
         Next
