@@ -56,10 +56,10 @@ Partial Public Class frmPacking
                         LData = LData.Substring(3)
                         Dim TimesToRepeat As Integer = 0
                         ' Labels per row are Quantity divided by LCols, using LCols from the first
-                        ' setting row only, so it must be non-zero. An even or exactly-1 quotient
+                        ' setting row only, so it must be non-zero. A whole-number quotient
                         ' is used as is. Any other quotient gets 0.5 added and is rounded on
                         ' assignment to Integer, so 5 with LCols 2 gives 3.
-                        If (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) Mod 2 = 0 Or (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) = 1 Then
+                        If (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) Mod 1 = 0 Or (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) = 1 Then
                             TimesToRepeat = (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString))
                         Else
                             TimesToRepeat = Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString) + 0.5
@@ -80,6 +80,7 @@ Partial Public Class frmPacking
                     Dim ds1 As New DataSet
                     da1.Fill(ds1)
                     Dim NoofRows As Integer = ds1.Tables(0).Rows.Count - 1
+                    LData = ""
                     For DS1RowCounter As Integer = 0 To NoofRows
                         For ColCtr As Integer = 0 To ColumnCount
                             LData &= "/~\" & ds1.Tables(0).Rows(DS1RowCounter)(ColCtr).ToString
@@ -152,7 +153,7 @@ Partial Public Class frmPacking
         If dgvDetails.Item("PrintBarcode", e.RowIndex).Value = "YES" Then
             Dim RowCounter As Integer = e.RowIndex
             strSettingName = GetColumnData("BarcodeSetting", "CompanyName", "CompanyID=" & strCompanyID & "")
-            Dim da As New OleDb.OleDbDataAdapter("SELECT LinkedTo,DType FROM BarcodeSetting WHERE SettingName=? AND (DType='TEXTDATA' OR DType='BARCODE')", con)
+            Dim da As New OleDb.OleDbDataAdapter("SELECT LinkedTo,DType FROM BarcodeSetting WHERE SettingName=? AND (DType='TEXTDATA' OR DType='BARCODE') ORDER BY SrNo", con)
             da.SelectCommand.Parameters.AddWithValue("?", strSettingName & "")
             Dim ds As New DataSet
             da.Fill(ds)
@@ -161,12 +162,13 @@ Partial Public Class frmPacking
             For s As Integer = 0 To ds.Tables(0).Rows.Count - 1
                 strField &= "," & ds.Tables(0).Rows(s)(0).ToString
             Next
+            If strField = "" Then Exit Sub
             strField = strField.Substring(1)
 
             If Val(CType(dgvDetails.Rows(RowCounter).Cells("Quantity").Value, Object)) <> 0 Then
                 blnBarcode = True
                 If SerialnEAN And Not UseSerialNo Then
-                    strSQL = "SELECT " & strField & " FROM PackDetail WHERE ProductID=? AND PackNo=? AND SrNo=?"
+                    strSQL = "SELECT " & strField & " FROM PackDetail,ProductPriceList WHERE PackDetail.ProductID=ProductPriceList.ProductID AND PackDetail.ProductID=? AND PackNo=? AND SrNo=?"
                     Dim da1 As New OleDb.OleDbDataAdapter(strSQL, con)
                     da1.SelectCommand.Parameters.AddWithValue("?", dgvDetails.Item("ProductID", e.RowIndex).Value & "")
                     da1.SelectCommand.Parameters.AddWithValue("?", Val(cboPackNo.Text))
@@ -201,6 +203,7 @@ Partial Public Class frmPacking
                     Dim ds1 As New DataSet
                     da1.Fill(ds1)
                     Dim NoofRows As Integer = ds1.Tables(0).Rows.Count - 1
+                    LData = ""
                     For DS1RowCounter As Integer = 0 To NoofRows
                         For ColCtr As Integer = 0 To ColumnCount
                             LData &= "/~\" & ds1.Tables(0).Rows(DS1RowCounter)(ColCtr).ToString
