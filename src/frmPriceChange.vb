@@ -87,6 +87,10 @@ Public Class frmPriceChange
         Return ds.Tables(0).Rows(0)(0).ToString()
     End Function
 
+    Private Function SqlText(ByVal v As Object) As String
+        Return Convert.ToString(v).Replace("'", "''")
+    End Function
+
     Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         Me.Close()
 
@@ -98,7 +102,7 @@ Public Class frmPriceChange
     Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         For i As Integer = 0 To dgvScan.RowCount - 1
             If dgvScan.Item("ProductID", i).Value <> "" Then
-                Dim intCount As Integer = GetColumnData("COUNT(*)", "PriceChange", "Transaction=" & cboTransaction.Text & " AND ProductID='" & dgvScan.Item("ProductID", i).Value & "' AND SerialNo='" & dgvScan.Item("SerialNo", i).Value & "'")
+                Dim intCount As Integer = GetColumnData("COUNT(*)", "PriceChange", "Transaction=" & Val(cboTransaction.Text) & " AND ProductID='" & SqlText(dgvScan.Item("ProductID", i).Value) & "' AND SerialNo='" & SqlText(dgvScan.Item("SerialNo", i).Value) & "'")
 
                 If intCount = 0 Then
                     SaveDetails("PriceChange", _
@@ -108,7 +112,7 @@ Public Class frmPriceChange
                 Else
                     UpdateDetails("PriceChange", "cMRP,cChanged", _
                                   dgvScan.Item("MRP", i).Value & "~" & dgvScan.Item("ChangedTo", i).Value, _
-                                   "Transaction=" & cboTransaction.Text & " AND ProductID='" & dgvScan.Item("ProductID", i).Value & "' AND SerialNo='" & dgvScan.Item("SerialNo", i).Value & "'")
+                                   "Transaction=" & Val(cboTransaction.Text) & " AND ProductID='" & SqlText(dgvScan.Item("ProductID", i).Value) & "' AND SerialNo='" & SqlText(dgvScan.Item("SerialNo", i).Value) & "'")
                 End If
             End If
         Next
@@ -200,7 +204,7 @@ Public Class frmPriceChange
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OKCancel
             Dim i As Integer = sender.CurrentRow.Index
             If MessageBox.Show(message, title, buttons) = DialogResult.OK Then
-                DeleteDetails("PriceChange", "Transaction=" & cboTransaction.Text & " AND ProductID='" & dgvScan.Item("ProductID", i).Value & "' AND SerialNo='" & dgvScan.Item("SerialNo", i).Value & "'")
+                DeleteDetails("PriceChange", "Transaction=" & Val(cboTransaction.Text) & " AND ProductID='" & SqlText(dgvScan.Item("ProductID", i).Value) & "' AND SerialNo='" & SqlText(dgvScan.Item("SerialNo", i).Value) & "'")
                 SaveEntries(cboTransaction.Text, _
                                "Item Deleted: " & dgvScan.Rows(i).Cells("ProductID").Value & dgvScan.Rows(i).Cells("SerialNo").Value, "PriceChange")
 
@@ -218,7 +222,7 @@ Public Class frmPriceChange
         Dim buttons As MessageBoxButtons = MessageBoxButtons.OKCancel
         Dim result As DialogResult = MessageBox.Show(message, title, buttons)
         If result = DialogResult.OK Then
-            DeleteDetails("PriceChange", "Transaction=" & cboTransaction.Text)
+            DeleteDetails("PriceChange", "Transaction=" & Val(cboTransaction.Text))
 
             SaveEntries(cboTransaction.Text, _
                     "Price Change Deleted: " & cboTransaction.Text, "PriceChange")
@@ -245,9 +249,10 @@ Public Class frmPriceChange
                 strColName = strColName & "," & ds.Tables(0).Rows(j).Item(0).ToString
             Next
 
+            If strColName = "" Then Exit Sub
             strColName = strColName.Substring(1)
             blnBarcode = True
-            strSQL = "SELECT " & strColName & " FROM StockSerialNo WHERE ProductID='" & dgvScan.Item("ProductID", i).Value & "' AND SerialNo='" & dgvScan.Item("SerialNo", i).Value & "'"
+            strSQL = "SELECT " & strColName & " FROM StockSerialNo WHERE ProductID='" & SqlText(dgvScan.Item("ProductID", i).Value) & "' AND SerialNo='" & SqlText(dgvScan.Item("SerialNo", i).Value) & "'"
 
             Dim cmd1 As New OleDb.OleDbDataAdapter(strSQL, con)
             Dim ds1 As New DataSet
