@@ -53,6 +53,7 @@ Public Class frmPriceList
             lvs.Text = lsv
             For i As Integer = 1 To (myData.FieldCount - 1)
                 If myData.IsDBNull(i) Then
+                    lvs.SubItems.Add("")
                 Else
                     lvs.SubItems.Add(myData.GetValue(i))
                 End If
@@ -120,6 +121,10 @@ Public Class frmPriceList
 
         Dim cmd As New OleDb.OleDbCommand
         cmd = New OleDb.OleDbCommand
+        If lblProductID.Text = "" OrElse lblProductID.Text = "0" Then
+            MsgBox("Please scan a valid product.")
+            Exit Sub
+        End If
         Call SaveDetails("ProductPriceList", "iPNo,wProductID,cPurRate,cMRP,cShopSale", GetID("ProductPriceList", "PNo", "") & "~" & lblProductID.Text & "~" & txtPurRate.Text & "~" & txtMRP.Text & "~" & txtShopSale.Text)
         MsgBox("New Details has been created successfully.")
         pnlEntry.Visible = False
@@ -156,12 +161,9 @@ Public Class frmPriceList
             Dim result As DialogResult = MessageBox.Show(message, caption, buttons)
             If (result = DialogResult.OK) Then
                 Dim cmd As New OleDb.OleDbCommand
-                cmd.CommandText = "DELETE FROM ProductPriceList WHERE ProductID=? AND PurRate=? AND MRP=? AND ShopSale=?"
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@ProductID", lstProduct.SelectedItems(0).Text)
-                cmd.Parameters.AddWithValue("@PurRate", CDec(lstProduct.SelectedItems(0).SubItems(2).Text))
-                cmd.Parameters.AddWithValue("@MRP", CDec(lstProduct.SelectedItems(0).SubItems(3).Text))
-                cmd.Parameters.AddWithValue("@ShopSale", CDec(lstProduct.SelectedItems(0).SubItems(4).Text))
+                cmd.CommandText = "DELETE FROM ProductPriceList WHERE ProductID=? AND " & PriceClause(cmd, "PurRate", lstProduct.SelectedItems(0).SubItems(2).Text) & " AND " & PriceClause(cmd, "MRP", lstProduct.SelectedItems(0).SubItems(3).Text) & " AND " & PriceClause(cmd, "ShopSale", lstProduct.SelectedItems(0).SubItems(4).Text)
                 cmd.Connection = con
                 cmd.ExecuteNonQuery()
                 MsgBox("Deleted")
@@ -169,6 +171,11 @@ Public Class frmPriceList
             End If
         End If
     End Sub
+    Private Function PriceClause(ByVal cmd As OleDb.OleDbCommand, ByVal col As String, ByVal txt As String) As String
+        If txt = "" Then Return col & " IS NULL"
+        cmd.Parameters.AddWithValue("@" & col, CDec(txt))
+        Return col & "=?"
+    End Function
     Private Sub cntrl_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScan.GotFocus, txtMRP.GotFocus, txtPurRate.GotFocus, txtShopSale.GotFocus
         Call BackColorG(sender)
         sender.SelectionStart = 0
