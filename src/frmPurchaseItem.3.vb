@@ -77,9 +77,9 @@ Partial Public Class frmPurchaseItem
                     SaveDetails("ProductPriceList", "iPNo,wProductID,cPurRate,cMRP,cShopSale,iTransaction,wBillDate,wTax,wBarcode,wSGST", GetID("ProductPriceList", "PNo", "") & "~" & ProductID & "~" & Val(txtPrice.Text) & "~" & Val(txtMRP.Text) & "~" & Val(txtShopSale.Text) & "~" & cboTransaction.Text & "~" & dtpDate.Value & "~" & cboTaxPer.Text & "~" & txtBarcode.Text.Trim & "~" & cboSGST.Text)
                 Else
                     lblPID.Text = GetColumnData("PNo", "ProductPriceList", "ProductID='" & SqlLiteral(ProductID) & "' AND Barcode='" & SqlLiteral(txtBarcode.Text.Trim) & "' AND PurRate=" & Val(txtPrice.Text) & " AND MRP=" & Val(txtMRP.Text) & " AND ShopSale=" & Val(txtShopSale.Text) & "")
-                    ' This update matches only product and shop sale rate, so every barcode of the
-                    ' product at that rate is rewritten.
-                    UpdateDetails("ProductPriceList", "cPurRate,cMRP,cShopSale,iTransaction,wBillDate,wTax,wSGST", txtPrice.Text & "~" & txtMRP.Text & "~" & txtShopSale.Text & "~" & cboTransaction.Text & "~" & dtpDate.Value & "~" & cboTaxPer.Text & "~" & cboSGST.Text, "ProductID='" & SqlLiteral(ProductID) & "' AND ShopSale=" & Val(txtShopSale.Text) & "")
+                    ' This update matches product, barcode and shop sale rate, so only this
+                    ' barcode's row at that rate is rewritten.
+                    UpdateDetails("ProductPriceList", "cPurRate,cMRP,cShopSale,iTransaction,wBillDate,wTax,wSGST", txtPrice.Text & "~" & txtMRP.Text & "~" & txtShopSale.Text & "~" & cboTransaction.Text & "~" & dtpDate.Value & "~" & cboTaxPer.Text & "~" & cboSGST.Text, "ProductID='" & SqlLiteral(ProductID) & "' AND Barcode='" & SqlLiteral(txtBarcode.Text.Trim) & "' AND ShopSale=" & Val(txtShopSale.Text) & "")
                 End If
 
             End If
