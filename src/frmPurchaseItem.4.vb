@@ -247,9 +247,9 @@ Partial Public Class frmPurchaseItem
             Do While reader.Read
                 txtAddress.Text = reader.Item(0).ToString
             Loop
-            reader.Close()
-            cmd.Dispose()
         End If
+        reader.Close()
+        cmd.Dispose()
         BackColorL(txtName)
     End Sub
     Private Sub cntrl_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrice.GotFocus, txtMRP.GotFocus, txtShopSale.GotFocus, txtTax.GotFocus, txtDisc.GotFocus, txtDiscPer.GotFocus, _
