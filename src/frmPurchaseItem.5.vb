@@ -62,7 +62,7 @@ Partial Public Class frmPurchaseItem
             adp.SelectCommand.Parameters.Add("@ProductID", OleDbType.VarWChar).Value = "" & dgvDetails.Rows(iLoop).Cells("ProductID").Value
             Dim ds As New DataSet
             adp.Fill(ds)
-            If ds.Tables(0).Rows.Count = 0 Then Exit Sub
+            If ds.Tables(0).Rows.Count > 0 Then
             Dim iSNo As Integer
             For iSNo = 0 To ds.Tables(0).Rows.Count - 1
                 dgvSrNo.Item("SN", iSNo).Value = iSNo + 1
@@ -70,6 +70,7 @@ Partial Public Class frmPurchaseItem
                 dgvSrNo.Item("IMEI2", iSNo).Value = ds.Tables(0).Rows(iSNo).Item(1).ToString
                 dgvSrNo.RowCount = dgvSrNo.RowCount + 1
             Next iSNo
+            End If
         End If
         btnDeletePart.Enabled = True
         btnSavePart.Text = "&Save"
@@ -107,7 +108,7 @@ Partial Public Class frmPurchaseItem
             .Clear()
             .View = View.Details
             .FullRowSelect = True : .GridLines = True
-            .Font.Bold.Equals(True) : .Font.Size.Equals(6)
+            .Font = New Font(.Font.FontFamily, 6, FontStyle.Bold)
             .ForeColor = Color.Maroon
             .Columns.Add("Name", 120, HorizontalAlignment.Center)
             .Columns.Add("BillNo", 70, HorizontalAlignment.Center)
@@ -190,7 +191,7 @@ Partial Public Class frmPurchaseItem
             icmd.Dispose()
             icmd.CommandText = "UPDATE ProductMaster SET Quantity= Quantity - @Quantity WHERE ProductID=@ProductID"
             icmd.Parameters.Clear()
-            icmd.Parameters.Add("@Quantity", OleDbType.Currency).Value = Val(txtQuantity.Text)
+            icmd.Parameters.Add("@Quantity", OleDbType.Currency).Value = Val(txtQuantity.Text) + Val(txtFreeQty.Text)
             icmd.Parameters.Add("@ProductID", OleDbType.VarWChar).Value = "" & strProductID
             icmd.Connection = con
             icmd.ExecuteNonQuery()
