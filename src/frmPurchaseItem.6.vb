@@ -25,6 +25,7 @@ Partial Public Class frmPurchaseItem
             Next
             ' Removes the leading comma. This needs at least one setting row, because Substring(1)
             ' on an empty string throws.
+            If ItemsData = "" Then Exit Sub
             ItemsData = ItemsData.Substring(1)
 
             If Val(dgvDetails.Rows.Item(e.RowIndex).Cells("Quantity").Value) <> 0 Then
@@ -38,6 +39,7 @@ Partial Public Class frmPurchaseItem
                     daPrint.SelectCommand.Parameters.AddWithValue("@ShopSale", Val(dgvDetails.Item("Sale", e.RowIndex).Value))
                     Dim dsPrint As DataSet = New DataSet
                     daPrint.Fill(dsPrint)
+                    If dsPrint.Tables(0).Rows.Count = 0 Then blnBarcode = False : Exit Sub
                     LData = ""
                     For C1 = 0 To ColumnCounts
                         ' Fields are joined with "/~\" and Substring(3) removes the leading
@@ -62,6 +64,7 @@ Partial Public Class frmPurchaseItem
                     daPrint.SelectCommand.Parameters.AddWithValue("@JobSrNo", Val(dgvDetails.Item("SrNo", e.RowIndex).Value))
                     Dim dsPrint As DataSet = New DataSet
                     daPrint.Fill(dsPrint)
+                    LData = ""
                     For iCount = 0 To dsPrint.Tables(0).Rows.Count - 1
                         For C1 = 0 To ColumnCounts
                             LData = LData & "/~\" & dsPrint.Tables(0).Rows(iCount)(C1).ToString
