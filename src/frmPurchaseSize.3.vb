@@ -15,7 +15,7 @@ Partial Public Class frmPurchaseSize
         cmd.Dispose()
         For i = 0 To dgvSize.RowCount - 1
             For j = 3 To dgvSize.ColumnCount - 11
-                If dgvSize.Rows(i).Cells(j).Value <> 0 Then
+                If Val(Convert.ToString(dgvSize.Rows(i).Cells(j).Value)) <> 0 Then
                     strProductID = 0
                     Dim cmdFind As New OleDbCommand("SELECT ProductID FROM ProductMaster WHERE MainCategory=@MainCategory AND Category=@Category AND Brand=@Brand AND [Description]=@Description AND StyleCode=@StyleCode AND Shade=@Shade AND sSize=@sSize AND Barcode=@Barcode", con)
                     cmdFind.Parameters.AddWithValue("@MainCategory", cboMain.Text)
@@ -28,7 +28,7 @@ Partial Public Class frmPurchaseSize
                     cmdFind.Parameters.AddWithValue("@Barcode", txtShortName.Text)
                     strProductID = Convert.ToString(cmdFind.ExecuteScalar())
                     cmdFind.Dispose()
-                    If Val(strProductID) = 0 Then
+                    If String.IsNullOrEmpty(strProductID) Then
                         If CInt(Val(GetColumnData("DifferSerial", "CompanySetup", "CompanyID=" & strCompanyID & ""))) = 0 Then
                             strProductID = Format(GetID("ProductMaster", "ProductID", ""), "000000")
                         Else
@@ -95,8 +95,8 @@ Partial Public Class frmPurchaseSize
                     For j = 0 To DSElement.Tables(0).Rows.Count - 1
                         strElementNames = strElementNames & "," & DSElement.Tables(0).Rows(j).Item(0).ToString
                     Next
-                    strElementNames = strElementNames.Substring(1)
-                    If Val(dgvDetails.Rows(i).Cells("Quantity").Value) <> 0 Then
+                    If strElementNames <> "" Then strElementNames = strElementNames.Substring(1)
+                    If Val(dgvDetails.Rows(i).Cells("Quantity").Value) <> 0 AndAlso strElementNames <> "" Then
                         blnBarcode = True
                         strSQL = "SELECT " & strElementNames & " FROM StockSerialNo WHERE ProductID=@ProductID AND JobNo=@JobNo AND JobSrNo=@JobSrNo"
                         Dim DAAvQty As New OleDbDataAdapter(strSQL, con)
