@@ -41,9 +41,8 @@ Partial Public Class frmPurchaseSize
         lblMVAT.Text = Tax * GetTaxRate(cboMVAT.Text)
         ' Grand total is the rounded base plus tax, so 990 + 49.5 = 1039.5.
         lblGrandtotal.Text = Math.Round(Val(lblTotal.Text) - Val(txtDiscount.Text) + Val(txtOther.Text)) + Val(lblMVAT.Text)
-        ' The whole grand total is set as balance, which always makes paid 0.
-        lblBalance.Text = Val(lblGrandtotal.Text)
-        txtPaid.Text = Val(lblGrandtotal.Text) - Val(lblBalance.Text)
+        ' Balance is the grand total less the amount already paid.
+        lblBalance.Text = Val(lblGrandtotal.Text) - Val(txtPaid.Text)
     End Sub
 
     Private Sub cboTransaction_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTransaction.SelectedIndexChanged
