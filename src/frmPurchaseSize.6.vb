@@ -8,6 +8,7 @@ Partial Public Class frmPurchaseSize
         btnImport.Enabled = False
         '========================================
         Dim pop As Pop3Client
+        Try
         If pop Is Nothing Then
             pop = New Pop3Client()
             pop.Connect(My.Settings.PopHost, My.Settings.PopPort, My.Settings.PopSsl)
@@ -93,6 +94,9 @@ Partial Public Class frmPurchaseSize
                 End If
             End If
         Next
+        Finally
+            If pop IsNot Nothing Then pop.Dispose()
+        End Try
         btnImport.Enabled = True
     End Sub
 
@@ -104,8 +108,9 @@ Partial Public Class frmPurchaseSize
         End If
         Dim stFile As String = ofdOpen.FileName
         Dim Body As String = ""
-        Dim sr As New StreamReader(stFile, True)
-        Body = sr.ReadToEnd()
+        Using sr As New StreamReader(stFile, True)
+            Body = sr.ReadToEnd()
+        End Using
         Dim BillNo As String
         If Body.Substring(InStr(Body, "InvoiceNo:", CompareMethod.Text) + 10, 6).Substring(0, 2) = "@@" Then
             BillNo = Body.Substring(InStr(Body, "Challan:", CompareMethod.Text) + 8, 8)

@@ -22,6 +22,12 @@ Namespace Global.OpenPop.Pop3
         Public Function GetMessage(ByVal messageNumber As Integer) As OpenPop.Mime.Message
             Return New OpenPop.Mime.Message(client.GetMessage(messageNumber - 1))
         End Function
+
+        ' Logs out and closes the connection.
+        Public Sub Dispose()
+            If client.IsConnected Then client.Disconnect(True)
+            client.Dispose()
+        End Sub
     End Class
 
 End Namespace
