@@ -90,38 +90,38 @@ Partial Public Class frmPurchaseStockwise
                 If CNT = 0 Then
                     ' Single quotes are doubled so a value like O'Neil stays inside the SQL string
                     ' literal.
-                    StrV = StrV & ",[MainCategory] = '" & Replace(MainCat, "'", "''") & "'"
+                    StrV = StrV & vbNullChar & "[MainCategory] = '" & Replace(MainCat, "'", "''") & "'"
                 End If
                 If CNT = 1 Then
-                    StrV = StrV & ",[Category] = '" & Replace(Category, "'", "''") & "'"
+                    StrV = StrV & vbNullChar & "[Category] = '" & Replace(Category, "'", "''") & "'"
                 End If
                 If CNT = 2 Then
-                    StrV = StrV & ",[Brand] = '" & Replace(Brand, "'", "''") & "'"
+                    StrV = StrV & vbNullChar & "[Brand] = '" & Replace(Brand, "'", "''") & "'"
                 End If
                 If CNT = 3 Then
-                    StrV = StrV & ",[Description] = '" & Replace(Description, "'", "''") & "'"
+                    StrV = StrV & vbNullChar & "[Description] = '" & Replace(Description, "'", "''") & "'"
                 End If
                 If CNT = 4 Then
-                    StrV = StrV & ",[StyleCode] = '" & Replace(StyleCode, "'", "''") & "'"
+                    StrV = StrV & vbNullChar & "[StyleCode] = '" & Replace(StyleCode, "'", "''") & "'"
                 End If
 
                 If CNT = 5 Then
-                    StrV = StrV & ",[Shade] = '" & Replace(Shade, "'", "''") & "'"
+                    StrV = StrV & vbNullChar & "[Shade] = '" & Replace(Shade, "'", "''") & "'"
                 End If
                 If CNT = 6 Then
-                    StrV = StrV & ",[sSize] = '" & Replace(sSize, "'", "''") & "'"
+                    StrV = StrV & vbNullChar & "[sSize] = '" & Replace(sSize, "'", "''") & "'"
                 End If
                 If CNT = 7 Then
                     ' Quantity is compared as a number without quotes. Val turns non-numeric text
                     ' into 0.
-                    StrV = StrV & ",[Quantity] = " & CStr(Val(cboSQty.Text)) & ""
+                    StrV = StrV & vbNullChar & "[Quantity] = " & CStr(Val(cboSQty.Text)) & ""
                 End If
 
             End If
         Next
-        ' StrV always starts with a comma, so element 0 of the split is empty and the loop starts
+        ' StrV always starts with the separator, so element 0 of the split is empty and the loop starts
         ' at 1.
-        tmpArray = Split(StrV, ",")
+        tmpArray = Split(StrV, vbNullChar)
         For i As Integer = 1 To UBound(tmpArray)
             M_WhereCondition = M_WhereCondition & " AND " & tmpArray(i)
         Next i
@@ -163,6 +163,7 @@ Partial Public Class frmPurchaseStockwise
             ' Val reads an empty or non-numeric Quantity as 0, so such rows add nothing to the
             ' total.
             lblTotalQty.Text = Val(lblTotalQty.Text) + Val(dsP.Tables(0).Rows(Row)("Quantity").ToString)
+            mdiMain.PBLoad.Value = Row + 1
 
         Next
 
