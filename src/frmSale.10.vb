@@ -155,7 +155,7 @@ Partial Public Class frmSale
 
     Private Sub cboCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCompany.SelectedIndexChanged
         ' Single quotes are doubled so the company name stays inside the SQL string literal.
-        lblCompanyID.Text = GetColumnData("CompanyID", "CompanyName='" & Replace(cboCompany.Text, "'", "''") & "'", "")
+        lblCompanyID.Text = GetColumnData("CompanyID", "CompanyName", "CompanyName='" & Replace(cboCompany.Text, "'", "''") & "'")
     End Sub
 
     Private Sub txtPayCash_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPayCash.TextChanged
