@@ -13,7 +13,7 @@ Partial Public Class frmSale
         Dim dblFreeP As Decimal
         ' An empty scan box leaves the bill unchanged.
         If Trim(txtScan.Text) = "" Then Exit Sub
-        Dim iQty As Integer
+        Dim iQty As Decimal
         Dim iKnt As Integer
         Dim iLoop As Integer
 
@@ -32,7 +32,7 @@ Partial Public Class frmSale
             ' the sale can go on.
             If strIMEI = 0 Then
                 If GetColumnData("COUNT(*)", "ProductMaster", "ProductID ='" & sqlProductID & "'") <> 0 Then
-                    SaveDetails("BarcodeProblem", "iBNo,dProbDate,wProbTime,wProduct,wProblem", GetID("BarcodeProblem", "BNo", "") & "~" & FormatDateTime(Today.Date, DateFormat.ShortDate) & "~" & Today.TimeOfDay.ToString & "~" & strProductID & strSerialNo & "~Product Not In Stock :" & cboTransaction.Text)
+                    SaveDetails("BarcodeProblem", "iBNo,dProbDate,wProbTime,wProduct,wProblem", GetID("BarcodeProblem", "BNo", "") & "~" & FormatDateTime(Today.Date, DateFormat.ShortDate) & "~" & Now.TimeOfDay.ToString("hh\:mm\:ss") & "~" & strProductID & strSerialNo & "~Product Not In Stock :" & cboTransaction.Text)
                     Dim iTrans As Integer = GetID("PurchaseInformation", "Transaction", "")
                     Dim PurRate() As String = GetColumnDataMulti("PurRate,MRP,ShopSale", "ProductPriceList", "ProductID ='" & sqlProductID & "'").Split("~")
                     ' GetColumnDataMulti joins columns with "~". A result with no separator (upper
@@ -177,8 +177,12 @@ N:
                     ' DiscountPercent 10 gives 1000 - 100 = 900.
                     If CDbl(GetColumnData("DiscountSalesReturn", "CompanySetup", "CompanyID=" & strCompanyID & "")) = 1 Then
                         Dim TempRate() As String = GetColumnDataMulti("Amount/Quantity,DiscountPercent", "SalesDetail,SalesInformation", "SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND SerialNo= '" & sqlSerialNo & "' AND ProductID ='" & sqlProductID & "'").Split("~")
-                        If TempRate.GetUpperBound(0) > 0 Then dblFreeP = Convert.ToDecimal(TempRate(0)) * (Convert.ToDecimal(TempRate(1)) / 100)
-                        Me.dgvDetails.Rows(iKnt).Cells("ShopSale").Value = Convert.ToDecimal(TempRate(0)) - dblFreeP
+                        If TempRate.GetUpperBound(0) > 0 Then
+                            dblFreeP = Convert.ToDecimal(TempRate(0)) * (Convert.ToDecimal(TempRate(1)) / 100)
+                            Me.dgvDetails.Rows(iKnt).Cells("ShopSale").Value = Convert.ToDecimal(TempRate(0)) - dblFreeP
+                        Else
+                            If iQty <> 0 Then Me.dgvDetails.Rows(iKnt).Cells("ShopSale").Value = iQty Else Me.dgvDetails.Rows(iKnt).Cells("ShopSale").Value = Val(Rate(0))
+                        End If
                     Else
                         If iQty <> 0 Then Me.dgvDetails.Rows(iKnt).Cells("ShopSale").Value = iQty Else Me.dgvDetails.Rows(iKnt).Cells("ShopSale").Value = Val(Rate(0))
                         ' MRP falls back to ShopSale when SaleRate is zero.
@@ -248,21 +252,21 @@ N:
                 If (Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / Val(Me.dgvDetails.Rows(iKnt).Cells("Quantity").Value)) <= Val(Me.dgvDetails.Rows(iKnt).Cells("gTaxChangeAfter").Value) Then
                     Me.dgvDetails.Rows(iKnt).Cells("T").Value = Row(0).Item("CGSTPer").ToString
                     Me.dgvDetails.Rows(iKnt).Cells("gSGSTPer").Value = Row(0).Item("SGSTPer").ToString
-                    Me.dgvDetails.Rows(iKnt).Cells("Tax").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - (Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gACGST").Value) / 100))), 2)
-                    Me.dgvDetails.Rows(iKnt).Cells("gSGST").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - (Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gASGST").Value) / 100))), 2)
+                    Me.dgvDetails.Rows(iKnt).Cells("Tax").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) * Val(Me.dgvDetails.Rows(iKnt).Cells("gACGST").Value) / 100 / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gACGST").Value) + Val(Me.dgvDetails.Rows(iKnt).Cells("gASGST").Value)) / 100), 2)
+                    Me.dgvDetails.Rows(iKnt).Cells("gSGST").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) * Val(Me.dgvDetails.Rows(iKnt).Cells("gASGST").Value) / 100 / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gACGST").Value) + Val(Me.dgvDetails.Rows(iKnt).Cells("gASGST").Value)) / 100), 2)
                 Else
                     Me.dgvDetails.Rows(iKnt).Cells("T").Value = Row(0).Item("CGSTPerAfter").ToString
                     Me.dgvDetails.Rows(iKnt).Cells("gSGSTPer").Value = Row(0).Item("SGSTPerAfter").ToString
-                    Me.dgvDetails.Rows(iKnt).Cells("Tax").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - (Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gACGSTAfter").Value) / 100))), 2)
-                    Me.dgvDetails.Rows(iKnt).Cells("gSGST").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - (Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gASGSTAfter").Value) / 100))), 2)
+                    Me.dgvDetails.Rows(iKnt).Cells("Tax").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) * Val(Me.dgvDetails.Rows(iKnt).Cells("gACGSTAfter").Value) / 100 / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gACGSTAfter").Value) + Val(Me.dgvDetails.Rows(iKnt).Cells("gASGSTAfter").Value)) / 100), 2)
+                    Me.dgvDetails.Rows(iKnt).Cells("gSGST").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) * Val(Me.dgvDetails.Rows(iKnt).Cells("gASGSTAfter").Value) / 100 / (1 + (Val(Me.dgvDetails.Rows(iKnt).Cells("gACGSTAfter").Value) + Val(Me.dgvDetails.Rows(iKnt).Cells("gASGSTAfter").Value)) / 100), 2)
                 End If
             Else
-                ' Without a threshold, garments get fixed 2.5% CGST and 2.5% SGST. For example,
-                ' Amount 1025 gives 25 for each.
+                ' Without a threshold, garments get fixed 2.5% CGST and 2.5% SGST, each half of the
+                ' 5% tax in the amount. For example, Amount 1050 gives 25 for each.
                 Me.dgvDetails.Rows(iKnt).Cells("T").Value = "CGST 2.5%"
                 Me.dgvDetails.Rows(iKnt).Cells("gSGSTPer").Value = "SGST 2.5%"
-                Me.dgvDetails.Rows(iKnt).Cells("Tax").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - (Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / 1.025), 2)
-                Me.dgvDetails.Rows(iKnt).Cells("gSGST").Value = Math.Round(Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - (Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / 1.025), 2)
+                Me.dgvDetails.Rows(iKnt).Cells("Tax").Value = Math.Round((Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / 1.05) / 2, 2)
+                Me.dgvDetails.Rows(iKnt).Cells("gSGST").Value = Math.Round((Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) - Val(Me.dgvDetails.Rows(iKnt).Cells("Amount").Value) / 1.05) / 2, 2)
             End If
         End If
         Call TotalQty()
