@@ -183,13 +183,14 @@ Partial Public Class frmSale
 
         If blnGarment = False Then
             ' Tax is taken out of a tax-inclusive value as value − value / (1 + T/100). Example:
-            ' 900 at T = 12 gives 900 − 803.57 = 96.43. Val reads only a leading number, so T must
+            ' 900 at T = 12 gives 900 − 803.57 = 96.43. In tax-exclusive mode it is value × T/100
+            ' (900 at T = 12 gives 108). Val reads only a leading number, so T must
             ' start with its digits.
-            Dim dctaxcharge As Double = System.Math.Round(Val((tempDisc)) - Val((tempDisc)) / (1 + Val(dgvDetails.Rows(e.RowIndex).Cells("T").Value) / 100), 2)
+            Dim dctaxcharge As Double = If(TaxExcl, System.Math.Round(Val((tempDisc)) * Val(dgvDetails.Rows(e.RowIndex).Cells("T").Value) / 100, 2), System.Math.Round(Val((tempDisc)) - Val((tempDisc)) / (1 + Val(dgvDetails.Rows(e.RowIndex).Cells("T").Value) / 100), 2))
             dgvDetails.Rows(e.RowIndex).Cells("Tax").Value = dctaxcharge
             If TaxExcl Then
-                ' In tax-exclusive mode the same extracted figure is added on top (900 + 96.43 =
-                ' 996.43); otherwise Amount stays at 900.
+                ' In tax-exclusive mode the tax is added on top (900 + 108 =
+                ' 1008); otherwise Amount stays at 900.
                 dgvDetails.Rows(e.RowIndex).Cells("Amount").Value = tempDisc + dctaxcharge
             Else
                 dgvDetails.Rows(e.RowIndex).Cells("Amount").Value = tempDisc
@@ -211,22 +212,21 @@ Partial Public Class frmSale
                     ' computed from gACGST and gASGST.
                     dgvDetails.Rows(K).Cells("T").Value = dgvDetails.Rows(K).Cells("gACGSTPer").Value
                     dgvDetails.Rows(K).Cells("gSGSTPer").Value = dgvDetails.Rows(K).Cells("gASGSTPer").Value
-                    '=L26-L26/(1+Y26/100)
-                    dgvDetails.Rows(K).Cells("Tax").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / (1 + Val(dgvDetails.Rows(K).Cells("gACGST").Value) / 100), 2)
-                    dgvDetails.Rows(K).Cells("gSGST").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / (1 + Val(dgvDetails.Rows(K).Cells("gASGST").Value) / 100), 2)
+                    dgvDetails.Rows(K).Cells("Tax").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) * Val(dgvDetails.Rows(K).Cells("gACGST").Value) / 100 / (1 + (Val(dgvDetails.Rows(K).Cells("gACGST").Value) + Val(dgvDetails.Rows(K).Cells("gASGST").Value)) / 100), 2)
+                    dgvDetails.Rows(K).Cells("gSGST").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) * Val(dgvDetails.Rows(K).Cells("gASGST").Value) / 100 / (1 + (Val(dgvDetails.Rows(K).Cells("gACGST").Value) + Val(dgvDetails.Rows(K).Cells("gASGST").Value)) / 100), 2)
                 Else
                     dgvDetails.Rows(K).Cells("T").Value = dgvDetails.Rows(K).Cells("gCGSTPerAfter").Value
                     dgvDetails.Rows(K).Cells("gSGSTPer").Value = dgvDetails.Rows(K).Cells("gSGSTPerAfter").Value
-                    dgvDetails.Rows(K).Cells("Tax").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / (1 + Val(dgvDetails.Rows(K).Cells("gACGSTAfter").Value) / 100), 2)
-                    dgvDetails.Rows(K).Cells("gSGST").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / (1 + Val(dgvDetails.Rows(K).Cells("gASGSTAfter").Value) / 100), 2)
+                    dgvDetails.Rows(K).Cells("Tax").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) * Val(dgvDetails.Rows(K).Cells("gACGSTAfter").Value) / 100 / (1 + (Val(dgvDetails.Rows(K).Cells("gACGSTAfter").Value) + Val(dgvDetails.Rows(K).Cells("gASGSTAfter").Value)) / 100), 2)
+                    dgvDetails.Rows(K).Cells("gSGST").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) * Val(dgvDetails.Rows(K).Cells("gASGSTAfter").Value) / 100 / (1 + (Val(dgvDetails.Rows(K).Cells("gACGSTAfter").Value) + Val(dgvDetails.Rows(K).Cells("gASGSTAfter").Value)) / 100), 2)
                 End If
             Else
                 dgvDetails.Rows(K).Cells("T").Value = "CGST 2.5%"
                 dgvDetails.Rows(K).Cells("gSGSTPer").Value = "SGST 2.5%"
-                ' Each half is extracted separately from the full amount at 2.5%: 1025 − 1025 /
-                ' 1.025 = 25 for CGST and 25 for SGST.
-                dgvDetails.Rows(K).Cells("Tax").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / 1.025, 2)
-                dgvDetails.Rows(K).Cells("gSGST").Value = System.Math.Round(Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / 1.025, 2)
+                ' Each half is half of the 5% tax extracted from the full amount: (1050 − 1050 /
+                ' 1.05) / 2 = 25 for CGST and 25 for SGST.
+                dgvDetails.Rows(K).Cells("Tax").Value = System.Math.Round((Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / 1.05) / 2, 2)
+                dgvDetails.Rows(K).Cells("gSGST").Value = System.Math.Round((Val(dgvDetails.Rows(K).Cells("Amount").Value) - Val(dgvDetails.Rows(K).Cells("Amount").Value) / 1.05) / 2, 2)
             End If
         End If
 
