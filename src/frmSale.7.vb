@@ -96,7 +96,7 @@ Partial Public Class frmSale
         g.DrawString("Total", TotalFont, RedBrush, TotalsY, CurrentY)
         'Values 
         Dim TotalString As String
-        TotalString = String.Format("{0:0.00}", lblGrandtotal.Text)
+        TotalString = String.Format("{0:0.00}", Val(lblGrandtotal.Text))
 
         Dim a As Integer
         a = AmountPosition2 - g.MeasureString(TotalString, TotalFont).Width()
@@ -110,7 +110,7 @@ Partial Public Class frmSale
         'Values 
         Dim vatstring As String
 
-        vatstring = String.Format("{0:0.00}", txtPaid.Text)
+        vatstring = String.Format("{0:0.00}", Val(txtPaid.Text))
 
         Dim b As Integer
         b = AmountPosition2 - g.MeasureString(vatstring, TotalFont).Width()
@@ -125,7 +125,7 @@ Partial Public Class frmSale
         'Values 
         Dim Returnsstring As String
 
-        Returnsstring = String.Format("{0:0.00}", txtReturn.Text)
+        Returnsstring = String.Format("{0:0.00}", Val(txtReturn.Text))
         Dim C1 As Integer
         C1 = AmountPosition2 - g.MeasureString(Returnsstring, TotalFont).Width()
         g.DrawString(Returnsstring, TotalFont, BlackBrush, C1, CurrentY)
@@ -250,13 +250,14 @@ Partial Public Class frmSale
         Dim strPC3 As String = ""
         If drC3.HasRows Then
             Do While drC3.Read
+                strPC3 = ""
                 ' Only the first non-ALL filter of a rule is used, checked in the order
                 ' MainCategory, Category, Brand, Description; later non-ALL filters on the same
                 ' rule are ignored.
-                If drC3(0).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [MainCategory]='" & drC3(0).ToString & "'"
-                ElseIf drC3(1).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [Category]='" & drC3(1).ToString & "'"
-                ElseIf drC3(2).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [Brand]='" & drC3(2).ToString & "'"
-                ElseIf drC3(3).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [Description]='" & drC3(3).ToString & "'"
+                If drC3(0).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [MainCategory]='" & drC3(0).ToString.Replace("'", "''") & "'"
+                ElseIf drC3(1).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [Category]='" & drC3(1).ToString.Replace("'", "''") & "'"
+                ElseIf drC3(2).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [Brand]='" & drC3(2).ToString.Replace("'", "''") & "'"
+                ElseIf drC3(3).ToString <> "ALL" Then : strPC3 = strPC3 + ",AND [Description]='" & drC3(3).ToString.Replace("'", "''") & "'"
                 End If
                 ' Each clause starts with ",AND " (five characters), so Substring(5) strips it and
                 ' the WHERE text begins with the column test, e.g. "[Brand]='X'".
@@ -270,18 +271,21 @@ Partial Public Class frmSale
                         ' rule is looked at once any rule matches.
                         If drPC3(0).ToString > 0 Then
                             TotPoints = TotPoints + (Qty * Val(drC3(6).ToString))
+                            drPC3.Close()
                             GoTo ext
                         End If
                     Loop
                 End If
+                drPC3.Close()
                 ' Amount-based points: Math.Round(Amount / Multi) times Multipoint. For example,
                 ' Amount 450, Multi 100 and Multipoint 2 give Math.Round(4.5) = 4 (VB rounds half
                 ' to even), so 8 points.
-                Dim MltP As Integer = Math.Round(Val(Amount) / Val(drC3(4).ToString))
+                Dim MltP As Integer = If(Val(drC3(4).ToString) = 0, 0, Math.Round(Val(Amount) / Val(drC3(4).ToString)))
                 TotPoints = TotPoints + (MltP * Val(drC3(5).ToString))
             Loop
         End If
-ext:    Return TotPoints
+ext:    drC3.Close()
+        Return TotPoints
     End Function
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim strCaption As String = "Confirm"
@@ -381,7 +385,7 @@ ext:    Return TotPoints
         Dim cmd As New OleDbCommand("SELECT [Address] FROM SalesInformation WHERE Name=?", con)
         cmd.Parameters.AddWithValue("@Name", txtName.Text)
         Dim dr As OleDbDataReader = cmd.ExecuteReader
-        If Convert.ToInt32(dr.RecordsAffected) Then
+        If dr.HasRows Then
             ' When several sales share the name, the address from the last row read is the one
             ' kept.
             Do While dr.Read
@@ -390,6 +394,7 @@ ext:    Return TotPoints
             dr.Close()
             cmd.Dispose()
         Else
+            dr.Close()
             FillCombo(cboPhone, "SELECT DISTINCT PhoneNo FROM ContactBook WHERE ClientName='" & txtName.Text.Trim.Replace("'", "''") & "'", "ContactBook", 0)
         End If
         ' Previous transactions and coupons are looked up only for a non-blank name.
