@@ -17,6 +17,7 @@ Partial Public Class frmSale
             Dim b As MessageBoxButtons = MessageBoxButtons.OKCancel
             ' The row index is captured before the dialog, so the delete acts on the row that was
             ' current when Delete was pressed.
+            If dgvDetails.CurrentRow Is Nothing Then Exit Sub
             Dim ClickedButton As Integer = dgvDetails.CurrentRow.Index
             If MessageBox.Show(a, s1, b) = System.Windows.Forms.DialogResult.OK Then
                 ' An empty ProductID marks a manually priced line, as added by cboMRP_KeyDown. A
@@ -60,7 +61,10 @@ Partial Public Class frmSale
                     cmdNW.Parameters.AddWithValue("@InvoiceNo", cboTransaction.Text)
                     ' Stock is restored only when the line is saved in SalesDetail for this
                     ' invoice. A line that exists only in the grid is just cleared further down.
-                    If cmdNW.ExecuteReader.HasRows Then
+                    Dim rdrNW As OleDbDataReader = cmdNW.ExecuteReader
+                    Dim blnNW As Boolean = rdrNW.HasRows
+                    rdrNW.Close()
+                    If blnNW Then
                         'Update ProductMaster Table 
                         Dim cmd1 As New OleDbCommand
                         ' The line is deleted before stock is adjusted. A sale returns Quantity to
@@ -109,7 +113,10 @@ Partial Public Class frmSale
                     Dim cmdNR As New OleDbCommand("SELECT * FROM SalesDetail,SalesInformation WHERE SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND ProductID=@ProductID AND SerialNo=@SerialNo AND Approval=1", con)
                     cmdNR.Parameters.AddWithValue("@ProductID", str1)
                     cmdNR.Parameters.AddWithValue("@SerialNo", str)
-                    If cmdNR.ExecuteReader.HasRows Then
+                    Dim rdrNR As OleDbDataReader = cmdNR.ExecuteReader
+                    Dim blnNR As Boolean = rdrNR.HasRows
+                    rdrNR.Close()
+                    If blnNR Then
                         'Update ProductMaster Table 
                         Dim cmd1 As New OleDbCommand
                         cmd1.CommandText = "UPDATE ProductMaster SET Approval= Approval - @Quantity WHERE ProductID=@ProductID"
@@ -220,7 +227,7 @@ Partial Public Class frmSale
 
     Private Sub bwSale_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwSale.DoWork
         Dim intC As Long = 0
-        Dim dadAppForm As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM Entries WHERE Date=#" & Format(Date.Today, "dd/MM/yyyy") & "#", con)
+        Dim dadAppForm As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM Entries WHERE Date=#" & Format(Date.Today, "MM/dd/yyyy") & "#", con)
         Dim DSData As DataSet = New DataSet
         DSData = New DataSet
         dadAppForm.Fill(DSData, "Entries")
@@ -315,6 +322,7 @@ Partial Public Class frmSale
             lblFixAmtUsed.Visible = True
             txtCouponAmt.Enabled = True
         ElseIf UCase(cboType.Text) = "PERCENTAGE" Then
+            lblFixAmount.Visible = True
             lblFixAmount.Text = "%"
             lblCriteria.Visible = False
             lblFilterData.Visible = False
@@ -325,6 +333,7 @@ Partial Public Class frmSale
             txtCouponAmt.Text = 0
             txtCouponAmt.Enabled = False
         ElseIf UCase(cboType.Text) = "POINT" Then
+            lblFixAmount.Visible = True
             lblFixAmount.Text = "Points Gain"
             lblCriteria.Visible = False
             lblFilterData.Visible = False
@@ -399,8 +408,8 @@ Partial Public Class frmSale
                 dgvDetails.Rows(xr).Cells("Amount").Value = (Val(dgvDetails.Rows(xr).Cells("Quantity").Value) * Val(dgvDetails.Rows(xr).Cells("ShopSale").Value) - Val(dgvDetails.Rows(xr).Cells("Discount").Value))
                 dgvDetails.Rows(xr).Cells("InShop").Value = 0
                 dgvDetails.Rows(xr).Cells("EditQty").Value = 0
-                ' T was set to 0 just above, so this stores the full Amount.
-                dgvDetails.Rows(xr).Cells("Tax").Value = Val(dgvDetails.Rows(xr).Cells("Amount").Value) / (1 + Val(dgvDetails.Rows(xr).Cells("T").Value) / 100)
+                ' T was set to 0 just above, so this stores zero tax.
+                dgvDetails.Rows(xr).Cells("Tax").Value = Val(dgvDetails.Rows(xr).Cells("Amount").Value) - Val(dgvDetails.Rows(xr).Cells("Amount").Value) / (1 + Val(dgvDetails.Rows(xr).Cells("T").Value) / 100)
                 TotalQty()
                 txtScan.Text = ""
                 txtScan.Focus()
