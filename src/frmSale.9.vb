@@ -22,6 +22,7 @@ Partial Public Class frmSale
         daSearch.Fill(dsSearch)
 
         If dsSearch.Tables(0).Rows.Count = 0 Then
+            mdiMain.lblTransaction.Text = ""
             Exit Sub
         Else
             Dim line As String = "Date             Grandtotal  Balance" & vbCr
@@ -50,7 +51,7 @@ Partial Public Class frmSale
         'Start Progress Bar
         mdiMain.PBLoad.Visible = True
         mdiMain.PBLoad.Value = 0
-        mdiMain.PBLoad.Maximum = c
+        mdiMain.PBLoad.Maximum = c + 1
         For i = 0 To c
             lstName.Items.Add(dsSearch.Tables("SalesInformation").Rows(i).ItemArray.GetValue(0).ToString & "")
             mdiMain.PBLoad.PerformStep()
@@ -282,8 +283,8 @@ Partial Public Class frmSale
                     ' The seven values come back joined by "~" in this column order. The price
                     ' query below indexes str(0) to str(6) in the same order, so both must change
                     ' together.
-                    Dim str() As String = GetColumnDataMulti("MainCategory,Category,Brand,Description,StyleCode,sSize,Shade", "ProductMaster", "ProductID='" & Replace(lstProduct.SelectedItems.Item(0).SubItems(0).Text, "'", "''") & "'").Split("~")
-                    txtScan.Text = lstProduct.SelectedItems.Item(0).SubItems(0).Text
+                    Dim str() As String = GetColumnDataMulti("MainCategory,Category,Brand,Description,StyleCode,sSize,Shade", "ProductMaster", "ProductID='" & Replace(lstProduct.SelectedItems.Item(0).SubItems(2).Text, "'", "''") & "'").Split("~")
+                    txtScan.Text = lstProduct.SelectedItems.Item(0).SubItems(2).Text
                     ' Prices are gathered from every product sharing all seven attributes, not
                     ' only the selected ProductID.
                     FillCombo(cboMRP, "SELECT ShopSale FROM ProductPriceList,ProductMaster WHERE ProductPriceList.ProductID=ProductMaster.ProductID AND MainCategory='" & Replace(str(0), "'", "''") & "' AND Category='" & Replace(str(1), "'", "''") & "' AND Brand='" & Replace(str(2), "'", "''") & "' AND Description='" & Replace(str(3), "'", "''") & "' AND StyleCode='" & Replace(str(4), "'", "''") & "' AND sSize='" & Replace(str(5), "'", "''") & "' AND Shade='" & Replace(str(6), "'", "''") & "'", "ProductPriceList", 0)
@@ -345,9 +346,8 @@ Partial Public Class frmSale
                 lvi.SubItems.Add(dsSearch.Tables(0).Rows(i)("IMEI2").ToString)
 
                 obj.Add(lvi)
-
+                mdiMain.PBLoad.PerformStep()
             Next
-            mdiMain.PBLoad.PerformStep()
             mdiMain.PBLoad.Value = 0
             mdiMain.PBLoad.Visible = False
             lstSerial.Items.AddRange(obj.ToArray())
@@ -384,10 +384,14 @@ Partial Public Class frmSale
             lstProduct.Visible = True
             pnlReturnSearch.Visible = True
             ' dtpFrom is set before dtpTo because setting dtpTo fires dtpTo_ValueChanged, which
-            ' queries with both dates. If dtpTo already holds today, ValueChanged does not fire
-            ' and no list is loaded.
+            ' queries with both dates. If dtpTo already holds today, ValueChanged does not fire,
+            ' so the list is loaded directly.
             dtpFrom.Value = Date.Today().AddMonths(-6)
-            dtpTo.Value = Date.Today()
+            If dtpTo.Value = Date.Today() Then
+                dtpTo_ValueChanged(dtpTo, EventArgs.Empty)
+            Else
+                dtpTo.Value = Date.Today()
+            End If
         Else
             lstProduct.Visible = False
             pnlReturnSearch.Visible = False
@@ -507,7 +511,7 @@ Partial Public Class frmSale
                 txtAnn.Text = dr(3).ToString
                 txtMemNo.Text = dr(4).ToString
             Loop
-            dr.Close() : cmd.Dispose()
         End If
+        dr.Close() : cmd.Dispose()
     End Sub
 End Class
