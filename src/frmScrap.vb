@@ -82,8 +82,8 @@ Public Class frmScrap
     End Sub
 
     ''' <summary>
-    ''' A null first column becomes an empty text, but null later columns are skipped, which shifts
-    ''' the remaining values left.
+    ''' A null value in any column becomes an empty text, so the remaining values keep their
+    ''' columns.
     ''' </summary>
     Public Sub FillListView(ByRef lvList As ListView, ByRef myData As OleDb.OleDbDataReader)
         Dim items As List(Of ListViewItem) = New List(Of ListViewItem)
@@ -96,8 +96,7 @@ Public Class frmScrap
             strText = IIf(myData.IsDBNull(0), "", myData.GetValue(0))
             item.Text = strText
             For n = 1 To myData.FieldCount - 1
-                If myData.IsDBNull(n) Then Continue For
-                item.SubItems.Add(myData.GetValue(n))
+                If myData.IsDBNull(n) Then item.SubItems.Add("") Else item.SubItems.Add(myData.GetValue(n))
             Next
             items.Add(item)
         End While
