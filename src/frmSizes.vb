@@ -75,10 +75,10 @@ Public Class frmSizes
             Dim lviProducts As New ListViewItem()
             Dim sText As String = IIf(myData.IsDBNull(0), "", myData.GetValue(0))
             lviProducts.Text = sText
-            ' Null columns are skipped rather than added as empty subitems, so later values move
-            ' one column to the left.
+            ' Null columns are added as empty subitems, so later values stay under their headers.
             For I As Integer = 1 To myData.FieldCount - 1
                 If myData.IsDBNull(I) Then
+                    lviProducts.SubItems.Add("")
                     Continue For
                 End If
                 lviProducts.SubItems.Add(myData.GetValue(I))
@@ -216,10 +216,12 @@ Public Class frmSizes
             Dim Buttons As MessageBoxButtons = MessageBoxButtons.OKCancel
             If MessageBox.Show(Text, Capt, Buttons) = DialogResult.OK Then
                 Dim DelCmd As New OleDbCommand
-                DelCmd.CommandText = "DELETE FROM SizeMaster WHERE SrNo=?"
+                DelCmd.CommandText = "DELETE FROM SizeMaster WHERE SrNo=? AND MainCategory=? AND Category=?"
                 DelCmd.Parameters.Clear()
                 ' The selected item's text is its SrNo, taken from the first list column.
                 DelCmd.Parameters.AddWithValue("@SrNo", Me.lstProduct.SelectedItems(0).Text & "")
+                DelCmd.Parameters.AddWithValue("@MainCategory", Me.lstProduct.SelectedItems(0).SubItems(1).Text & "")
+                DelCmd.Parameters.AddWithValue("@Category", Me.lstProduct.SelectedItems(0).SubItems(2).Text & "")
                 DelCmd.Connection = con
                 DelCmd.ExecuteNonQuery()
                 MsgBox("Deleted")
