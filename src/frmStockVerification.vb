@@ -255,7 +255,7 @@ Public Class frmStockVerification
     End Sub
 
     Private Sub txtScan_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtScan.KeyDown
-        If e.KeyData = Keys.Enter Then
+        If e.KeyData = Keys.Enter AndAlso Trim(txtScan.Text) <> "" Then
             dgvNot.RowCount = dgvNot.RowCount + 1
             dgvNot.Rows(dgvNot.RowCount - 2).Cells("ProductIDNot").Style.Font = New Font("Agency FB", 9)
             dgvNot.Rows(dgvNot.RowCount - 2).Cells("IMEINot").Style.Font = New Font("Agency FB", 9)
@@ -282,6 +282,8 @@ Public Class frmStockVerification
             Dim sArr1() As String = str.Split("~")
             If UBound(sArr1) <> 0 Then
                 PID = sArr1(0) : SerialNo = sArr1(1) : iFlag = sArr1(2)
+            Else
+                Exit Sub
             End If
             For i = 0 To dgvProduct.Rows.Count - 1
                 If dgvProduct.Item(0, i).Value = PID Then
@@ -329,7 +331,7 @@ Public Class frmStockVerification
                 txtScan.Text = ""
 
             Else
-                'iflag=10:Not in stock
+                'iflag=2,3:Not in stock
                 dgvNot.RowCount = dgvNot.RowCount + 1
                 dgvNot.Rows(dgvNot.RowCount - 2).Cells("ProductIDNot").Style.Font = New Font("Agency FB", 9)
                 dgvNot.Rows(dgvNot.RowCount - 2).Cells("IMEINot").Style.Font = New Font("Agency FB", 9)
@@ -451,13 +453,13 @@ Public Class frmStockVerification
 
                             UpdateDetails("ProductMaster", "cQuantity", dgvProduct.Item("Scanned", i).Value, "ProductID='" & sPID & "'")
 
-                            Dim da As New OleDbDataAdapter("SELECT * FROM StockSerialNo WHERE ProductID=?", con)
+                            Dim da As New OleDbDataAdapter("SELECT * FROM StockSerialNo WHERE ProductID=? AND Flag=0", con)
                             da.SelectCommand.Parameters.AddWithValue("?", Convert.ToString(dgvProduct.Item("ProductID", i).Value))
                             Dim ds As New DataSet()
                             da.Fill(ds)
 
                             For k = 0 To ds.Tables(0).Rows.Count - 1
-                                If InGridDone(ds.Tables(0).Rows(k)("ProductID").ToString, ds.Tables(0).Rows(k)("SerialNo").ToString) = False Then
+                                If InGridDone(ds.Tables(0).Rows(k)("ProductID").ToString, ds.Tables(0).Rows(k)("SerialNo").ToString, ds.Tables(0).Rows(k)("IMEI1").ToString, ds.Tables(0).Rows(k)("IMEI2").ToString) = False Then
                                     UpdateDetails("StockSerialNo", "iFlag,wInvoiceNo", 1 & "~" & ID, "ProductID='" & Replace(ds.Tables(0).Rows(k)("ProductID").ToString, "'", "''") & "' AND SerialNo='" & Replace(ds.Tables(0).Rows(k)("SerialNo").ToString, "'", "''") & "'")
                                 End If
                             Next
@@ -470,10 +472,11 @@ Public Class frmStockVerification
         End If
     End Sub
 
-    Private Function InGridDone(ByVal ProductID As String, ByVal SerialNo As String) As Boolean
+    Private Function InGridDone(ByVal ProductID As String, ByVal SerialNo As String, ByVal IMEI1 As String, ByVal IMEI2 As String) As Boolean
         InGridDone = False
         For k = 0 To dgvDone.Rows.Count - 1
-            If dgvDone.Rows(k).Cells("IMEIDone").Value = ProductID & SerialNo Then
+            Dim sCell As String = Convert.ToString(dgvDone.Rows(k).Cells("IMEIDone").Value)
+            If dgvDone.Rows(k).Cells("IMEIDone").Value = ProductID & SerialNo OrElse (sCell <> "" AndAlso (sCell = IMEI1 OrElse sCell = IMEI2)) Then
                 InGridDone = True
                 Exit For
             End If
@@ -489,6 +492,13 @@ Public Class frmStockVerification
             If MessageBox.Show(msg2, msg1 & "2", btn) = DialogResult.Yes Then
                 If MessageBox.Show(msg2, msg1 & "last", btn) = DialogResult.Yes Then
                     DeleteDetails("StockCheck", "")
+                    DisplayData(cboMainCat.Text, cboCategory.Text, cboBrand.Text, cboType.Text, cboStyleCode.Text, cboColor.Text, cboSize.Text)
+                    dgvScanned.Rows.Clear()
+                    dgvDone.Rows.Clear()
+                    dgvNot.Rows.Clear()
+                    lblQtyScan.Text = 0
+                    lblQtyDone.Text = 0
+                    lblQtyNot.Text = 0
 
                 End If
             End If
