@@ -279,7 +279,7 @@ Public Class frmTaxMaster
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OKCancel
 
             Dim dr As DialogResult = MessageBox.Show(message, title, buttons)
-            If dr = System.Windows.Forms.DialogResult.OK Then
+            If dr = System.Windows.Forms.DialogResult.OK AndAlso lstProduct.SelectedItems.Count > 0 Then
 
                 Dim cmd As New OleDbCommand
                 cmd.CommandText = "DELETE FROM TaxMaster WHERE SrNo=?"
@@ -318,9 +318,10 @@ Public Class frmTaxMaster
     End Sub
 
     Private Sub cntrl_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCategory.GotFocus, txtTaxRate.GotFocus
-        BackColorG(txtCategory)
+        Dim txt As TextBox = CType(sender, TextBox)
+        BackColorG(txt)
 
-        With txtCategory
+        With txt
             .SelectionStart = 0
             .SelectionLength = Len(.Text)
         End With
@@ -329,7 +330,7 @@ Public Class frmTaxMaster
     Private Sub txtCategory_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCategory.LostFocus
         BackColorL(txtCategory)
 
-        ChangeName(txtTaxRate, "SELECT DISTINCT [TaxName] FROM TaxMaster WHERE Category = '" & Replace(txtCategory.Text, "'", "''") & "'", "[TaxName]")
+        ChangeName(txtTaxRate, "SELECT DISTINCT [TaxRate] FROM TaxMaster WHERE Category = '" & Replace(txtCategory.Text, "'", "''") & "'", "[TaxRate]")
     End Sub
 
     Private Sub txtCategory_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtCategory.KeyPress
@@ -402,20 +403,20 @@ Public Class frmTaxMaster
             If Trim(lblFilters(i)) = "ALL" Then
             Else
                 ' Single quotes are doubled so that the text stays inside the quoted SQL literal.
-                If i = 0 Then StrFilter = StrFilter & ",[MainCategory] = '" & Replace(cboMainCat.Text, "'", "''") & "'"
-                If i = 1 Then StrFilter = StrFilter & ",[Category] = '" & Replace(cboCategory.Text, "'", "''") & "'"
-                If i = 2 Then StrFilter = StrFilter & ",[Brand] = '" & Replace(cboBrand.Text, "'", "''") & "'"
-                If i = 3 Then StrFilter = StrFilter & ",[Description] = '" & Replace(cboType.Text, "'", "''") & "'"
-                If i = 4 Then StrFilter = StrFilter & ",[StyleCode] = '" & Replace(cboStyleCode.Text, "'", "''") & "'"
-                If i = 5 Then StrFilter = StrFilter & ",[Shade] = '" & Replace(cboColor.Text, "'", "''") & "'"
-                If i = 6 Then StrFilter = StrFilter & ",[sSize] = '" & Replace(cboSize.Text, "'", "''") & "'"
+                If i = 0 Then StrFilter = StrFilter & vbNullChar & "[MainCategory] = '" & Replace(cboMainCat.Text, "'", "''") & "'"
+                If i = 1 Then StrFilter = StrFilter & vbNullChar & "[Category] = '" & Replace(cboCategory.Text, "'", "''") & "'"
+                If i = 2 Then StrFilter = StrFilter & vbNullChar & "[Brand] = '" & Replace(cboBrand.Text, "'", "''") & "'"
+                If i = 3 Then StrFilter = StrFilter & vbNullChar & "[Description] = '" & Replace(cboType.Text, "'", "''") & "'"
+                If i = 4 Then StrFilter = StrFilter & vbNullChar & "[StyleCode] = '" & Replace(cboStyleCode.Text, "'", "''") & "'"
+                If i = 5 Then StrFilter = StrFilter & vbNullChar & "[Shade] = '" & Replace(cboColor.Text, "'", "''") & "'"
+                If i = 6 Then StrFilter = StrFilter & vbNullChar & "[sSize] = '" & Replace(cboSize.Text, "'", "''") & "'"
             End If
 
         Next
 
-        ' Every condition was added with a leading comma, so element 0 of the split is always
+        ' Every condition was added with a leading separator, so element 0 of the split is always
         ' empty and the loop below starts at 1.
-        StrVal = Split(StrFilter, ",")
+        StrVal = Split(StrFilter, vbNullChar)
 
         StrNewFilter = ""
         For FilterFields = 1 To UBound(StrVal)
@@ -423,7 +424,7 @@ Public Class frmTaxMaster
         Next
 
         ' This drops the first " AND " (5 characters). For example, main category X and brand Y
-        ' give ",[MainCategory] = 'X',[Brand] = 'Y'", which becomes "[MainCategory] = 'X' AND
+        ' give two conditions, which become "[MainCategory] = 'X' AND
         ' [Brand] = 'Y'". When every filter is ALL, the result is an empty string.
         StrNewFilter = Mid(StrNewFilter, 6)
 
