@@ -44,9 +44,9 @@ Public Class frmUpdateDatabase
                             dType = "Currency DEFAULT 0"
                         End If
                         ' Each definition is added with a leading comma, which Substring(1)
-                        ' removes below. For Path this gives "CREATE TABLE Path(Program
-                        ' Text(255),Path Text(255))".
-                        strFld = strFld & "," & (tblField(j).Substring(1) & " " & dType)
+                        ' removes below. For Path this gives "CREATE TABLE Path([Program]
+                        ' Text(255),[Path] Text(255))".
+                        strFld = strFld & ",[" & (tblField(j).Substring(1) & "] " & dType)
                     Next
                     strFld = "(" & strFld.Substring(1) & ")"
                     strSQL = "CREATE TABLE " & (tbl(i) & strFld)
@@ -130,6 +130,7 @@ Public Class frmUpdateDatabase
     End Function
 
     Function FieldExist(ByVal tblName As String) As String
+        strFld = ""
         Dim dt As New DataTable
         Dim strCom As String = "Select TOP 1 * from " & tblName
         Dim da As New OleDb.OleDbDataAdapter(strCom, con)
@@ -145,6 +146,7 @@ Public Class frmUpdateDatabase
                 strFld = strFld & ",d" & dt.Columns(i).ToString
             End If
         Next
+        FieldExist = strFld
         dt.Dispose()
     End Function
 
