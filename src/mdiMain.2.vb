@@ -49,16 +49,16 @@ Partial Public Class mdiMain
 
     Private Sub Brandwise()
         Dim Brands As String = GetColumnData("Brandwise", "CompanySetup", "CompanyID=" & strCompanyID & "")
-        ' Entries are not trimmed, so "A, B" yields " B" as the second brand.
+        ' Entries are trimmed, so "A, B" yields "B" as the second brand.
         Dim templist() As String = Brands.Split(",")
 
         pBar.Visible = True
         PBLoad.Value = 0
         pBar.Maximum = templist.Length
 
-        If UBound(templist) <> 0 Then
+        If templist.Length > 0 Then
             For i As Integer = 0 To templist.Length - 1
-                CreateBrandwiseTbl(templist(i))
+                CreateBrandwiseTbl(templist(i).Trim())
                 pBar.PerformStep()
             Next
         End If
@@ -181,9 +181,9 @@ Partial Public Class mdiMain
         sqlComm.CommandText = "Select * from tmpSizewise"
         dataAdp.SelectCommand = sqlComm
 
-        Dim xlApp As Microsoft.Office.Interop.Excel.Application
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
-        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
+        Dim xlApp As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
 
         Try
 
@@ -242,8 +242,23 @@ Partial Public Class mdiMain
             ReleaseObject(xlWorkBook)
             xlApp.Quit()
             ReleaseObject(xlApp)
+            xlApp = Nothing
             GC.Collect()
         Catch ex As Exception
+            If xlApp IsNot Nothing Then
+                ReleaseObject(xlWorkSheet)
+                Try
+                    xlWorkBook.Close(False)
+                Catch
+                End Try
+                ReleaseObject(xlWorkBook)
+                Try
+                    xlApp.Quit()
+                Catch
+                End Try
+                ReleaseObject(xlApp)
+                GC.Collect()
+            End If
             MessageBox.Show(ex.Message, "Warning", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -271,29 +286,33 @@ Partial Public Class mdiMain
             ' FileMode.Open throws if the source is missing, and FileMode.Create overwrites any
             ' existing backup.
             Dim src As New FileStream(Source, FileMode.Open)
-            Dim dst As New FileStream(Destination, FileMode.Create)
-            Dim sLen As Long = src.Length - 1
-            ' VB array bounds are inclusive, so the buffer holds one byte more than each 1 MiB
-            ' read uses.
-            Dim buff(1024 * 1024) As Byte
-            Dim cntBytes As Integer
+            Dim dst As FileStream = Nothing
+            Try
+                dst = New FileStream(Destination, FileMode.Create)
+                Dim sLen As Long = src.Length
+                ' VB array bounds are inclusive, so the buffer holds one byte more than each 1 MiB
+                ' read uses.
+                Dim buff(1024 * 1024) As Byte
+                Dim cntBytes As Integer
 
-            pBar.Visible = True
-            pBar.Maximum = 100
+                pBar.Visible = True
+                pBar.Maximum = 100
 
-            While src.Position < sLen
-                cntBytes = src.Read(buff, 0, 1024 * 1024)
-                dst.Write(buff, 0, cntBytes)
-                ' For example, a 4,194,304-byte file gives sLen 4,194,303. After two reads the
-                ' position is 2,097,152, so the bar shows 50.
-                pBar.Value = CInt((src.Position / sLen) * 100)
-                ' The copy runs on the UI thread, and DoEvents lets the progress bar repaint
-                ' between chunks.
-                Application.DoEvents()
-            End While
-            dst.Flush()
-            dst.Close()
-            src.Close()
+                While src.Position < sLen
+                    cntBytes = src.Read(buff, 0, 1024 * 1024)
+                    dst.Write(buff, 0, cntBytes)
+                    ' For example, a 4,194,304-byte file gives sLen 4,194,304. After two reads the
+                    ' position is 2,097,152, so the bar shows 50.
+                    pBar.Value = CInt((src.Position / sLen) * 100)
+                    ' The copy runs on the UI thread, and DoEvents lets the progress bar repaint
+                    ' between chunks.
+                    Application.DoEvents()
+                End While
+                dst.Flush()
+            Finally
+                If dst IsNot Nothing Then dst.Close()
+                src.Close()
+            End Try
         End If
     End Sub
 End Class
