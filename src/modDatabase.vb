@@ -17,7 +17,7 @@ Module modDatabase
         End If
         Dim vTbl() As String
         Dim strField As String = ""
-        If Not UBound(vTables) = 0 Then
+        If UBound(vTables) >= 0 Then
             For i As Integer = 0 To UBound(vTables)
                 ' tblClm returns Nothing for any name that matches none of its entries, so the
                 ' IsNot Nothing test below is what skips unknown tables.
@@ -45,7 +45,7 @@ Module modDatabase
                                     strVType = "Text(255)"
                                 Else
                                     If strLeftChar = "d" Then
-                                        strVType = "Date/Time"
+                                        strVType = "DateTime"
                                     Else
                                         If strLeftChar = "c" Then
                                             strVType = "Currency DEFAULT 0"
@@ -58,8 +58,8 @@ Module modDatabase
                             strField = strField & ",[" & vTbl(j).Substring(1) & "] " & strVType
                         Next
                         ' Substring(1) drops the leading comma. For example, ",[BNo] Number
-                        ' DEFAULT 0,[ProbDate] Date/Time" becomes "([BNo] Number DEFAULT
-                        ' 0,[ProbDate] Date/Time)".
+                        ' DEFAULT 0,[ProbDate] DateTime" becomes "([BNo] Number DEFAULT
+                        ' 0,[ProbDate] DateTime)".
                         strField = "(" & strField.Substring(1) & ")"
                         Dim strQuerry As String = "CREATE TABLE " & vTables(i) & strField
                         Dim cmd As New OleDb.OleDbCommand(strQuerry, con)
@@ -145,10 +145,11 @@ Module modDatabase
     End Function
     ''' <summary>
     ''' Rebuilds prefixed entries from an existing table, the reverse of the mapping in UpdateDB.
-    ''' For example, a Decimal column "Paid" becomes ",cPaid". strFld is never cleared here, so
-    ''' repeated calls keep appending. Columns of any other .NET type are left out.
+    ''' For example, a Decimal column "Paid" becomes ",cPaid". strFld is cleared at the start of
+    ''' each call and returned. Columns of any other .NET type are left out.
     ''' </summary>
     Public Function FieldExist(tblName As String) As String
+        strFld = ""
         Dim strf As New DataTable
         ' TOP 1 is enough, since only the column schema is read, not the data.
         Dim strSQL As String = "Select TOP 1 * from " & tblName
@@ -169,6 +170,7 @@ Module modDatabase
                 End If
             End If
         Next Clm
+        FieldExist = strFld
         strf.Dispose()
     End Function
     Public Sub DoesFieldExist(tblName As String, fldName As String)
