@@ -164,7 +164,7 @@ Module modGeneral
 
             End If
         Next
-        strCondition = strCondition.Substring(1)
+        If strCondition <> "" Then strCondition = strCondition.Substring(1)
         mdiMain.PBLoad.Value = 0
         mdiMain.PBLoad.Visible = False
         Return strCondition
@@ -365,7 +365,7 @@ Module modGeneral
             ElseIf str(I).First = "d" Then
                 If p(I).ToString <> "" Then
                     cmd.Parameters.Add(p(I), OleDbType.Date).Value = FormatDateTime(CDate(p(I).ToString), DateFormat.ShortDate)
-                Else : cmd.Parameters.Add(p(I), OleDbType.Date).Value = ""
+                Else : cmd.Parameters.Add(p(I), OleDbType.Date).Value = DBNull.Value
                 End If
             ElseIf str(I).First = "c" Then
                 cmd.Parameters.Add(p(I), OleDbType.Currency).Value = Val(p(I).ToString)
@@ -373,7 +373,6 @@ Module modGeneral
                 cmd.Parameters.Add(p(I), OleDbType.Integer).Value = Val(p(I).ToString)
             End If
         Next
-        On Error Resume Next
         cmd.ExecuteNonQuery()
         cmd.Dispose()
     End Sub
@@ -538,7 +537,7 @@ Module modGeneral
         cmd.Parameters.Add("@BillNo", OleDbType.WChar).Value = BillNo
         cmd.Parameters.Add("@Description", OleDbType.WChar).Value = Description
         cmd.Parameters.Add("@User", OleDbType.WChar).Value = strUName & ""
-        cmd.Parameters.Add("@Date", OleDbType.Date).Value = (Format(Date.Today, "dd/MM/yyyy"))
+        cmd.Parameters.Add("@Date", OleDbType.Date).Value = Date.Today
         cmd.Parameters.Add("@Time", OleDbType.Date).Value = FormatDateTime(CDate(TimeOfDay.ToString), DateFormat.ShortTime)
         cmd.Parameters.Add("@tName", OleDbType.WChar).Value = tbl
         cmd.Connection = con
