@@ -23,4 +23,16 @@ Public Class CounterTests
             Assert.Equal("30", f.lblTotal.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ItemTypedByShortNameIsQueuedUnderItsProductID()
+        FreshDatabase()
+        SaveDetails("HotelMaster", "wProductID,wShortName,wItem,cRate", "101~TEA~MASALA TEA~15")
+        Using f As New frmCounter
+            f.Show()
+            f.cboMRP.Text = "T4"
+            f.txtScan.Text = "TEA"
+        End Using
+        Assert.Equal("101", GetColumnData("ProductID", "HotelQueue", "qTable='T4'"))
+    End Sub
 End Class

@@ -96,4 +96,17 @@ Public Class FileTests
         Assert.Equal("SOAP~LUX~8~8901", GetColumnDataMulti("Category,Brand,Quantity,Barcode", "ProductMaster", "ProductID='000005'"))
         Assert.Equal("30~40", GetColumnDataMulti("PurRate,MRP", "ProductPriceList", "ProductID='000005'"))
     End Sub
+
+    <Fact>
+    Public Sub CompanyWebsiteIsSaved()
+        FreshDatabase()
+        Using f As New frmCompanyMaster
+            f.Show()
+            f.lstProduct.Items(0).Focused = True
+            Fire(f.lstProduct, "DoubleClick")
+            f.txtWebsite.Text = "SHOP.EXAMPLE"
+            Answered(Sub() f.cmdSave.PerformClick())
+        End Using
+        Assert.Equal("SHOP.EXAMPLE", GetColumnData("WebSite", "CompanyName", "CompanyID=1"))
+    End Sub
 End Class

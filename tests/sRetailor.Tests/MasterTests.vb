@@ -142,4 +142,32 @@ Public Class MasterTests
         Assert.Equal("Category~SHIRT~10", GetColumnDataMulti("FilterCriteria,FilterData,Percentage", "Coupon"))
         CloseMain(main)
     End Sub
+
+    <Fact>
+    Public Sub EditedGroupedCouponKeepsEachFilter()
+        FreshDatabase()
+        SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,wBrand", "101~GARMENT~SHIRT~CEDAR")
+        SaveDetails("Coupon", "iCNo,dFromDate,wCType,wCSubType,wFilterCriteria,wFilterData,cPercentage", "1~" & Date.Today & "~PRODUCT~GROUPED~Category,Brand~SHIRT,CEDAR~10")
+        Dim main As mdiMain = LogIn()
+        Dim coupon As frmCouponMaster = Opened(Of frmCouponMaster)(main.lblCouponMaster)
+        coupon.lstProduct.Items(0).Focused = True
+        Fire(coupon.lstProduct, "DoubleClick")
+        Answered(Sub() coupon.cmdSave.PerformClick())
+        Assert.Equal("Category,Brand~SHIRT,CEDAR", GetColumnDataMulti("FilterCriteria,FilterData", "Coupon"))
+        CloseMain(main)
+    End Sub
+
+    <Fact>
+    Public Sub CouponEditedWithoutASubtypeIsKept()
+        FreshDatabase()
+        SaveDetails("Coupon", "iCNo,dFromDate,wName,cAmount,wCType", "1~" & Date.Today & "~ASHA~500~AMOUNT")
+        Dim main As mdiMain = LogIn()
+        Dim coupon As frmCouponMaster = Opened(Of frmCouponMaster)(main.lblCouponMaster)
+        coupon.lstProduct.Items(0).Focused = True
+        Fire(coupon.lstProduct, "DoubleClick")
+        coupon.rbProduct.Checked = True
+        Answered(Sub() coupon.cmdSave.PerformClick())
+        Assert.Equal("ASHA~AMOUNT", GetColumnDataMulti("Name,CType", "Coupon"))
+        CloseMain(main)
+    End Sub
 End Class

@@ -15,4 +15,15 @@ Public Class ProgramTests
         Assert.Equal(New Date(2013, 11, 1, 12, 16, 5), card.dtpLDate.Value)
         CloseMain(main)
     End Sub
+
+    <Fact>
+    Public Sub JobCardListShowsTheTotalAmount()
+        FreshDatabase()
+        SaveDetails("JobCard", "iCNo,wClientName,cAmount", "1~ASHA~100")
+        SaveDetails("JobCard", "iCNo,wClientName,cAmount", "2~RAVI~50")
+        Using card As New frmCallReport
+            card.Show()
+            Assert.Equal("150", card.lblTotalAmount.Text)
+        End Using
+    End Sub
 End Class

@@ -161,4 +161,21 @@ Public Class StockTests
         Assert.Equal("tMdUL~raja~BASMATI tMdUL~maoza", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P1'"))
         Assert.Equal("~~~", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P2'"))
     End Sub
+
+    <Fact>
+    Public Sub BarcodeProblemDeletedWhileEditedIsSavedAsNew()
+        FreshDatabase()
+        Using f As New frmBarcodeProblem
+            f.Show()
+            f.txtScan.Text = "0000010001"
+            f.cboProblem.Text = "LABEL TORN"
+            f.cmdSave.PerformClick()
+            f.lstProduct.Items(0).Focused = True
+            f.lstProduct.Items(0).Selected = True
+            Fire(f.lstProduct, "DoubleClick")
+            Answered(Sub() Handle(f, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
+            Answered(Sub() f.cmdSave.PerformClick())
+        End Using
+        Assert.Equal("0000010001~LABEL TORN", GetColumnDataMulti("Product,Problem", "BarcodeProblem"))
+    End Sub
 End Class
