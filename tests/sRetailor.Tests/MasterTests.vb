@@ -170,4 +170,19 @@ Public Class MasterTests
         Assert.Equal("ASHA~AMOUNT", GetColumnDataMulti("Name,CType", "Coupon"))
         CloseMain(main)
     End Sub
+
+    <Fact>
+    Public Sub DeletedSizeLeavesTheSameOrderNoOfOtherCategories()
+        FreshDatabase()
+        SaveDetails("SizeMaster", "iSrNo,wMainCategory,wCategory,wsSize", "1~GARMENT~SHIRT~S")
+        SaveDetails("SizeMaster", "iSrNo,wMainCategory,wCategory,wsSize", "1~GARMENT~JEANS~28")
+        Dim main As mdiMain = LogIn()
+        Dim sizes As frmSizes = Opened(Of frmSizes)(main.lblSizes)
+        sizes.cboSMain.SelectedItem = "GARMENT"
+        sizes.cboSCategory.SelectedItem = "SHIRT"
+        sizes.lstProduct.Items(0).Selected = True
+        Answered(Sub() Handle(sizes, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
+        Assert.Equal("1~JEANS", GetColumnDataMulti("COUNT(*),MAX(Category)", "SizeMaster"))
+        CloseMain(main)
+    End Sub
 End Class

@@ -43,4 +43,33 @@ Public Class OutstandingTests
         Assert.Equal("1000~0~500~0", GetColumnDataMulti("Balance,Paid", "SalesInformation", "InvoiceNo='000001'") & "~" & GetColumnDataMulti("Balance,Paid", "SalesInformation", "InvoiceNo='000002'"))
         CloseMain(main)
     End Sub
+
+    <Fact>
+    Public Sub CustomerPartPaymentKeepsThePaiseOfTheBalance()
+        FreshDatabase()
+        SaveDetails("SalesInformation", "wInvoiceNo,dDate,wName,cGrandtotal,cPaid,cBalance", "000001~01-11-2026~ASHA~1000.40~0~1000.40")
+        Dim main As mdiMain = LogIn()
+        Dim os As frmOSClient = Opened(Of frmOSClient)(main.lblClientOS)
+        os.cboName.SelectedItem = "ASHA"
+        os.btnNew.PerformClick()
+        os.rbCheque.Checked = True
+        os.txtAmount.Text = "500"
+        Answered(Sub() os.btnSave.PerformClick())
+        Assert.Equal("500~500.4", GetColumnDataMulti("Paid,Balance", "SalesInformation", "InvoiceNo='000001'"))
+        CloseMain(main)
+    End Sub
+
+    <Fact>
+    Public Sub CustomerPickedUnderGoodsReturnShowsNoOtherBills()
+        FreshDatabase()
+        SaveDetails("SalesInformation", "wInvoiceNo,dDate,wName,cGrandtotal,cPaid,cBalance", "000001~01-11-2026~ASHA~1000~0~1000")
+        SaveDetails("SalesInformation", "wInvoiceNo,dDate,wName,cGrandtotal,cPaid,cBalance", "000002~01-11-2026~RAVI~500~0~500")
+        Dim main As mdiMain = LogIn()
+        Dim os As frmOSClient = Opened(Of frmOSClient)(main.lblClientOS)
+        os.cboName.SelectedItem = "ASHA"
+        os.cboStatus.SelectedItem = "GOODS RETURN(GR)"
+        os.cboName.SelectedItem = "RAVI"
+        Assert.Equal("0~0", os.lstProduct.Items.Count & "~" & os.lblBalance.Text)
+        CloseMain(main)
+    End Sub
 End Class

@@ -178,4 +178,39 @@ Public Class StockTests
         End Using
         Assert.Equal("0000010001~LABEL TORN", GetColumnDataMulti("Product,Problem", "BarcodeProblem"))
     End Sub
+
+    <Fact>
+    Public Sub PickedPairIsChangedWhenSavedAgain()
+        FreshDatabase()
+        Using f As New frmLangConvert
+            f.Show()
+            f.txtExpDate.Text = "RICE"
+            f.txtMarathi.Text = "tMdUL"
+            f.btnSave.PerformClick()
+            While f.BackgroundWorker1.IsBusy
+                Application.DoEvents()
+            End While
+            f.dgvDetails.CurrentCell = f.dgvDetails.Rows(0).Cells("English")
+            Handle(f, "dgvDetails_CellContentClick", New DataGridViewCellEventArgs(0, 0))
+            f.txtMarathi.Text = "tMdULa"
+            f.btnSave.PerformClick()
+            While f.BackgroundWorker1.IsBusy
+                Application.DoEvents()
+            End While
+        End Using
+        Assert.Equal("1~tMdULa", GetColumnDataMulti("COUNT(*),MAX(MarWord)", "EnglishMarathi"))
+    End Sub
+
+    <Fact>
+    Public Sub LibraryWordKeepsTheMarathiTextAlreadyThere()
+        FreshDatabase()
+        SaveDetails("LibraryMaster", "wProductID,wAuthor,wMarAuthor", "L1~SANE GURUJI~saanao GURUJI")
+        Using f As New frmLangConvert
+            f.Show()
+            f.txtExpDate.Text = "GURUJI"
+            f.txtMarathi.Text = "gaurujaI"
+            Handle(f, "Button79_Click")
+        End Using
+        Assert.Equal("saanao gaurujaI", GetColumnData("MarAuthor", "LibraryMaster"))
+    End Sub
 End Class
