@@ -1,5 +1,6 @@
 ' Packing (frmPacking) in a shop with no tax defined: a bulk product re-packed into packs, saved, edited and deleted,
 ' and the packs' labels printed.
+Imports System.Reflection
 
 Public Class PackingTests
     Implements IDisposable
@@ -101,6 +102,24 @@ Public Class PackingTests
 
         Assert.Contains("RICE 5KG 0002", Printed(Sub() f.btnPrint.PerformClick(), "RICE 5KG 0002"))
         Assert.Equal({"Printing Successful."}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PackLabelsTwoAcrossPrintHalfTheQuantity()
+        ' labels from the pack lines (barcode without serials), two to a row: 10 packs take 5 rows
+        UpdateDetails("CompanyName", "wBarcodeSetting", "PACK", "CompanyID=1")
+        SaveDetails("BarcodeSetting", "wSettingName,cWidth,cHeight,iLCols,iSrNo,wDType,wLinkedTo,wLFont,cLFontSize,cATop", "PACK~3.8~2.5~2~1~TEXTDATA~MRP~Arial~8~0.2")
+        SavePack()
+        Dim labels As Integer = 0
+        AddHandler CType(f.GetType.GetField("prnDocument", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Printing.PrintDocument).PrintPage, Sub() labels += 1
+        SerialnEAN = True
+        Try
+            Answered(Sub() f.btnPrint.PerformClick())
+        Finally
+            SerialnEAN = False
+        End Try
+        Assert.Equal({"Printing Successful."}, Messages)
+        Assert.Equal(5, labels)
     End Sub
 
     <Fact>

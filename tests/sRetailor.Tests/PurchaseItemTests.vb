@@ -91,6 +91,46 @@ Public Class PurchaseItemTests
     End Sub
 
     <Fact>
+    Public Sub DeletedLineTakesItsFreeUnitsFromStock()
+        f.btnAdd.PerformClick()
+        f.txtName.Text = "RIVERSIDE"
+        f.cboBillNo.Text = "B1"
+        f.txtFreeQty.Text = 2 ' 10 shirts and 2 free
+        AddProduct("SHIRT", 10, 200)
+        Answered(Sub() f.btnSave.PerformClick())
+        Assert.Equal(12, Stock("SHIRT"))
+        f.lstName.SelectedIndex = -1
+        f.lstName.SelectedItem = "RIVERSIDE"
+        f.cboBillNo.SelectedItem = "B1"
+        f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)
+        Handle(f, "dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        Answered(Sub() f.btnDeletePart.PerformClick())
+        Assert.Equal(0, Stock("SHIRT"))
+    End Sub
+
+    <Fact>
+    Public Sub NewRateOfOneBarcodeLeavesTheOtherBarcodesPrice()
+        f.btnAdd.PerformClick()
+        f.txtName.Text = "RIVERSIDE"
+        f.cboBillNo.Text = "B1"
+        f.txtBarcode.Text = "111"
+        AddProduct("SHIRT", 10, 200)
+        f.txtBarcode.Text = "222"
+        AddProduct("SHIRT", 10, 200)
+        ' barcode 111 again, bought at 210, sold at the same 250
+        f.txtBarcode.Text = "111"
+        f.cboMain.Text = "GARMENT"
+        f.cboCategory.Text = "SHIRT"
+        f.txtQuantity.Text = 10
+        f.txtPrice.Text = 210
+        f.txtMRP.Text = 250
+        f.txtShopSale.Text = 250
+        Answered(Sub() f.btnSavePart.PerformClick())
+        Assert.Equal(200, Val(GetColumnData("PurRate", "ProductPriceList", "Barcode='222'")))
+        Assert.Equal(210, Val(GetColumnData("PurRate", "ProductPriceList", "Barcode='111'")))
+    End Sub
+
+    <Fact>
     Public Sub LetterInRateFieldIsRefused()
         f.txtMRP.Text = ""
         TypeKeys(f.txtMRP, "1a2")
