@@ -97,6 +97,17 @@ Public Class MasterTests
         discount.cmdAdd.PerformClick()
         discount.btnDeadstock.PerformClick()
         Assert.Equal("101", discount.dgvDetails.Rows(0).Cells("ProductID").Value)
+        ' dead since a month ago: 102 last sold two months ago is listed, 103 sold today is not
+        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,cQuantity", "102~JEANS~CEDAR~2")
+        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,cQuantity", "103~TEE~CEDAR~1")
+        SaveDetails("SalesInformation", "wInvoiceNo,dDate", "S1~" & Date.Today.AddDays(-60))
+        SaveDetails("SalesInformation", "wInvoiceNo,dDate", "S2~" & Date.Today)
+        SaveDetails("SalesDetail", "wInvoiceNo,wProductID", "S1~102")
+        SaveDetails("SalesDetail", "wInvoiceNo,wProductID", "S2~103")
+        discount.dtpDS.Value = Date.Today.AddDays(-30)
+        discount.btnDeadstock.PerformClick()
+        Assert.Equal("102", discount.dgvDetails.Rows(1).Cells("ProductID").Value)
+        Assert.Equal(3, discount.dgvDetails.RowCount)
         discount.cmdAdd.PerformClick()
         discount.lstProduct.Items(0).Selected = True
         Answered(Sub() Handle(discount, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
