@@ -82,6 +82,7 @@ Public Class PurchaseSizeTests
     Public Sub SavedBillIsFoundEditedAndDeleted()
         EnterBillOfTwoSizes()
         Answered(Sub() f.cmdSave.PerformClick())
+        UpdateDetails("PurchaseInformation", "cPaid,cBalance", "1000~1500", "BillNo='B1'")
         ' a new bill begun and given up leaves the form empty; the supplier list is read again and the bill found by its supplier
         f.cmdAdd.PerformClick()
         f.cmdAdd.PerformClick()
@@ -104,12 +105,22 @@ Public Class PurchaseSizeTests
         Answered(Sub() f.btnUpdate.PerformClick())
         Assert.Equal(5, Val(GetColumnData("Quantity", "ProductMaster", "sSize='40'")))
         Assert.Equal(4000, Val(GetColumnData("Grandtotal", "PurchaseInformation", "BillNo='B1'")))
+        Assert.Equal("1000~3000", GetColumnDataMulti("Paid,Balance", "PurchaseInformation", "BillNo='B1'"))
         Assert.Equal("8", GetColumnData("COUNT(*)", "StockSerialNo"))
 
         Answered(Sub() f.cmdDelete.PerformClick())
         Assert.Equal("0", GetColumnData("COUNT(*)", "PurchaseInformation"))
         Assert.Equal(0, Val(GetColumnData("SUM(Quantity)", "ProductMaster")))
         Assert.Equal("0", GetColumnData("COUNT(*)", "StockSerialNo"))
+    End Sub
+
+    <Fact>
+    Public Sub ProductOfALetterLedSerialIsFoundAgain()
+        UpdateDetails("CompanySetup", "iDifferSerial", "1", "CompanyID=1")
+        SaveDetails("ProductMaster", "wProductID,wMainCategory,wCategory,wBrand,wDescription,wStyleCode,wShade,wsSize,cQuantity,wBarcode", "p00001~MEN~SHIRT~CEDAR~FORMAL~D1~~40~4~")
+        EnterBillOfTwoSizes()
+        Assert.Equal(6, Val(GetColumnData("Quantity", "ProductMaster", "ProductID='p00001'")))
+        Assert.Equal("2", GetColumnData("COUNT(*)", "ProductMaster"))
     End Sub
 
     <Fact>

@@ -63,6 +63,32 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub StockVerificationBySerialCountsAnImeiScanAndAdjustsOnlyUnscannedSerials()
+        SaveDetails("ProductMaster", "wProductID,wCategory,cQuantity", "000001~SHIRT~2")
+        SaveDetails("StockSerialNo", "wProductID,wSerialNo,iFlag,wIMEI1", "000001~0001~0~351234567890123")
+        SaveDetails("StockSerialNo", "wProductID,wSerialNo,iFlag", "000001~0002~0")
+        SaveDetails("StockSerialNo", "wProductID,wSerialNo,iFlag,wInvoiceNo", "000001~0003~1~000005")
+        UseSerialNo = True
+        Try
+            Using f As New frmStockVerification
+                f.Show()
+                ' the scanner types the IMEI, then Enter
+                TypeKeys(f.txtScan, "351234567890123")
+                Handle(f, "txtScan_KeyDown", New KeyEventArgs(Keys.Enter))
+                Assert.Equal("DONE", GetColumnDataMulti("Remark", "StockCheck"))
+                Assert.Equal("1", GetColumnData("COUNT(*)", "StockCheck"))
+                Answered(Sub() f.btnAdjust.PerformClick())
+            End Using
+        Finally
+            UseSerialNo = False
+        End Try
+        Assert.Equal(1, Stock("SHIRT"))
+        Assert.Equal("0~", GetColumnDataMulti("Flag,InvoiceNo", "StockSerialNo", "SerialNo='0001'"))
+        Assert.Equal("1~000001", GetColumnDataMulti("Flag,InvoiceNo", "StockSerialNo", "SerialNo='0002'"))
+        Assert.Equal("1~000005", GetColumnDataMulti("Flag,InvoiceNo", "StockSerialNo", "SerialNo='0003'"))
+    End Sub
+
+    <Fact>
     Public Sub BrandItemIsSavedAndListed()
         Using f As New frmBrandStock
             f.Show()
