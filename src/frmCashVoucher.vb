@@ -189,12 +189,11 @@ Public Class frmCashVoucher
         Dim myItems As New List(Of System.Windows.Forms.ListViewItem)
         While myData.Read
             Dim newItem As New System.Windows.Forms.ListViewItem
-            ' A null first column becomes empty text. Later null columns are skipped, so the
-            ' values after them move one column left.
+            ' A null column becomes empty text, so every value stays in its own column.
             Dim sItem As String = IIf(myData.IsDBNull(0), "", myData.GetValue(0))
             newItem.Text = sItem
             For i = 1 To myData.FieldCount - 1
-                If myData.IsDBNull(i) Then Continue For
+                If myData.IsDBNull(i) Then newItem.SubItems.Add("") : Continue For
                 newItem.SubItems.Add(myData.GetValue(i))
             Next
 
@@ -247,7 +246,7 @@ Public Class frmCashVoucher
             btclose.Enabled = False
             ' The number is shown before saving and is saved as iExpNo.
             lblExpNo.Text = GetID("Expenses", "ExpNo", "")
-            dtpDate.Value = Format(Date.Today, "dd/MM/yyyy")
+            dtpDate.Value = Date.Today
             txtTime.Text = FormatDateTime(TimeOfDay.ToString, DateFormat.ShortTime)
             blnEdit = False
         Else
@@ -357,7 +356,7 @@ Public Class frmCashVoucher
         'Purpose:Delete Product Details
         'Inputs : lstProduct 
         'Returns : Nothing
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso lstProduct.SelectedItems.Count > 0 Then
 
             Dim strCaption As String = "Confirm"
             Dim msgText As String = "really delete row?"
