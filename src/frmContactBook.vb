@@ -61,19 +61,19 @@ Public Class frmContactBook
         ' strSQL(4) holds five slots, but only indexes 0 to 3 are set; slot 4 stays Nothing and
         ' adds no condition.
         For i = 0 To strSQL.Count - 1
-            ' Each condition gets a leading comma, so the split below yields an empty first
+            ' Each condition gets a leading vbNullChar, so the split below yields an empty first
             ' element, which the loop skips by starting at 1.
             If Trim(strSQL(i)) <> "ALL" Then
                 ' Single quotes are doubled so a value like O'Neil stays inside its SQL string
                 ' literal.
-                If i = 0 Then Fld = Fld & ",[Category] = '" & Replace(Category, "'", "''") & "'"
-                If i = 1 Then Fld = Fld & ",[Business] = '" & Replace(Business, "'", "''") & "'"
-                If i = 2 Then Fld = Fld & ",[City] = '" & Replace(City, "'", "''") & "'"
-                If i = 3 Then Fld = Fld & ",[States] = '" & Replace(States, "'", "''") & "'"
+                If i = 0 Then Fld = Fld & vbNullChar & "[Category] = '" & Replace(Category, "'", "''") & "'"
+                If i = 1 Then Fld = Fld & vbNullChar & "[Business] = '" & Replace(Business, "'", "''") & "'"
+                If i = 2 Then Fld = Fld & vbNullChar & "[City] = '" & Replace(City, "'", "''") & "'"
+                If i = 3 Then Fld = Fld & vbNullChar & "[States] = '" & Replace(States, "'", "''") & "'"
             End If
         Next
 
-        arrFld = Split(Fld, ",")
+        arrFld = Split(Fld, vbNullChar)
         For i = 1 To UBound(arrFld)
             CNSQL = CNSQL & " AND " & arrFld(i)
         Next
@@ -152,9 +152,8 @@ Public Class frmContactBook
             strText = IIf(myData.IsDBNull(0), "", myData.GetValue(0))
             lvwItem.Text = strText
             For ActCtr = 1 To myData.FieldCount - 1
-                ' A null column adds no subitem, so later values move one column to the left in
-                ' that row.
-                If myData.IsDBNull(ActCtr) Then Continue For
+                ' A null column adds an empty subitem, so later values keep their columns.
+                If myData.IsDBNull(ActCtr) Then lvwItem.SubItems.Add("") : Continue For
                 lvwItem.SubItems.Add(myData.GetValue(ActCtr))
             Next
             lstProducts.Add(lvwItem)
