@@ -130,6 +130,7 @@ Partial Public Class frmProductMaster
             ' Stock value is the sum of Quantity times Price. A product with no price-list row has
             ' an empty Price, which Val turns into 0. For example, 4 units at 25 add 100.
             lblTotalValue.Text = Val(lblTotalValue.Text) + (Val(ds.Tables(0).Rows(i).Item("Quantity").ToString) * Val(ds.Tables(0).Rows(i).Item("Price").ToString))
+            mdiMain.PBLoad.PerformStep()
         Next
         mdiMain.PBLoad.Value = 0 : mdiMain.PBLoad.Visible = False
     End Sub
@@ -144,9 +145,11 @@ Partial Public Class frmProductMaster
             objListViewItem.Text = x
             Dim z As Integer
             For z = 1 To myData.FieldCount - 1
-                ' A null column adds no subitem, so later values move one column to the left.
+                ' A null column adds an empty subitem, so later values keep their columns.
                 If Not myData.IsDBNull(z) Then
                     objListViewItem.SubItems.Add(myData.GetValue(z))
+                Else
+                    objListViewItem.SubItems.Add("")
                 End If
             Next
             lstList.Add(objListViewItem)
