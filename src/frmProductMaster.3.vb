@@ -210,6 +210,7 @@ Partial Public Class frmProductMaster
             ' is inserted without quotes, so it must be numeric. Appending "" shows an empty cell
             ' when nothing is found.
             dgvBarcodes.Rows(i).Cells("gBarcodeQty").Value = GetColumnData("Quantity", "PurchaseDetail", "ProductID=" & QuoteSqlText(ds.Tables(0).Rows(i).Item("ProductID").ToString) & " AND [Transaction]=" & ds.Tables(0).Rows(i).Item("Transaction").ToString) & ""
+            mdiMain.PBLoad.PerformStep()
         Next
         mdiMain.PBLoad.Value = 0
         mdiMain.PBLoad.Visible = False
@@ -267,6 +268,7 @@ Partial Public Class frmProductMaster
                 lblTotalQty.Text = Val(lblTotalQty.Text) + Val(ds.Tables(0).Rows(i).Item("Quantity").ToString)
                 ' Stock value is quantity times purchase price, for example 4 × 125 = 500.
                 lblTotalValue.Text = Val(lblTotalValue.Text) + (Val(ds.Tables(0).Rows(i).Item("Quantity").ToString) * Val(ds.Tables(0).Rows(i).Item("Price").ToString))
+                mdiMain.PBLoad.PerformStep()
             Next
             mdiMain.PBLoad.Value = 0
             mdiMain.PBLoad.Visible = False
