@@ -49,6 +49,8 @@ Public Class frmusermaster
             For valCount As Integer = 1 To myData.FieldCount - 1
                 If Not myData.IsDBNull(valCount) Then
                     lviDetail.SubItems.Add(myData.GetValue(valCount))
+                Else
+                    lviDetail.SubItems.Add("")
                 End If
             Next
 
@@ -416,7 +418,7 @@ Public Class frmusermaster
     End Sub
 
     Private Sub lstProduct_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstProduct.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso lstProduct.SelectedItems.Count > 0 Then
             Dim sCaption As String = "Confirm"
             Dim sMessage As String = "really delete row?"
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OKCancel
