@@ -2,9 +2,9 @@ Public Class frmDelete
 
     Private Sub frmDelete_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The range starts on the first day of the current month.
-        dtpFrom.Value = FormatDateTime("01/" & DateTime.Today.Month & "/" & DateTime.Today.Year, DateFormat.ShortDate)
+        dtpFrom.Value = New Date(DateTime.Today.Year, DateTime.Today.Month, 1)
         ' The range ends today.
-        dtpTo.Value = Format(DateTime.Today, "dd/MM/yyyy")
+        dtpTo.Value = DateTime.Today
     End Sub
     Private Sub cmdView_Click(sender As Object, e As EventArgs) Handles cmdView.Click
         dgvReports.Rows.Clear()
