@@ -725,10 +725,9 @@ Public Class frmReportPurchase
         lblV7.Visible = False
 
         FillCombo(cboName, "SELECT DISTINCT [Name] FROM PurchaseInformation", "PurchaseInformation", 1)
-        ' Builds "01/<month>/<year>" and reads it with CDate under the current culture's date
-        ' order.
-        dtpFrom.Value = FormatDateTime(CDate("01/" & Date.Today.Month & "/" & Date.Today.Year), DateFormat.ShortDate)
-        dtpTo.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' The range opens on the first of the current month.
+        dtpFrom.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
+        dtpTo.Value = Date.Today
         ' Users whose TPurchase value is 1 are held to today: the date panel is hidden, and Today
         ' is checked and locked.
         If GetColumnData("TPurchase", "Users", "[UserName]='" & Replace(strUName, "'", "''") & "'") = 1 Then
