@@ -1033,10 +1033,9 @@ Public Class frmReportSale
         FillCombo(cboApproval, "SELECT DISTINCT [Name] FROM SalesInformation WHERE Approval=1", "SalesInformation", 1)
         FillCombo(cboSeller, "SELECT DISTINCT [Seller] FROM SalesInformation", "SalesInformation", 1)
 
-        ' Defaults the range to the first of the current month through today. The text is in
-        ' day/month/year order, and CDate reads it using the current culture's date order.
-        dtpFrom.Value = FormatDateTime(CDate("01/" & Date.Today.Month & "/" & Date.Today.Year), DateFormat.ShortDate)
-        dtpTo.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' Defaults the range to the first of the current month through today.
+        dtpFrom.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
+        dtpTo.Value = Date.Today
 
         ' Users whose TSale flag is 1 are limited to today's figures. Only the cash-transaction
         ' and seller reports stay available, since rbSeller is not disabled. The apostrophe is
