@@ -67,22 +67,22 @@ Public Class frmReportStock
                 sp(5) = cboColor.Text
                 sp(6) = cboSize.Text
             End If
-            ' Each filter that is not "ALL" adds one ",[Field] = 'value'" piece. Split on "," then
-            ' gives an empty element 0, so the join starts at index 1. Mid$ from position 6 strips
+            ' Each filter that is not "ALL" adds one vbNullChar & "[Field] = 'value'" piece. The Split
+            ' then gives an empty element 0, so the join starts at index 1. Mid$ from position 6 strips
             ' the leading " AND " (5 characters). For example, Brand=X and sSize=M gives "[Brand]
             ' = 'X' AND [sSize] = 'M'". With no filters set, where_clause stays "".
             For ctr = 0 To (sp.Count - 1)
                 If Trim(sp(ctr)) <> "ALL" Then
-                    If ctr = 0 Then strSQL = strSQL & ",[MainCategory] = '" & SqlText(cboMainCat.Text) & "'"
-                    If ctr = 1 Then strSQL = strSQL & ",[Category] = '" & SqlText(cboCategory.Text) & "'"
-                    If ctr = 2 Then strSQL = strSQL & ",[Brand] = '" & SqlText(cboBrand.Text) & "'"
-                    If ctr = 3 Then strSQL = strSQL & ",[Description] = '" & SqlText(cboDescription.Text) & "'"
-                    If ctr = 4 Then strSQL = strSQL & ",[StyleCode] = '" & SqlText(cboStyleCode.Text) & "'"
-                    If ctr = 5 Then strSQL = strSQL & ",[Shade] = '" & SqlText(cboColor.Text) & "'"
-                    If ctr = 6 Then strSQL = strSQL & ",[sSize] = '" & SqlText(cboSize.Text) & "'"
+                    If ctr = 0 Then strSQL = strSQL & vbNullChar & "[MainCategory] = '" & SqlText(cboMainCat.Text) & "'"
+                    If ctr = 1 Then strSQL = strSQL & vbNullChar & "[Category] = '" & SqlText(cboCategory.Text) & "'"
+                    If ctr = 2 Then strSQL = strSQL & vbNullChar & "[Brand] = '" & SqlText(cboBrand.Text) & "'"
+                    If ctr = 3 Then strSQL = strSQL & vbNullChar & "[Description] = '" & SqlText(cboDescription.Text) & "'"
+                    If ctr = 4 Then strSQL = strSQL & vbNullChar & "[StyleCode] = '" & SqlText(cboStyleCode.Text) & "'"
+                    If ctr = 5 Then strSQL = strSQL & vbNullChar & "[Shade] = '" & SqlText(cboColor.Text) & "'"
+                    If ctr = 6 Then strSQL = strSQL & vbNullChar & "[sSize] = '" & SqlText(cboSize.Text) & "'"
                 End If
             Next
-            strArray = Split(strSQL, ",")
+            strArray = Split(strSQL, vbNullChar)
             'join the conditions with AND
             For Strtemp As Integer = 1 To UBound(strArray)
                 where_clause = where_clause & " AND " & strArray(Strtemp)
@@ -341,16 +341,16 @@ Public Class frmReportStock
             'set the strings for SQL statement
             For ctr = 0 To Index
                 If col(ctr) <> "ALL" Then
-                    If ctr = 0 Then strSQL = strSQL & ",MainCategory = '" & SqlText(col(ctr)) & "'"
-                    If ctr = 1 Then strSQL = strSQL & ",Category = '" & SqlText(col(ctr)) & "'"
-                    If ctr = 2 Then strSQL = strSQL & ",Trim(Description) = '" & SqlText(col(ctr)) & "'"
-                    If ctr = 3 Then strSQL = strSQL & ",Brand = '" & SqlText(col(ctr)) & "'"
-                    If ctr = 4 Then strSQL = strSQL & ",[sSize] = '" & SqlText(col(ctr)) & "'"
-                    If ctr = 5 Then strSQL = strSQL & ",Stylecode = '" & SqlText(col(ctr)) & "'"
-                    If ctr = 6 Then strSQL = strSQL & ",[Shade] = '" & SqlText(col(ctr)) & "'"
+                    If ctr = 0 Then strSQL = strSQL & vbNullChar & "MainCategory = '" & SqlText(col(ctr)) & "'"
+                    If ctr = 1 Then strSQL = strSQL & vbNullChar & "Category = '" & SqlText(col(ctr)) & "'"
+                    If ctr = 2 Then strSQL = strSQL & vbNullChar & "Trim(Description) = '" & SqlText(col(ctr)) & "'"
+                    If ctr = 3 Then strSQL = strSQL & vbNullChar & "Brand = '" & SqlText(col(ctr)) & "'"
+                    If ctr = 4 Then strSQL = strSQL & vbNullChar & "[sSize] = '" & SqlText(col(ctr)) & "'"
+                    If ctr = 5 Then strSQL = strSQL & vbNullChar & "Stylecode = '" & SqlText(col(ctr)) & "'"
+                    If ctr = 6 Then strSQL = strSQL & vbNullChar & "[Shade] = '" & SqlText(col(ctr)) & "'"
                 End If
             Next
-            strArray = Split(strSQL, ",")
+            strArray = Split(strSQL, vbNullChar)
             'join the conditions with AND
             For Strtemp As Integer = 1 To UBound(strArray)
                 where_clause = where_clause & " AND " & strArray(Strtemp)
@@ -468,10 +468,9 @@ Public Class frmReportStock
         cboColor.Text = "ALL"
         cboSize.Text = "ALL"
 
-        ' The string is day-first, so CDate reads it as the 1st of the current month only when the
-        ' PC uses a day-first date format.
-        dtpFrom.Value = FormatDateTime(CDate("01/" & Date.Today.Month & "/" & Date.Today.Year), DateFormat.ShortDate)
-        dtpTo.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' The range opens on the 1st of the current month.
+        dtpFrom.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
+        dtpTo.Value = Date.Today
         ' Users whose TStock value is 1 can only see today: the date panel is hidden and the Today
         ' box is locked on.
         If GetColumnData("TStock", "Users", "[UserName]='" & SqlText(strUName) & "'") = 1 Then
@@ -522,17 +521,17 @@ Public Class frmReportStock
         'set the strings for SQL statement
         Do Until ctr > 6
             If col(ctr) <> "ALL" Then
-                If ctr = 0 Then strSQL = strSQL & ",MainCategory = '" & SqlText(col(ctr)) & "'"
-                If ctr = 1 Then strSQL = strSQL & ",Category = '" & SqlText(col(ctr)) & "'"
-                If ctr = 2 Then strSQL = strSQL & ",Description = '" & SqlText(col(ctr)) & "'"
-                If ctr = 3 Then strSQL = strSQL & ",Brand = '" & SqlText(col(ctr)) & "'"
-                If ctr = 4 Then strSQL = strSQL & ",[sSize] = '" & SqlText(col(ctr)) & "'"
-                If ctr = 5 Then strSQL = strSQL & ",Stylecode = '" & SqlText(col(ctr)) & "'"
-                If ctr = 6 Then strSQL = strSQL & ",[Shade] = '" & SqlText(col(ctr)) & "'"
+                If ctr = 0 Then strSQL = strSQL & vbNullChar & "MainCategory = '" & SqlText(col(ctr)) & "'"
+                If ctr = 1 Then strSQL = strSQL & vbNullChar & "Category = '" & SqlText(col(ctr)) & "'"
+                If ctr = 2 Then strSQL = strSQL & vbNullChar & "Description = '" & SqlText(col(ctr)) & "'"
+                If ctr = 3 Then strSQL = strSQL & vbNullChar & "Brand = '" & SqlText(col(ctr)) & "'"
+                If ctr = 4 Then strSQL = strSQL & vbNullChar & "[sSize] = '" & SqlText(col(ctr)) & "'"
+                If ctr = 5 Then strSQL = strSQL & vbNullChar & "Stylecode = '" & SqlText(col(ctr)) & "'"
+                If ctr = 6 Then strSQL = strSQL & vbNullChar & "[Shade] = '" & SqlText(col(ctr)) & "'"
             End If
             ctr = ctr + 1
         Loop
-        strArray = Split(strSQL, ",")
+        strArray = Split(strSQL, vbNullChar)
         'join the conditions with AND
         For Strtemp As Integer = 1 To UBound(strArray)
             where_clause = where_clause & " AND " & strArray(Strtemp)
@@ -733,11 +732,11 @@ Public Class frmReportStock
         ' Both pickers are disabled while Today is checked. Unchecking sets From back to the 1st
         ' of the current month.
         If chkToday.Checked Then
-            dtpFrom.Value = Format(Date.Today, "dd/MM/yyyy")
+            dtpFrom.Value = Date.Today
             dtpFrom.Enabled = False
             dtpTo.Enabled = False
         Else
-            dtpFrom.Value = FormatDateTime(CDate("01/" & Date.Today.Month & "/" & Date.Today.Year), DateFormat.ShortDate)
+            dtpFrom.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
             dtpFrom.Enabled = True
             dtpTo.Enabled = True
         End If
