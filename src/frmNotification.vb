@@ -240,7 +240,7 @@ Public Class frmNotification
     End Sub
 
     Private Sub lstProduct_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstProduct.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso lstProduct.SelectedItems.Count > 0 Then
             Dim title As String
             Dim message As String
             Dim buttons As MessageBoxButtons
