@@ -533,9 +533,9 @@ exitNo:
                 lblEmail.Text = dr.Item(1).ToString
                 lblPhoneNo.Text = dr.Item(2).ToString
             Loop
-            dr.Close()
-            cmd.Dispose()
         End If
+        dr.Close()
+        cmd.Dispose()
 
     End Sub
 
@@ -796,14 +796,14 @@ exitNo:
                 lblAddress.Text = dr.Item(0).ToString
                 lblEmail.Text = dr.Item(1).ToString
             Loop
-            dr.Close()
-            cmd.Dispose()
         End If
+        dr.Close()
+        cmd.Dispose()
         modGeneral.BackColorL(txtName)
     End Sub
 
     Private Sub dgvDetails_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvDetails.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso dgvDetails.CurrentRow IsNot Nothing Then
             Dim myTitle As String = "Confirm"
             Dim myMessage As String = "really delete row?"
             Dim MyButton As MessageBoxButtons = MessageBoxButtons.OKCancel
