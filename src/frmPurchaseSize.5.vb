@@ -96,7 +96,7 @@ Partial Public Class frmPurchaseSize
     End Sub
 
     Private Sub dgvDetails_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvDetails.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso dgvDetails.CurrentRow IsNot Nothing Then
             Dim caption As String
             Dim message As String
             Dim buttons As MessageBoxButtons
