@@ -165,9 +165,8 @@ Public Class frmOSVendor
                 itmX.Text = CStr(intCount + 1)
                 itmX.SubItems.Add(FormatDateTime(CDate(ds.Tables(0).Rows(intCount).Item("Date").ToString), DateFormat.ShortDate))
                 itmX.SubItems.Add(ds.Tables(0).Rows(intCount).Item("BillNo").ToString)
-                ' Figures are rounded to whole units here, and the balance written back on save is
-                ' Est.Bal. So a stored balance of 100.40, shown as 100 and paid 100, is saved as
-                ' 0.
+                ' Figures are rounded to whole units here for display only. The save adds the
+                ' applied amount to the stored Paid and takes it off the stored Balance.
                 itmX.SubItems.Add(Math.Round(ds.Tables(0).Rows(intCount).Item("Grandtotal"), 0))
                 itmX.SubItems.Add(Math.Round(ds.Tables(0).Rows(intCount).Item("Balance"), 0))
                 itmX.SubItems.Add(CStr(0))
@@ -298,10 +297,14 @@ Public Class frmOSVendor
             With lvDetails
                 Dim X As Integer
                 For X = 0 To .Items.Count - 1
-                    ' Credits with nothing applied are left untouched. Paid grows by the applied
-                    ' part, and Balance becomes the Est.Bal worked out in txtAmount_TextChanged.
+                    ' Credits with nothing applied are left untouched. The stored Paid grows and
+                    ' the stored Balance shrinks by the applied part.
                     If Val(.Items(X).SubItems(5).Text) = 0 Then GoTo Skip2
-                    UpdateDetails("PurchaseReturn", "cPaid,cBalance", CStr(Val(.Items(X).SubItems(8).Text) + Val(.Items(X).SubItems(5).Text)) & "~" & CStr(Val(.Items(X).SubItems(6).Text)), "PRNo=" & .Items(X).SubItems(7).Text & "")
+                    Dim cmdPR As OleDbCommand = New OleDbCommand("UPDATE PurchaseReturn SET Paid=Paid+@Paid,Balance=Balance-@Balance WHERE PRNo=@PRNo", con)
+                    cmdPR.Parameters.Add("@Paid", OleDbType.Currency).Value = Val(.Items(X).SubItems(5).Text)
+                    cmdPR.Parameters.Add("@Balance", OleDbType.Currency).Value = Val(.Items(X).SubItems(5).Text)
+                    cmdPR.Parameters.AddWithValue("@PRNo", Val(.Items(X).SubItems(7).Text))
+                    cmdPR.ExecuteNonQuery()
 Skip2:
                 Next
             End With
@@ -316,7 +319,11 @@ Skip2:
         For intX = 0 To lvPartPayment.Items.Count - 1
             If Val(lvPartPayment.Items(intX).SubItems(5).Text) = 0 Then GoTo Skip
             SaveDetails("VendorOSDetail", "iRNo,iTransaction,cGrandtotal,cBalance,cAmount", lblRNo.Text & "~" & lvPartPayment.Items(intX).SubItems(7).Text & "~" & lvPartPayment.Items(intX).SubItems(3).Text & "~" & lvPartPayment.Items(intX).SubItems(4).Text & "~" & lvPartPayment.Items(intX).SubItems(5).Text)
-            UpdateDetails("PurchaseInformation", "cPaid,cBalance", CStr(Val(lvPartPayment.Items(intX).SubItems(8).Text) + Val(lvPartPayment.Items(intX).SubItems(5).Text)) & "~" & CStr(Val(lvPartPayment.Items(intX).SubItems(6).Text)), "Transaction=" & lvPartPayment.Items(intX).SubItems(7).Text & "")
+            Dim cmdPI As OleDbCommand = New OleDbCommand("UPDATE PurchaseInformation SET Paid=Paid+@Paid,Balance=Balance-@Balance WHERE Transaction=@Trans", con)
+            cmdPI.Parameters.Add("@Paid", OleDbType.Currency).Value = Val(lvPartPayment.Items(intX).SubItems(5).Text)
+            cmdPI.Parameters.Add("@Balance", OleDbType.Currency).Value = Val(lvPartPayment.Items(intX).SubItems(5).Text)
+            cmdPI.Parameters.AddWithValue("@Trans", Val(lvPartPayment.Items(intX).SubItems(7).Text))
+            cmdPI.ExecuteNonQuery()
 Skip:
         Next
         MsgBox("Record Saved,")
