@@ -86,6 +86,7 @@ Partial Public Class mdiMain
     Private Function UpdatesAvail() As Boolean
         Dim y As Boolean = False
         Dim pop3Client As OpenPop.Pop3.Pop3Client
+        Try
         If pop3Client Is Nothing Then
             pop3Client = New OpenPop.Pop3.Pop3Client()
             pop3Client.Connect(My.Settings.PopHost, My.Settings.PopPort, My.Settings.PopSsl)
@@ -102,6 +103,9 @@ Partial Public Class mdiMain
             End If
             count = count + 1
         Next
+        Finally
+            If pop3Client IsNot Nothing Then pop3Client.Dispose()
+        End Try
         Return y
     End Function
 
