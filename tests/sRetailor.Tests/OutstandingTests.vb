@@ -1,5 +1,5 @@
 ' Outstanding: a payment to a supplier (frmOSVendor) and one from a customer (frmOSClient) deleted, and the next one,
-' under the same receipt number, deleted again.
+' under the same receipt number, deleted again; and a supplier payment on a bill with paise.
 Public Class OutstandingTests
     <Fact>
     Public Sub DeletedSupplierPaymentIsNotReversedAgainByTheNext()
@@ -19,6 +19,23 @@ Public Class OutstandingTests
             Answered(Sub() Handle(os, "lvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
         Next
         Assert.Equal("1000~0~500~0", GetColumnDataMulti("Balance,Paid", "PurchaseInformation", "BillNo='B1'") & "~" & GetColumnDataMulti("Balance,Paid", "PurchaseInformation", "BillNo='B2'"))
+        CloseMain(main)
+    End Sub
+
+    <Fact>
+    Public Sub SupplierPaymentKeepsTheBillsPaise()
+        FreshDatabase()
+        SaveDetails("PurchaseInformation", "iTransaction,wBillNo,dDate,wName,cGrandtotal,cPaid,cBalance", "1~B1~01-11-2026~CEDAR~1000.40~0~1000.40")
+        Dim main As mdiMain = LogIn()
+        Dim os As frmOSVendor = Opened(Of frmOSVendor)(main.lblVendorOS)
+        os.cboName.SelectedItem = "CEDAR"
+        os.btnNew.PerformClick()
+        os.rbCheque.Checked = True
+        os.txtAmount.Text = "1000"
+        Answered(Sub() os.btnSave.PerformClick())
+        Dim bill As String() = GetColumnDataMulti("Balance,Paid", "PurchaseInformation", "BillNo='B1'").Split("~"c)
+        Assert.Equal(0.4, Val(bill(0)), 2)
+        Assert.Equal(1000.0, Val(bill(1)), 2)
         CloseMain(main)
     End Sub
 
