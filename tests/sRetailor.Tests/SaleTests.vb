@@ -104,4 +104,45 @@ Public Class SaleTests
             Assert.Contains("GIFT WRAP", Printed(Sub() Click(copy.Key), copy.Value))
         Next
     End Sub
+
+    <Fact>
+    Public Sub TaxExclusiveLineAddsItsTaxOnTopOfItsValue()
+        f.Close()
+        UpdateDetails("CompanySetup", "iTaxExclusive", "1", "CompanyID=1")
+        UpdateDetails("ProductMaster", "wCGSTPer", "12%", "ProductID='000001'")
+        SaveDetails("TaxMaster", "iSrNo,wTaxName,cTaxRate", "1~12%~12")
+        f = Opened(Of frmSale)(main.lblSale)
+        Scan("000001", 900)
+        f.dgvDetails.CurrentCell = f.dgvDetails("Quantity", 0)
+        f.dgvDetails.BeginEdit(True)
+        TypeKeys(f.dgvDetails.EditingControl, "2")
+        f.dgvDetails.EndEdit()
+        Pay()
+        Assert.Equal("2016~216", GetColumnDataMulti("Amount,Tax", "SalesDetail", "InvoiceNo='000001'"))
+    End Sub
+
+    <Fact>
+    Public Sub GarmentLineSplitsItsFivePercentTaxIntoCgstAndSgst()
+        f.Close()
+        UpdateDetails("CompanySetup", "iGarmentTax", "1", "CompanyID=1")
+        f = Opened(Of frmSale)(main.lblSale)
+        Scan("000001", 1050)
+        Assert.Equal({25.0, 25.0}, {Val(f.dgvDetails("Tax", 0).Value), Val(f.dgvDetails("gSGST", 0).Value)})
+        f.dgvDetails.CurrentCell = f.dgvDetails("Quantity", 0)
+        f.dgvDetails.BeginEdit(True)
+        TypeKeys(f.dgvDetails.EditingControl, "2")
+        f.dgvDetails.EndEdit()
+        Pay()
+        Assert.Equal("2100~50~50", GetColumnDataMulti("Amount,Tax,SGST", "SalesDetail", "InvoiceNo='000001'"))
+    End Sub
+
+    <Fact>
+    Public Sub PointsAddUpOverEveryPointRule()
+        SaveDetails("Coupon", "iCNo,wCType,wName,wMainCategory,wCategory,wBrand,wDescription,iMulti,iMultiPoint,iProdPoint", "1~POINT~ALL~ALL~SHIRT~ALL~ALL~0~0~5")
+        SaveDetails("Coupon", "iCNo,wCType,wName,wMainCategory,wCategory,wBrand,wDescription,iMulti,iMultiPoint,iProdPoint", "2~POINT~ALL~ALL~ALL~RIVERSIDE~ALL~100~1~3")
+        Click(f.cmdAdd)
+        f.cboType.Text = "POINT"
+        Scan("000002", 400)
+        Assert.Equal("3", f.lblPointsGain.Text)
+    End Sub
 End Class
