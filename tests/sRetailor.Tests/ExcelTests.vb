@@ -35,6 +35,19 @@ Public Class ExcelTests
     End Sub
 
     <Fact>
+    Public Sub ClosingWithOneBrandWritesItsStockGrid()
+        UpdateDetails("CompanySetup", "wBrandwise", "ENAMOR", "CompanyID=" & strCompanyID)
+        SaveDetails("ProductMaster", "wProductID,wBrand,wStyleCode,wShade,wsSize,cQuantity", "000001~ENAMOR~E5~WHITE~36D~2")
+        Dim day As String = IO.Path.Combine(Application.StartupPath, "DailyStock", Date.Today.ToString("ddMMyyyy", CultureInfo.InvariantCulture))
+        If IO.Directory.Exists(day) Then IO.Directory.Delete(day, True)
+
+        CloseMain(LogIn(), True)
+
+        Assert.Equal({"ProductID" & vbTab & "Pattern" & vbTab & "Color" & vbTab & "Cup" & vbTab & "36",
+                      vbTab & "E5" & vbTab & "WHITE" & vbTab & "D" & vbTab & "2"}, Lines(IO.Path.Combine(day, "ENAMOR.xls")))
+    End Sub
+
+    <Fact>
     Public Sub StockReportExcelShowsThePivotOfTheProducts()
         SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wDescription,wStyleCode,wsSize,cQuantity", "000001~BRA~AMANTE~PADDED~A20~32B~5")
         SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wDescription,wStyleCode,wsSize,cQuantity", "000002~BRA~AMANTE~WIRED~A10~34B~3")

@@ -145,4 +145,18 @@ Public Class SaleTests
         Scan("000002", 400)
         Assert.Equal("3", f.lblPointsGain.Text)
     End Sub
+
+    <Fact>
+    Public Sub FreeTextLineIsSavedWithoutTax()
+        Scan("GIFT WRAP", 20)
+        Assert.Equal("0", f.lblTotalTax.Text)
+        Pay()
+        Assert.Equal("20~0", GetColumnDataMulti("Amount,Tax", "SalesDetail", "InvoiceNo='000001'"))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOnTheEmptyGridIsIgnored()
+        Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete))
+        Assert.Equal(0, f.dgvDetails.RowCount)
+    End Sub
 End Class
