@@ -143,7 +143,7 @@ Public Class frmCounter
 
         For i As Integer = 0 To dgvDetails.RowCount - 1
             ' The running total is rounded to 2 places on each pass.
-            lblTotal.Text = Math.Round(Val((lblTotal.Text)), 2) + Convert.ToDouble(Convert.ToDecimal(Val(dgvDetails.Rows(i).Cells("Amount").Value)))
+            lblTotal.Text = Math.Round(Val(lblTotal.Text), 2) + Convert.ToDouble(Convert.ToDecimal(Val(dgvDetails.Rows(i).Cells("Amount").Value)))
         Next
 
         ' Grand total is total minus discount plus other, rounded to a whole number; 245.5 - 10 +

@@ -31,7 +31,7 @@ Partial Public Class frmPacking
         For Rowcounter = 0 To dgvDetails.RowCount - 1
             ' Val gives 0 for blank or non-numeric quantities, so those rows print nothing but
             ' still advance the progress bar.
-            If Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) <> 0 Then
+            If Val(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value) <> 0 Then
                 ' With SerialnEAN set and UseSerialNo off, data comes from the pack detail.
                 ' Otherwise it comes from StockSerialNo, with the pack number matched against
                 ' PackNo and the row SrNo against JobSrNo.
@@ -59,10 +59,10 @@ Partial Public Class frmPacking
                         ' setting row only, so it must be non-zero. A whole-number quotient
                         ' is used as is. Any other quotient gets 0.5 added and is rounded on
                         ' assignment to Integer, so 5 with LCols 2 gives 3.
-                        If (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) Mod 1 = 0 Or (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) = 1 Then
-                            TimesToRepeat = (Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString))
+                        If (Val(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) Mod 1 = 0 Or (Val(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString)) = 1 Then
+                            TimesToRepeat = (Val(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString))
                         Else
-                            TimesToRepeat = Val(CType(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value, Object)) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString) + 0.5
+                            TimesToRepeat = Val(dgvDetails.Rows(Rowcounter).Cells("Quantity").Value) / Val(ds.Tables(0).Rows(0).Item("LCols").ToString) + 0.5
                         End If
                         For j0 = 1 To TimesToRepeat
                             PrintReport()
@@ -165,7 +165,7 @@ Partial Public Class frmPacking
             If strField = "" Then Exit Sub
             strField = strField.Substring(1)
 
-            If Val(CType(dgvDetails.Rows(RowCounter).Cells("Quantity").Value, Object)) <> 0 Then
+            If Val(dgvDetails.Rows(RowCounter).Cells("Quantity").Value) <> 0 Then
                 blnBarcode = True
                 If SerialnEAN And Not UseSerialNo Then
                     strSQL = "SELECT " & strField & " FROM PackDetail,ProductPriceList WHERE PackDetail.ProductID=ProductPriceList.ProductID AND PackDetail.ProductID=? AND PackNo=? AND SrNo=?"
@@ -186,7 +186,7 @@ Partial Public Class frmPacking
                         Dim TimesToRepeat As Integer
                         ' Unlike the print button, this prints one label per unit, with no LCols
                         ' division.
-                        TimesToRepeat = Val(CType(dgvDetails.Rows(RowCounter).Cells("Quantity").Value, Object))
+                        TimesToRepeat = Val(dgvDetails.Rows(RowCounter).Cells("Quantity").Value)
                         For PrintLoop As Integer = 1 To TimesToRepeat
                             PrintReport()
                         Next

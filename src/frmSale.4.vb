@@ -186,7 +186,7 @@ Partial Public Class frmSale
             ' 900 at T = 12 gives 900 − 803.57 = 96.43. In tax-exclusive mode it is value × T/100
             ' (900 at T = 12 gives 108). Val reads only a leading number, so T must
             ' start with its digits.
-            Dim dctaxcharge As Double = If(TaxExcl, System.Math.Round(Val((tempDisc)) * Val(dgvDetails.Rows(e.RowIndex).Cells("T").Value) / 100, 2), System.Math.Round(Val((tempDisc)) - Val((tempDisc)) / (1 + Val(dgvDetails.Rows(e.RowIndex).Cells("T").Value) / 100), 2))
+            Dim dctaxcharge As Double = If(TaxExcl, System.Math.Round(Val(tempDisc) * Val(dgvDetails.Rows(e.RowIndex).Cells("T").Value) / 100, 2), System.Math.Round(Val(tempDisc) - Val(tempDisc) / (1 + Val(dgvDetails.Rows(e.RowIndex).Cells("T").Value) / 100), 2))
             dgvDetails.Rows(e.RowIndex).Cells("Tax").Value = dctaxcharge
             If TaxExcl Then
                 ' In tax-exclusive mode the tax is added on top (900 + 108 =
