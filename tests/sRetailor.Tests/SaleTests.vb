@@ -29,6 +29,13 @@ Public Class SaleTests
         Handle(f, "cboMRP_KeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
+    ''' <summary>Types the quantity into the first line's Quantity cell, which stays in edit.</summary>
+    Private Sub TypeQuantity(ByVal quantity As String)
+        f.dgvDetails.CurrentCell = f.dgvDetails("Quantity", 0)
+        f.dgvDetails.BeginEdit(True)
+        TypeKeys(f.dgvDetails.EditingControl, quantity)
+    End Sub
+
     ''' <summary>F4, then Enter in the cash box of the payment panel.</summary>
     Private Sub Pay()
         Handle(f, "frmSale_KeyDown", New KeyEventArgs(Keys.F4))
@@ -72,9 +79,7 @@ Public Class SaleTests
     Public Sub EditedSaleKeepsEachLineAndTakesOnlyTheChangeOffStock()
         SaleFound()
         Click(f.cmdEdit)
-        f.dgvDetails.CurrentCell = f.dgvDetails("Quantity", 0)
-        f.dgvDetails.BeginEdit(True)
-        TypeKeys(f.dgvDetails.EditingControl, "3")
+        TypeQuantity("3")
         Scan("000002", 400)
         Scan("000003", 150)
         Pay()
@@ -113,9 +118,7 @@ Public Class SaleTests
         SaveDetails("TaxMaster", "iSrNo,wTaxName,cTaxRate", "1~12%~12")
         f = Opened(Of frmSale)(main.lblSale)
         Scan("000001", 900)
-        f.dgvDetails.CurrentCell = f.dgvDetails("Quantity", 0)
-        f.dgvDetails.BeginEdit(True)
-        TypeKeys(f.dgvDetails.EditingControl, "2")
+        TypeQuantity("2")
         f.dgvDetails.EndEdit()
         Pay()
         Assert.Equal("2016~216", GetColumnDataMulti("Amount,Tax", "SalesDetail", "InvoiceNo='000001'"))
@@ -128,9 +131,7 @@ Public Class SaleTests
         f = Opened(Of frmSale)(main.lblSale)
         Scan("000001", 1050)
         Assert.Equal({25.0, 25.0}, {Val(f.dgvDetails("Tax", 0).Value), Val(f.dgvDetails("gSGST", 0).Value)})
-        f.dgvDetails.CurrentCell = f.dgvDetails("Quantity", 0)
-        f.dgvDetails.BeginEdit(True)
-        TypeKeys(f.dgvDetails.EditingControl, "2")
+        TypeQuantity("2")
         f.dgvDetails.EndEdit()
         Pay()
         Assert.Equal("2100~50~50", GetColumnDataMulti("Amount,Tax,SGST", "SalesDetail", "InvoiceNo='000001'"))

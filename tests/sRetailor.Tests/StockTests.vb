@@ -168,6 +168,14 @@ Public Class StockTests
         End Using
     End Sub
 
+    ''' <summary>Saves the word pair typed in frmLangConvert and waits for its worker to finish.</summary>
+    Private Sub SaveWord(ByVal f As frmLangConvert)
+        f.btnSave.PerformClick()
+        While f.BackgroundWorker1.IsBusy
+            Application.DoEvents()
+        End While
+    End Sub
+
     <Fact>
     Public Sub SavedWordsGiveTheProductsTheirMarathiNames()
         SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wDescription,wsSize", "P1~RICE~KING~BASMATI RICE~LARGE")
@@ -177,10 +185,7 @@ Public Class StockTests
             For Each pair As String() In {({"RICE", "tMdUL"}), ({"KING", "raja"}), ({"LARGE", "maoza"})}
                 f.txtExpDate.Text = pair(0)
                 f.txtMarathi.Text = pair(1)
-                f.btnSave.PerformClick()
-                While f.BackgroundWorker1.IsBusy
-                    Application.DoEvents()
-                End While
+                SaveWord(f)
             Next
             Assert.Equal({"RICE", "KING", "LARGE", Nothing}, f.dgvDetails.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("English").Value))
         End Using
@@ -212,17 +217,11 @@ Public Class StockTests
             f.Show()
             f.txtExpDate.Text = "RICE"
             f.txtMarathi.Text = "tMdUL"
-            f.btnSave.PerformClick()
-            While f.BackgroundWorker1.IsBusy
-                Application.DoEvents()
-            End While
+            SaveWord(f)
             f.dgvDetails.CurrentCell = f.dgvDetails.Rows(0).Cells("English")
             Handle(f, "dgvDetails_CellContentClick", New DataGridViewCellEventArgs(0, 0))
             f.txtMarathi.Text = "tMdULa"
-            f.btnSave.PerformClick()
-            While f.BackgroundWorker1.IsBusy
-                Application.DoEvents()
-            End While
+            SaveWord(f)
         End Using
         Assert.Equal("1~tMdULa", GetColumnDataMulti("COUNT(*),MAX(MarWord)", "EnglishMarathi"))
     End Sub
