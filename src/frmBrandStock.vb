@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Public Class frmBrandStock
     Private blnEdit As Boolean
     Private _Previous As Nullable(Of Point) = Nothing
-    Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     Private Sub frmBrandStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadForm()

@@ -8,7 +8,7 @@ Public Class frmCallReport
     Dim blnEdit As Boolean
     Dim GotFocus As Boolean
 
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     Private Sub frmCallReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

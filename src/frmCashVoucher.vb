@@ -5,7 +5,7 @@ Public Class frmCashVoucher
     Dim blnEdit As Boolean
     Dim GotFocus As Boolean
     Dim blnDatewise As Boolean
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
     '*****************************************************************************************************************************
     Private Sub frmCashVoucher_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadForm()

@@ -10,7 +10,7 @@ Public Class frmCompanyMaster
     ''' </summary>
     Dim con As New OleDb.OleDbConnection
 
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     Private Sub frmCompanyMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A failing step here, such as opening the database, stops the load and is reported.

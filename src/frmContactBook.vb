@@ -1,7 +1,7 @@
 Public Class frmContactBook
     Private blnEdit As Boolean
     Private GotFocus As Boolean
-    Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     Private Sub frmContactBook_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         blnEdit = False

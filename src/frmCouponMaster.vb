@@ -6,7 +6,7 @@ Public Class frmCouponMaster
     ''' </summary>
     Private blnEdit As Boolean
     Private GotFocus As Boolean
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     ''' <summary>
     ''' Doubles each single quote so the value can sit inside a '...' SQL literal: it's becomes

@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.Drawing.Printing
 Public Class frmDiscountItemwise
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     Dim blnEdit As Boolean
     Dim GotFocus As Boolean

@@ -4,7 +4,7 @@ Public Class frmDiscountMaster
     Private blnEdit As Boolean
     Private GotFocus As Boolean
 
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
 #Region "Code For Form Related Functions"
 

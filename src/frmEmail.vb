@@ -11,7 +11,7 @@ Public Class frmEmail
     Dim blnEdit As Boolean
     Dim GotFocus As Boolean
     Private _Previous As Point? = Nothing
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     Private Sub frmEmail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         blnEdit = False

@@ -4,7 +4,7 @@ Public Class frmNotification
     Dim blnEdit As Boolean
     Dim GotFocus As Boolean
 
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
     ''' <summary>
     ''' Categories are loaded before LoadForm shows the list.

@@ -1,6 +1,6 @@
 Public Class frmPriceList
     Dim blnEdit, GotFocus As Boolean
-    Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
     Private Sub frmPriceList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         blnEdit = False
         Me.GotFocus = False

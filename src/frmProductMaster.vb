@@ -107,6 +107,6 @@ Partial Public Class frmProductMaster
     ''' which unlocks it. Only one window can be locked at a time, so a second lock fails while
     ''' another is held. Every lock must be paired with an unlock, or the window stays frozen.
     ''' </summary>
-    Public Declare Ansi Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Ansi Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
 
 End Class

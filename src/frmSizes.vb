@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 Public Class frmSizes
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
     Dim blnEdit, GotFocus As Boolean
 
     Private Sub frmSizeMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Public Class frmTaxMaster
     Dim blnEdit As Boolean
     Dim GotFocus As Boolean
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
     Private Sub frmTaxMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         blnEdit = False
         GotFocus = False

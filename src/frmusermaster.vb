@@ -1,6 +1,6 @@
 Public Class frmusermaster
     Dim blnEdit As Boolean
-    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As Long) As Long
+    Public Declare Function LockWindowUpdate Lib "user32.dll" (ByVal hwndLock As IntPtr) As Integer
     Private Sub frmUserMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         blnEdit = False
         cmdSave.Enabled = False
