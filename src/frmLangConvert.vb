@@ -413,7 +413,8 @@ Public Class frmLangConvert
         DisplayData()
         ' RunWorkerAsync throws InvalidOperationException if the worker is still busy. Save or
         ' Adjust during a run then fails at this call, after the row has already been written.
-        BackgroundWorker1.RunWorkerAsync()
+        ' The worker is handed the saved pair, so later edits of the boxes do not reach it.
+        BackgroundWorker1.RunWorkerAsync(New String() {txtExpDate.Text, txtMarathi.Text})
     End Sub
 
     ''' <summary>
@@ -455,13 +456,15 @@ Public Class frmLangConvert
         End If
     End Function
     ''' <summary>
-    ''' Runs on a thread-pool thread. All database work here goes through con, the same connection
-    ''' the UI handlers use.
+    ''' Runs on a thread-pool thread. All database work here goes through a connection of its own,
+    ''' opened on the module con's connection string, so the UI handlers keep con to themselves.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Dim con As New OleDb.OleDbConnection With {.ConnectionString = modConDiscon.con.ConnectionString}
+        con.Open()
         Dim wReplace As String, wrkWord As String
         ' blnSaved picks the mode. False (Adjust) runs the whole EnglishMarathi list against the
-        ' Mar* columns. True (after a save) applies only the pair in the two text boxes.
+        ' Mar* columns. True (after a save) applies only the pair that Save hands over.
         If Not blnSaved Then
             ' Words of one character or fewer, and null words, are left out. The list is applied
             ' in EngWord order, and each field query below runs again for every word. A later word
@@ -575,22 +578,24 @@ Public Class frmLangConvert
 
             Next ii
         Else
-            ' LIKE uses the text box as typed, untrimmed and in any case, while the regex below
+            Dim strEng As String = e.Argument(0)
+            Dim strMar As String = e.Argument(1)
+            ' LIKE uses the English word as typed, untrimmed and in any case, while the regex below
             ' uses the trimmed, upper-cased word.
             Dim dta As New OleDb.OleDbDataAdapter("SELECT ProductID,Category FROM ProductMaster WHERE Category Like @word", con)
-            dta.SelectCommand.Parameters.AddWithValue("@word", "%" & txtExpDate.Text & "%")
+            dta.SelectCommand.Parameters.AddWithValue("@word", "%" & strEng & "%")
             Dim dts As New DataSet
             dta.Fill(dts)
             Dim i As Integer
             wrkCount = 0
             For i = 0 To dts.Tables(0).Rows.Count - 1
-                Dim wrking = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
+                Dim wrking = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(strEng))))
                 ' This branch starts from the English Category text, not from MarCategory. The
                 ' stored result therefore holds only this one word's replacement and overwrites
                 ' whatever MarCategory held before. Example: Category "HAIR OIL" with the pair oil
                 ' to X gives MarCategory "HAIR X". Adjust works from the Mar* columns, so it lays
                 ' the full list on top of this result.
-                wReplace = Regex.Replace(dts.Tables(0).Rows(i).Item("Category").ToString, wrking, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
+                wReplace = Regex.Replace(dts.Tables(0).Rows(i).Item("Category").ToString, wrking, Trim(strMar).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarCategory=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace
@@ -599,7 +604,7 @@ Public Class frmLangConvert
                 cmds.Dispose()
 
                 wrkCount = Val(wrkCount) + 1
-                wrkMsg = "Finding Category " & UCase(txtExpDate.Text) & " in " & dts.Tables(0).Rows(i).Item("Category").ToString & " for replacing with " & txtMarathi.Text
+                wrkMsg = "Finding Category " & UCase(strEng) & " in " & dts.Tables(0).Rows(i).Item("Category").ToString & " for replacing with " & strMar
                 ' ProgressChanged does not read the loop index passed here; the call only makes
                 ' the UI pick up wrkCount and wrkMsg. Reports are posted asynchronously, so the UI
                 ' can show values that later rows have already overwritten.
@@ -609,15 +614,15 @@ Public Class frmLangConvert
             dta.Dispose()
             dts.Dispose()
             Dim da1 As New OleDb.OleDbDataAdapter("SELECT ProductID,Brand FROM ProductMaster WHERE Brand Like @word", con)
-            da1.SelectCommand.Parameters.AddWithValue("@word", "%" & txtExpDate.Text & "%")
+            da1.SelectCommand.Parameters.AddWithValue("@word", "%" & strEng & "%")
             Dim ds1 As New DataSet
             da1.Fill(ds1)
             Dim j As Integer
             wrkCount = 0
             For j = 0 To ds1.Tables(0).Rows.Count - 1
                 Dim wReplace1 As String
-                Dim wrking1 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
-                wReplace1 = Regex.Replace(ds1.Tables(0).Rows(j).Item("Brand").ToString, wrking1, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
+                Dim wrking1 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(strEng))))
+                wReplace1 = Regex.Replace(ds1.Tables(0).Rows(j).Item("Brand").ToString, wrking1, Trim(strMar).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarBrand=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace1
@@ -625,21 +630,21 @@ Public Class frmLangConvert
                 cmds.ExecuteNonQuery()
                 cmds.Dispose()
                 wrkCount = Val(wrkCount) + 1
-                wrkMsg = "Finding in Brand" & UCase(txtExpDate.Text) & " in " & ds1.Tables(0).Rows(j).Item("Brand").ToString & " for replacing with " & txtMarathi.Text
+                wrkMsg = "Finding in Brand" & UCase(strEng) & " in " & ds1.Tables(0).Rows(j).Item("Brand").ToString & " for replacing with " & strMar
                 BackgroundWorker1.ReportProgress(j)
             Next j
             da1.Dispose()
             ds1.Dispose()
             Dim da2 As New OleDb.OleDbDataAdapter("SELECT ProductID,Description FROM ProductMaster WHERE Description Like @word", con)
-            da2.SelectCommand.Parameters.AddWithValue("@word", "%" & txtExpDate.Text & "%")
+            da2.SelectCommand.Parameters.AddWithValue("@word", "%" & strEng & "%")
             Dim ds2 As New DataSet
             da2.Fill(ds2)
             Dim k As Integer
             wrkCount = 0
             For k = 0 To ds2.Tables(0).Rows.Count - 1
                 Dim wReplace2 As String
-                Dim wrking2 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
-                wReplace2 = Regex.Replace(ds2.Tables(0).Rows(k).Item("Description").ToString, wrking2, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
+                Dim wrking2 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(strEng))))
+                wReplace2 = Regex.Replace(ds2.Tables(0).Rows(k).Item("Description").ToString, wrking2, Trim(strMar).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarDescription=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace2
@@ -647,21 +652,21 @@ Public Class frmLangConvert
                 cmds.ExecuteNonQuery()
                 cmds.Dispose()
                 wrkCount = Val(wrkCount) + 1
-                wrkMsg = "Finding in Description " & UCase(txtExpDate.Text) & " in " & ds2.Tables(0).Rows(k).Item("Description").ToString & " for replacing with " & txtMarathi.Text
+                wrkMsg = "Finding in Description " & UCase(strEng) & " in " & ds2.Tables(0).Rows(k).Item("Description").ToString & " for replacing with " & strMar
                 BackgroundWorker1.ReportProgress(k)
             Next k
             da2.Dispose()
             ds2.Dispose()
             Dim da3 As New OleDb.OleDbDataAdapter("SELECT [ProductID],sSize FROM ProductMaster WHERE sSize Like @word", con)
-            da3.SelectCommand.Parameters.AddWithValue("@word", "%" & txtExpDate.Text & "%")
+            da3.SelectCommand.Parameters.AddWithValue("@word", "%" & strEng & "%")
             Dim ds3 As New DataSet
             da3.Fill(ds3)
             Dim l As Integer
             wrkCount = 0
             For l = 0 To ds3.Tables(0).Rows.Count - 1
                 Dim wReplace3 As String
-                Dim wrking3 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(txtExpDate.Text))))
-                wReplace3 = Regex.Replace(ds3.Tables(0).Rows(l).Item("sSize").ToString, wrking3, Trim(txtMarathi.Text).Replace("$", "$$"), RegexOptions.IgnoreCase)
+                Dim wrking3 = String.Format("\b{0}\b", Regex.Escape(UCase(Trim(strEng))))
+                wReplace3 = Regex.Replace(ds3.Tables(0).Rows(l).Item("sSize").ToString, wrking3, Trim(strMar).Replace("$", "$$"), RegexOptions.IgnoreCase)
                 Dim cmds As New OleDb.OleDbCommand("UPDATE ProductMaster SET MarSize=@temp WHERE ProductID = @id", con)
                 cmds.Parameters.Clear()
                 cmds.Parameters.Add("@temp", OleDb.OleDbType.WChar).Value = wReplace3
@@ -669,7 +674,7 @@ Public Class frmLangConvert
                 cmds.ExecuteNonQuery()
                 cmds.Dispose()
                 wrkCount = Val(wrkCount) + 1
-                wrkMsg = "Finding in size " & UCase(txtExpDate.Text) & " in " & ds3.Tables(0).Rows(l).Item("sSize").ToString & " for replacing with " & txtMarathi.Text
+                wrkMsg = "Finding in size " & UCase(strEng) & " in " & ds3.Tables(0).Rows(l).Item("sSize").ToString & " for replacing with " & strMar
                 BackgroundWorker1.ReportProgress(l)
             Next l
             da3.Dispose()
@@ -677,6 +682,7 @@ Public Class frmLangConvert
             wrkMsg = "Marathi Conversion successfully done!!"
             dta.Dispose()
         End If
+        con.Close()
     End Sub
 
     ''' <summary>

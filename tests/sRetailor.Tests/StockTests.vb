@@ -168,9 +168,11 @@ Public Class StockTests
         End Using
     End Sub
 
-    ''' <summary>Saves the word pair typed in frmLangConvert and waits for its worker to finish.</summary>
-    Private Sub SaveWord(ByVal f As frmLangConvert)
+    ''' <summary>Saves the word pair typed in frmLangConvert, runs meanwhile while its worker may still run,
+    ''' and waits for the worker to finish.</summary>
+    Private Sub SaveWord(ByVal f As frmLangConvert, Optional ByVal meanwhile As Action = Nothing)
         f.btnSave.PerformClick()
+        If meanwhile IsNot Nothing Then meanwhile()
         While f.BackgroundWorker1.IsBusy
             Application.DoEvents()
         End While
@@ -191,6 +193,21 @@ Public Class StockTests
         End Using
         Assert.Equal("tMdUL~raja~BASMATI tMdUL~maoza", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P1'"))
         Assert.Equal("~~~", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P2'"))
+    End Sub
+
+    <Fact>
+    Public Sub SavedWordIsAppliedThoughTheBoxesChangeWhileItsWorkerRuns()
+        SaveDetails("ProductMaster", "wProductID,wCategory,wBrand,wDescription,wsSize", "P1~RICE~KING~BASMATI RICE~LARGE")
+        Using f As New frmLangConvert
+            f.Show()
+            f.txtExpDate.Text = "RICE"
+            f.txtMarathi.Text = "tMdUL"
+            SaveWord(f, Sub()
+                            f.txtExpDate.Text = "KING"
+                            f.txtMarathi.Text = "raja"
+                        End Sub)
+        End Using
+        Assert.Equal("tMdUL~~BASMATI tMdUL~", GetColumnDataMulti("MarCategory,MarBrand,MarDescription,MarSize", "ProductMaster", "ProductID='P1'"))
     End Sub
 
     <Fact>
