@@ -156,6 +156,18 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub EditedSaleKeepsEachFreeTextLine()
+        Scan("GIFT WRAP", 20)
+        Scan("CARRY BAG", 5)
+        Pay()
+        Click(f.btnLoad)
+        Click(f.cmdEdit)
+        Pay()
+        Assert.Equal({"GIFT WRAP~1~20", "CARRY BAG~1~5", "", ""}, Lines())
+        Assert.Equal("2", GetColumnData("COUNT(*)", "SalesDetail", "InvoiceNo='000001'"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteOnTheEmptyGridIsIgnored()
         Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete))
         Assert.Equal(0, f.dgvDetails.RowCount)
