@@ -119,6 +119,15 @@ MyCont:
                         cmdMain.ExecuteNonQuery()
                         cmdMain.Dispose()
                         If strEL <> "" Then UpdateDetails("StockSerialNo", "iFlag,wInvoiceNo", 1 & "~" & cboTransaction.Text, "ProductID='" & SqlLiteral(strProd) & "' AND SerialNo='" & SqlLiteral(strEL) & "'")
+                    ElseIf rbAB.Checked = True Then
+                        cmdMain.CommandText = "UPDATE ProductMaster SET Quantity= Quantity - @Quantity,Approval= Approval - @Quantity WHERE ProductID=@ProductID"
+                        cmdMain.Parameters.Clear()
+                        cmdMain.Parameters.Add("@Quantity", OleDbType.Currency).Value = Val(dgvDetails.Rows(i).Cells("Quantity").Value)
+                        cmdMain.Parameters.AddWithValue("@ProductID", strProd)
+                        cmdMain.Connection = con
+                        cmdMain.ExecuteNonQuery()
+                        cmdMain.Dispose()
+                        If strEL <> "" Then UpdateDetails("StockSerialNo", "iFlag,wInvoiceNo", 1 & "~" & cboTransaction.Text, "ProductID='" & SqlLiteral(strProd) & "' AND SerialNo='" & SqlLiteral(strEL) & "'")
                     Else
                         cmdMain.CommandText = "UPDATE ProductMaster SET Approval= Approval + @Approval WHERE ProductID=@ProductID"
                         cmdMain.Parameters.Clear()

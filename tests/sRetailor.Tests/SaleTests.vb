@@ -168,6 +168,17 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub LineAddedInApprovalBillModeTakesItsQuantityOffStockAndApproval()
+        UpdateDetails("ProductMaster", "cApproval", "1", "ProductID='000003'")
+        SaleFound()
+        Click(f.cmdEdit)
+        f.rbAB.Checked = True
+        Scan("000003", 150)
+        Pay()
+        Assert.Equal("4~0", GetColumnDataMulti("Quantity,Approval", "ProductMaster", "ProductID='000003'"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteOnTheEmptyGridIsIgnored()
         Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete))
         Assert.Equal(0, f.dgvDetails.RowCount)
