@@ -23,11 +23,11 @@ Partial Public Class frmSale
                 ' An empty ProductID marks a manually priced line, as added by cboMRP_KeyDown. A
                 ' row already cleared to "" also lands here.
                 If dgvDetails.Rows(ClickedButton).Cells("ProductID").Value = Nothing Then
-                    ' With no product key, the line is matched by text, price and invoice. Every
-                    ' manual line on the invoice with the same Particulars and ShopSale is deleted
-                    ' together. The invariant culture keeps a dot as the decimal separator inside
-                    ' the SQL.
-                    DeleteDetails("SalesDetail", "Particulars='" & QuoteText(dgvDetails.Rows(ClickedButton).Cells("Particulars").Value) & "' AND ShopSale=" & Val(dgvDetails.Rows(ClickedButton).Cells("ShopSale").Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND InvoiceNo ='" & QuoteText(cboTransaction.Text) & "'")
+                    ' With no product key, the line is matched by text, price, line number and
+                    ' invoice, so only this line goes even when another manual line on the invoice
+                    ' has the same Particulars and ShopSale. The invariant culture keeps a dot as
+                    ' the decimal separator inside the SQL.
+                    DeleteDetails("SalesDetail", "Particulars='" & QuoteText(dgvDetails.Rows(ClickedButton).Cells("Particulars").Value) & "' AND ShopSale=" & Val(dgvDetails.Rows(ClickedButton).Cells("ShopSale").Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND SrNo=" & Val(dgvDetails.Rows(ClickedButton).Cells("SrNo").Value) & " AND InvoiceNo ='" & QuoteText(cboTransaction.Text) & "'")
                     For i As Integer = 0 To dgvDetails.ColumnCount - 1
                         dgvDetails.Rows(ClickedButton).Cells(i).Value = ""
                     Next

@@ -168,6 +168,18 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub DeletingOneOfTwoLikeFreeTextLinesKeepsTheOther()
+        Scan("GIFT WRAP", 20)
+        Scan("GIFT WRAP", 20)
+        Pay()
+        Click(f.btnLoad)
+        Click(f.cmdEdit)
+        f.dgvDetails.CurrentCell = f.dgvDetails("Particulars", 1)
+        Answered(Sub() Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
+        Assert.Equal({"GIFT WRAP~1~20", "", "", ""}, Lines())
+    End Sub
+
+    <Fact>
     Public Sub LineAddedInApprovalBillModeTakesItsQuantityOffStockAndApproval()
         UpdateDetails("ProductMaster", "cApproval", "1", "ProductID='000003'")
         SaleFound()
