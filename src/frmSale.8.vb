@@ -108,15 +108,17 @@ Partial Public Class frmSale
                         If Val(txtCC.Text) = 0 Then SaveDetails("Expenses", "iExpNo,dDate,wTime,wDetails,cAmount,wPerson,wAccount,iOB,iCashIn,wDrawer", GetID("Expenses", "ExpNo", "") & "~" & dtpDate.Value & "~" & lblTime.Text & "~" & cboTransaction.Text & "~" & txtPaid.Text & "~" & strUName & "~" & "SALE" & "~" & 0 & "~" & 1 & "~" & strPC)
                         MsgBox("Deleted")
                     End If
-                    ' This check runs whether or not the branch above did. It matches any approval
-                    ' invoice holding this product and serial, not only the current one.
-                    Dim cmdNR As New OleDbCommand("SELECT * FROM SalesDetail,SalesInformation WHERE SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND ProductID=@ProductID AND SerialNo=@SerialNo AND Approval=1", con)
+                    ' This check runs whether or not the branch above did. In approval-bill mode
+                    ' (rbAB) it matches the approval invoices of the customer in txtName, from which
+                    ' txtName_TextChanged loaded the grid; in any other mode nothing is taken off.
+                    Dim cmdNR As New OleDbCommand("SELECT * FROM SalesDetail,SalesInformation WHERE SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND ProductID=@ProductID AND SerialNo=@SerialNo AND SalesInformation.Name=@Name AND Approval=1", con)
                     cmdNR.Parameters.AddWithValue("@ProductID", str1)
                     cmdNR.Parameters.AddWithValue("@SerialNo", str)
+                    cmdNR.Parameters.AddWithValue("@Name", txtName.Text)
                     Dim rdrNR As OleDbDataReader = cmdNR.ExecuteReader
                     Dim blnNR As Boolean = rdrNR.HasRows
                     rdrNR.Close()
-                    If blnNR Then
+                    If blnNR And rbAB.Checked Then
                         'Update ProductMaster Table 
                         Dim cmd1 As New OleDbCommand
                         cmd1.CommandText = "UPDATE ProductMaster SET Approval= Approval - @Quantity WHERE ProductID=@ProductID"

@@ -191,6 +191,25 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub DeletingAnUnsavedLineLeavesOtherApprovalsAlone()
+        Click(f.cmdAdd)
+        f.rbApproval.Checked = True
+        f.txtName.Text = "RAVI"
+        Scan("000003", 150)
+        Pay()
+        f.txtName.Text = "RAVI"
+        Scan("000003", 150)
+        f.dgvDetails.CurrentCell = f.dgvDetails("Particulars", 0)
+        Answered(Sub() Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
+        f.rbAB.Checked = True
+        f.txtName.Text = "SUNIL"
+        Scan("000003", 150)
+        f.dgvDetails.CurrentCell = f.dgvDetails("Particulars", 1)
+        Answered(Sub() Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete)))
+        Assert.Equal(1.0, Val(GetColumnData("Approval", "ProductMaster", "ProductID='000003'")))
+    End Sub
+
+    <Fact>
     Public Sub DeleteOnTheEmptyGridIsIgnored()
         Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete))
         Assert.Equal(0, f.dgvDetails.RowCount)
