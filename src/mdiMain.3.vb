@@ -90,7 +90,7 @@ Partial Public Class mdiMain
         If pop3Client Is Nothing Then
             pop3Client = New OpenPop.Pop3.Pop3Client()
             pop3Client.Connect(My.Settings.PopHost, My.Settings.PopPort, My.Settings.PopSsl)
-            pop3Client.Authenticate("updates@mailer.example", "<password>")
+            pop3Client.Authenticate(My.Settings.MailUser, My.Settings.MailPassword)
         Else
         End If
         Dim messageCount As Integer = pop3Client.GetMessageCount()
@@ -418,7 +418,7 @@ Partial Public Class mdiMain
         Dim SmtpServer As New SmtpClient
         Dim mail As New MailMessage
         SmtpServer.Credentials = New  _
-        Net.NetworkCredential("updates@mailer.example", "<password>")
+        Net.NetworkCredential(My.Settings.MailUser, My.Settings.MailPassword)
         SmtpServer.Port = My.Settings.SmtpPort
         SmtpServer.Host = My.Settings.SmtpHost
         SmtpServer.EnableSsl = My.Settings.SmtpSsl

@@ -126,6 +126,24 @@ Namespace My
 				Return CType(Me("UpdateUrl"),String)
 			End Get
 		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("updates@mailer.example")>  _
+		Public ReadOnly Property MailUser() As String
+			Get
+				Return CType(Me("MailUser"),String)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("<password>")>  _
+		Public ReadOnly Property MailPassword() As String
+			Get
+				Return CType(Me("MailPassword"),String)
+			End Get
+		End Property
 	End Class
 End Namespace
 
