@@ -100,7 +100,7 @@ Public Class frmSoftUpdation
         Dim client As New SmtpClient()
         Dim message As New MailMessage()
 
-        client.Credentials = New NetworkCredential("automail@mail.example", "YOUR_SMTP_PASSWORD")
+        client.Credentials = New NetworkCredential(My.Settings.RequestMailUser, My.Settings.RequestMailPassword)
         client.Port = My.Settings.SmtpPort
         client.Host = My.Settings.SmtpHost
         client.EnableSsl = My.Settings.SmtpSsl

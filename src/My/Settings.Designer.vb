@@ -144,6 +144,24 @@ Namespace My
 				Return CType(Me("MailPassword"),String)
 			End Get
 		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("automail@mail.example")>  _
+		Public ReadOnly Property RequestMailUser() As String
+			Get
+				Return CType(Me("RequestMailUser"),String)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("YOUR_SMTP_PASSWORD")>  _
+		Public ReadOnly Property RequestMailPassword() As String
+			Get
+				Return CType(Me("RequestMailPassword"),String)
+			End Get
+		End Property
 	End Class
 End Namespace
 
