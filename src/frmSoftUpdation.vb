@@ -104,7 +104,6 @@ Public Class frmSoftUpdation
         client.Port = My.Settings.SmtpPort
         client.Host = My.Settings.SmtpHost
         client.EnableSsl = My.Settings.SmtpSsl
-        lblFilePath.Text = ""
         message = New MailMessage()
         Dim names As [String]() = txtName.Text.Split(New Char() {","c})
         Try
@@ -125,6 +124,7 @@ Public Class frmSoftUpdation
         Catch ex As Exception
             MsgBox("Try Again.")
         End Try
+        lblFilePath.Text = ""
 
         ' The entry panel hides whether or not the send succeeded.
         pnlEntry.Visible = False

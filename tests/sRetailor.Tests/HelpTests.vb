@@ -38,4 +38,24 @@ Public Class HelpTests
         Assert.Contains("Window: Sale", body)
         Assert.Contains("EmailID: asha@shop.example", body)
     End Sub
+
+    <Fact>
+    Public Sub ChangeRequestMailsTheChosenFile()
+        LoopbackMail()
+        FreshDatabase()
+        Dim change As String = "LOGO ON THE BILL " & Now.Ticks
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "logo" & Now.Ticks & ".txt")
+        IO.File.WriteAllText(file, "LOGO")
+        Using f As New frmSoftUpdation
+            f.Show()
+            f.btnUpdateMe.PerformClick()
+            f.txtName.Text = "ASHA"
+            f.txtDetails.Text = change
+            f.lblFilePath.Text = file
+            Answered(Sub() f.cmdSave.PerformClick())
+        End Using
+        Dim sent As MimeKit.MimeMessage = Mailbox("automail@mail.example").Single(Function(m) m.TextBody.Contains(change))
+        Assert.Contains("File Path: " & file, sent.TextBody)
+        Assert.Equal(IO.Path.GetFileName(file), DirectCast(sent.Attachments.Single, MimeKit.MimePart).FileName)
+    End Sub
 End Class
