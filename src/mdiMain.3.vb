@@ -100,6 +100,7 @@ Partial Public Class mdiMain
             If message.Headers.Subject.Contains("s-Retailor Updates:") And (message.Headers.Subject.Substring(InStr(message.Headers.Subject, ":", CompareMethod.Text)) <> strVersion) Then
                 Dim body As OpenPop.Mime.MessagePart = message.FindFirstPlainTextVersion()
                 strBody = body.GetBodyAsText()
+                Exit For
             End If
             count = count + 1
         Next

@@ -58,4 +58,31 @@ Public Class HelpTests
         Assert.Contains("File Path: " & file, sent.TextBody)
         Assert.Equal(IO.Path.GetFileName(file), DirectCast(sent.Attachments.Single, MimeKit.MimePart).FileName)
     End Sub
+
+    <Fact>
+    Public Sub UpdateMailShowsTheNewestUpdate()
+        LoopbackMail()
+        FreshDatabase()
+        Dim mark As String = Now.Ticks.ToString
+        UpdateMail("98.0.0.0", "VERSION 98 " & mark)
+        UpdateMail("99.0.0.0", "VERSION 99 " & mark)
+        Dim main As mdiMain = LogIn()
+        Try
+            GetType(mdiMain).GetMethod("UpdatesAvail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+            Assert.Contains("VERSION 99 " & mark, CStr(GetType(mdiMain).GetField("strBody", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)))
+        Finally
+            CloseMain(main)
+        End Try
+    End Sub
+
+    ''' <summary>Mails an update notice for the version to the mailbox that the main window reads, and waits until it is there.</summary>
+    Private Sub UpdateMail(ByVal version As String, ByVal text As String)
+        Using smtp As New Net.Mail.SmtpClient(Global.sRetailor.My.MySettings.Default.SmtpHost, Global.sRetailor.My.MySettings.Default.SmtpPort)
+            smtp.Send("updates@mailer.example", "updates@mailer.example", "s-Retailor Updates:" & version, text)
+        End Using
+        For wait As Integer = 1 To 50
+            If Mailbox("updates@mailer.example").Any(Function(m) m.TextBody.Contains(text)) Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+    End Sub
 End Class
