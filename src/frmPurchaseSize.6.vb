@@ -12,7 +12,7 @@ Partial Public Class frmPurchaseSize
         If pop Is Nothing Then
             pop = New Pop3Client()
             pop.Connect(My.Settings.PopHost, My.Settings.PopPort, My.Settings.PopSsl)
-            pop.Authenticate("importbox@mail.example", "YOUR_MAIL_PASSWORD")
+            pop.Authenticate(My.Settings.ImportMailUser, My.Settings.ImportMailPassword)
         Else
         End If
         Dim Count As Integer = pop.GetMessageCount

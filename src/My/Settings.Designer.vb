@@ -162,6 +162,24 @@ Namespace My
 				Return CType(Me("RequestMailPassword"),String)
 			End Get
 		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("importbox@mail.example")>  _
+		Public ReadOnly Property ImportMailUser() As String
+			Get
+				Return CType(Me("ImportMailUser"),String)
+			End Get
+		End Property
+
+		<Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+		 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 Global.System.Configuration.DefaultSettingValueAttribute("YOUR_MAIL_PASSWORD")>  _
+		Public ReadOnly Property ImportMailPassword() As String
+			Get
+				Return CType(Me("ImportMailPassword"),String)
+			End Get
+		End Property
 	End Class
 End Namespace
 
