@@ -356,6 +356,7 @@ Public Class frmCashVoucher
         'Purpose:Delete Product Details
         'Inputs : lstProduct 
         'Returns : Nothing
+        If blnDatewise = True Then Exit Sub
         If e.KeyCode = Keys.Delete AndAlso lstProduct.SelectedItems.Count > 0 Then
 
             Dim strCaption As String = "Confirm"
@@ -431,8 +432,8 @@ Public Class frmCashVoucher
         myADO = New OleDbDataAdapter("SELECT Account,CashIn,SUM(Amount) FROM Expenses WHERE Date >= CDate(#" & dtpFrom.Value.ToString("MM\/dd\/yyyy") & "#) AND Date <= CDate(#" & dtpTo.Value.ToString("MM\/dd\/yyyy") & "#) GROUP By Account,CashIn", con)
         myDS = New DataSet
         myADO.Fill(myDS)
-        ' Set so lstProduct_DoubleClick ignores these summary rows. Their first column is an
-        ' account, not an ExpNo.
+        ' Set so lstProduct_DoubleClick and lstProduct_KeyDown ignore these summary rows. Their
+        ' first column is an account, not an ExpNo.
         blnDatewise = True
         With lstProduct
             .Clear()

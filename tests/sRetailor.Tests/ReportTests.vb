@@ -113,4 +113,14 @@ Public Class ReportTests
         Assert.Equal({"Account", "Amount", "CashIn"}, f.lstProduct.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text))
         Assert.Equal({"OPENING BALANCE", "500", "YES"}, f.lstProduct.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
     End Sub
+
+    <Fact>
+    Public Sub CashDrawerDeleteKeyLeavesTheDatewiseSummaryAlone()
+        Dim f As frmCashVoucher = Opened(Of frmCashVoucher)(main.lblCashVoucher)
+        Click(f.btnDatewise)
+        f.lstProduct.Items(0).Selected = True
+        Answered(Sub() Handle(f, "lstProduct_KeyDown", New KeyEventArgs(Keys.Delete)))
+        Assert.Empty(Messages)
+        Assert.Equal("Account", f.lstProduct.Columns(0).Text)
+    End Sub
 End Class
