@@ -201,6 +201,9 @@ Public Class frmNotification
         ' SubItems follow the column order set in DisplayData: 0 NNo, 1 SentBy, 2 To, 3 Person, 4
         ' Message. SentBy holds the comma list written on save.
         msplit = lstProduct.Items(lstProduct.FocusedItem.Index).SubItems(1).Text.Split(",")
+        For J = 0 To chkBy.Items.Count - 1
+            chkBy.SetItemCheckState(J, System.Windows.Forms.CheckState.Unchecked)
+        Next
         For I = 0 To msplit.Length - 1
             For J = 0 To chkBy.Items.Count - 1
                 If chkBy.Items.Item(J).ToString = msplit(I) Then

@@ -31,4 +31,23 @@ Public Class UtilityTests
         Assert.Equal("SALE ON MONDAY", notice.lstProduct.Items(0).SubItems(4).Text)
         CloseMain(main)
     End Sub
+
+    <Fact>
+    Public Sub EditedNotificationKeepsOnlyItsOwnChannels()
+        FreshDatabase()
+        SaveDetails("ContactBook", "iSrNo,wClientName,wCategory", "1~ASHA~Customer")
+        SaveDetails("Notifications", "iNNo,wMessage,wSentBy,wTo,wPerson", "1~SALE ON SUNDAY~App~Customer~ASHA")
+        SaveDetails("Notifications", "iNNo,wMessage,wSentBy,wTo,wPerson", "2~SALE ON MONDAY~SMS~Customer~ASHA")
+        Dim main As mdiMain = LogIn()
+        Dim notice As frmNotification = Opened(Of frmNotification)(main.lblNotification)
+        notice.lstProduct.Items(0).Focused = True
+        Fire(notice.lstProduct, "DoubleClick")
+        notice.cmdAdd.PerformClick()
+        notice.lstProduct.Items(1).Focused = True
+        Fire(notice.lstProduct, "DoubleClick")
+        notice.chkAll.Checked = True
+        Answered(Sub() notice.cmdSave.PerformClick())
+        Assert.Equal("SMS", GetColumnData("SentBy", "Notifications", "NNo=2"))
+        CloseMain(main)
+    End Sub
 End Class
