@@ -189,12 +189,12 @@ Partial Public Class frmPacking
             If ds.Tables(0).Rows(i).Item("ProductID").ToString <> "" Then
 
                 lvi.Font = New Font("Microsoft Sans Serif", 8)
-                lvi.SubItems.Add(ds.Tables(0).Rows(i).Item("PackDetail.PackNo").ToString)
+                lvi.Text = ds.Tables(0).Rows(i).Item("PackDetail.PackNo").ToString
                 lvi.SubItems.Add(Format(ds.Tables(0).Rows(i).Item("Date"), "dd-MM-yy"))
                 lvi.SubItems.Add(Math.Round(ds.Tables(0).Rows(i).Item("Quantity"), 2))
                 lvi.SubItems.Add(Math.Round(ds.Tables(0).Rows(i).Item("TaxPer"), 2))
 
-                lvi.SubItems.Add(Math.Round(ds.Tables(0).Rows(i).Item("SGSTPer"), 2))
+                lvi.SubItems.Add(ds.Tables(0).Rows(i).Item("SGSTPer").ToString)
 
                 lvi.SubItems.Add(Math.Round(ds.Tables(0).Rows(i).Item("PurRate"), 2))
                 lvi.SubItems.Add(Math.Round(ds.Tables(0).Rows(i).Item("SaleRate"), 2))

@@ -123,6 +123,15 @@ Public Class PackingTests
     End Sub
 
     <Fact>
+    Public Sub PackHistoryShowsEachValueUnderItsHeader()
+        SavePack()
+        f.txtBarcode.Text = GetColumnData("ProductID", "ProductMaster", "Category='RICE 1KG'")
+        Handle(f, "txtBarcode_LostFocus")
+        Assert.Equal({"PackNo", "Date", "Qty", "Tax%", "SGST%", "Rate", "MRP"}, f.lstDetails.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text))
+        Assert.Equal({"1", Format(Today, "dd-MM-yy"), "10", "0", "", "50", "60"}, f.lstDetails.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
+    End Sub
+
+    <Fact>
     Public Sub LetterInQuantityFieldIsRefused()
         f.txtFromQty.Text = ""
         TypeKeys(f.txtFromQty, "1a2")
