@@ -40,8 +40,8 @@ Partial Public Class frmPacking
     End Sub
 
     Private Sub txtPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrice.TextChanged
-        If cboTaxPer.Text <> "" Then txtTax.Text = txtPrice.Text * Val(txtQuantity.Text) * GetTaxRate(cboTaxPer.Text)
-        If cboSGST.Text <> "" Then txtSGST.Text = txtPrice.Text * Val(txtQuantity.Text) * GetTaxRate(cboSGST.Text)
+        If cboTaxPer.Text <> "" Then txtTax.Text = Val(txtPrice.Text) * Val(txtQuantity.Text) * GetTaxRate(cboTaxPer.Text)
+        If cboSGST.Text <> "" Then txtSGST.Text = Val(txtPrice.Text) * Val(txtQuantity.Text) * GetTaxRate(cboSGST.Text)
         lblAmount.Text = Val(txtQuantity.Text) * Val(txtPrice.Text) + Val(txtTax.Text) + Val(txtSGST.Text)
     End Sub
 

@@ -131,6 +131,23 @@ Public Class PackingTests
         Assert.Equal({"1", Format(Today, "dd-MM-yy"), "10", "0", "", "50", "60"}, f.lstDetails.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
     End Sub
 
+    ''' <summary>A tax of 5% defined and picked for the line.</summary>
+    Private Sub PickTax()
+        SaveDetails("TaxMaster", "iSrNo,wTaxName,cTaxRate", "1~GST 5~0.05")
+        f.cboTaxPer.Items.Add("GST 5")
+        f.cboTaxPer.SelectedItem = "GST 5"
+    End Sub
+
+    <Fact>
+    Public Sub ClearingPriceWithTaxPickedLeavesNoTax()
+        PickTax()
+        f.txtQuantity.Text = 2
+        f.txtPrice.Text = 50
+        f.txtPrice.Text = ""
+        Assert.Equal("0", f.txtTax.Text)
+        Assert.Equal("0", f.lblAmount.Text)
+    End Sub
+
     <Fact>
     Public Sub LetterInQuantityFieldIsRefused()
         f.txtFromQty.Text = ""
