@@ -232,9 +232,8 @@ Partial Public Class frmPacking
     ''' total.
     ''' </summary>
     Private Sub cboTaxPer_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTaxPer.SelectedIndexChanged, cboSGST.SelectedIndexChanged
-        ' CDbl throws on an empty or non-numeric price, where Val elsewhere would give 0.
-        If cboTaxPer.Text <> "" Then txtTax.Text = CDbl(txtPrice.Text) * Val(txtQuantity.Text) * (Convert.ToDouble(GetTaxRate(cboTaxPer.Text)))
-        If cboSGST.Text <> "" Then txtSGST.Text = CDbl(txtPrice.Text) * Val(txtQuantity.Text) * (Convert.ToDouble(GetTaxRate(cboSGST.Text)))
+        If cboTaxPer.Text <> "" Then txtTax.Text = Val(txtPrice.Text) * Val(txtQuantity.Text) * (Convert.ToDouble(GetTaxRate(cboTaxPer.Text)))
+        If cboSGST.Text <> "" Then txtSGST.Text = Val(txtPrice.Text) * Val(txtQuantity.Text) * (Convert.ToDouble(GetTaxRate(cboSGST.Text)))
         ' A tax box whose combo is empty keeps its earlier value and is still added here.
         lblAmount.Text = Val(txtQuantity.Text) * Val(txtPrice.Text) + Val(txtTax.Text) + Val(txtSGST.Text)
     End Sub

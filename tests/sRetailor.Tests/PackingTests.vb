@@ -149,6 +149,14 @@ Public Class PackingTests
     End Sub
 
     <Fact>
+    Public Sub PickingTaxWithPriceClearedGivesNoTax()
+        f.txtQuantity.Text = 2
+        f.txtPrice.Text = ""
+        PickTax()
+        Assert.Equal("0", f.txtTax.Text)
+    End Sub
+
+    <Fact>
     Public Sub LetterInQuantityFieldIsRefused()
         f.txtFromQty.Text = ""
         TypeKeys(f.txtFromQty, "1a2")
