@@ -31,8 +31,8 @@ Partial Public Class frmPacking
 
     Private Sub txtQuantity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQuantity.TextChanged
         Call TextDefault()
-        If cboTaxPer.Text <> "" Then txtTax.Text = txtPrice.Text * Val(txtQuantity.Text) * GetTaxRate(cboTaxPer.Text)
-        If cboSGST.Text <> "" Then txtSGST.Text = txtPrice.Text * Val(txtQuantity.Text) * GetTaxRate(cboSGST.Text)
+        If cboTaxPer.Text <> "" Then txtTax.Text = Val(txtPrice.Text) * Val(txtQuantity.Text) * GetTaxRate(cboTaxPer.Text)
+        If cboSGST.Text <> "" Then txtSGST.Text = Val(txtPrice.Text) * Val(txtQuantity.Text) * GetTaxRate(cboSGST.Text)
         lblAmount.Text = Val(txtQuantity.Text) * Val(txtPrice.Text) + Val(txtTax.Text) + Val(txtSGST.Text)
     End Sub
     Private Sub txtShopSalePer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShopSalePer.TextChanged

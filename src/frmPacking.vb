@@ -222,8 +222,7 @@ Partial Public Class frmPacking
     End Sub
 
     ''' <summary>
-    ''' txtQuantity_TextChanged multiplies the price's text, which fails on blank text, so a blank
-    ''' price becomes 0.
+    ''' A blank price becomes 0 when the quantity is typed (txtQuantity_TextChanged).
     ''' </summary>
     Private Sub TextDefault()
         If txtPrice.Text.Trim = "" Then txtPrice.Text = 0

@@ -157,6 +157,15 @@ Public Class PackingTests
     End Sub
 
     <Fact>
+    Public Sub QuantityAfterPriceWrittenWithSlashDashTaxesThePrice()
+        PickTax()
+        f.txtPrice.Text = "50/-"
+        f.txtQuantity.Text = 2
+        Assert.Equal("5", f.txtTax.Text)
+        Assert.Equal("105", f.lblAmount.Text)
+    End Sub
+
+    <Fact>
     Public Sub LetterInQuantityFieldIsRefused()
         f.txtFromQty.Text = ""
         TypeKeys(f.txtFromQty, "1a2")
