@@ -36,7 +36,7 @@ Partial Public Class frmPacking
         lblAmount.Text = Val(txtQuantity.Text) * Val(txtPrice.Text) + Val(txtTax.Text) + Val(txtSGST.Text)
     End Sub
     Private Sub txtShopSalePer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShopSalePer.TextChanged
-        If Val(txtShopSalePer.Text) <> 0 Then txtShopSale.Text = txtMRP.Text - txtMRP.Text * txtShopSalePer.Text / 100
+        If Val(txtShopSalePer.Text) <> 0 Then txtShopSale.Text = Val(txtMRP.Text) - Val(txtMRP.Text) * Val(txtShopSalePer.Text) / 100
     End Sub
 
     Private Sub txtPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrice.TextChanged

@@ -166,6 +166,16 @@ Public Class PackingTests
     End Sub
 
     <Fact>
+    Public Sub SalePercentTakesOffMrpAndEmptyMrpGivesNoSale()
+        f.txtMRP.Text = 60
+        f.txtShopSalePer.Text = "10%"
+        Assert.Equal("54", f.txtShopSale.Text)
+        f.txtMRP.Text = ""
+        f.txtShopSalePer.Text = "20"
+        Assert.Equal("0", f.txtShopSale.Text)
+    End Sub
+
+    <Fact>
     Public Sub LetterInQuantityFieldIsRefused()
         f.txtFromQty.Text = ""
         TypeKeys(f.txtFromQty, "1a2")
