@@ -175,12 +175,11 @@ Partial Public Class frmPurchaseItem
             txtDisc.Text = Val(txtPrice.Text) * Val(txtDiscPer.Text) / 100 * Val(txtQuantity.Text)
         End If
         If cboTaxPer.Text <> "" Then
-            ' CDbl needs txtPrice and txtDisc to hold numbers and raises an error on blank text,
-            ' whereas Val reads blank as 0.
-            txtTax.Text = (CDbl(txtPrice.Text) * Val(txtQuantity.Text) - CDbl(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboTaxPer.Text))
+            ' Val reads a price or discount such as "50/-" as 50 and a blank one as 0.
+            txtTax.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboTaxPer.Text))
         End If
         If cboSGST.Text <> "" Then
-            txtSGST.Text = (CDbl(txtPrice.Text) * Val(txtQuantity.Text) - CDbl(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboSGST.Text))
+            txtSGST.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboSGST.Text))
         End If
         ' Line amount is quantity times price, less discount, plus both taxes; with the figures
         ' above, that is 540 plus the two tax amounts. This handler updates the amount even when
@@ -193,10 +192,10 @@ Partial Public Class frmPurchaseItem
             txtDisc.Text = Val(txtPrice.Text) * Val(txtDiscPer.Text) / 100 * Val(txtQuantity.Text)
         End If
         If cboTaxPer.Text <> "" Then
-            txtTax.Text = (CDbl(txtPrice.Text) * Val(txtQuantity.Text) - CDbl(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboTaxPer.Text))
+            txtTax.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboTaxPer.Text))
         End If
         If cboSGST.Text <> "" Then
-            txtSGST.Text = (CDbl(txtPrice.Text) * Val(txtQuantity.Text) - CDbl(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboSGST.Text))
+            txtSGST.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboSGST.Text))
         End If
         ' The amount is left as it was while quantity is zero or blank.
         If Val(txtQuantity.Text) <> 0 Then
@@ -215,10 +214,10 @@ Partial Public Class frmPurchaseItem
             txtDisc.Text = Val(txtPrice.Text) * Val(txtDiscPer.Text) / 100 * Val(txtQuantity.Text)
         End If
         If cboTaxPer.Text <> "" Then
-            txtTax.Text = (CDbl(txtPrice.Text) * Val(txtQuantity.Text) - CDbl(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboTaxPer.Text))
+            txtTax.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboTaxPer.Text))
         End If
         If cboSGST.Text <> "" Then
-            txtSGST.Text = (CDbl(txtPrice.Text) * Val(txtQuantity.Text) - CDbl(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboSGST.Text))
+            txtSGST.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(GetTaxRate(cboSGST.Text))
         End If
         If Val(txtQuantity.Text) <> 0 Then
             lblAmount.Text = Val(txtQuantity.Text) * Val(txtPrice.Text) - Val(txtDisc.Text) + Val(txtTax.Text) + Val(txtSGST.Text)

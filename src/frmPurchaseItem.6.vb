@@ -202,10 +202,10 @@ Partial Public Class frmPurchaseItem
 
     Private Sub cboTaxPer_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTaxPer.SelectedIndexChanged
         TextDefault()
-        ' The tax base is price times quantity minus discount. Price and discount use implicit
-        ' conversion, so empty text throws here where Val would give 0.
-        If cboTaxPer.Text <> "" Then txtTax.Text = (txtPrice.Text * Val(txtQuantity.Text) - txtDisc.Text) * Convert.ToDouble(modGeneral.GetTaxRate(cboTaxPer.Text))
-        If cboSGST.Text <> "" Then txtSGST.Text = (txtPrice.Text * Val(txtQuantity.Text) - txtDisc.Text) * Convert.ToDouble(modGeneral.GetTaxRate(cboSGST.Text))
+        ' The tax base is price times quantity minus discount, each read with Val, so text such
+        ' as "50/-" counts as 50.
+        If cboTaxPer.Text <> "" Then txtTax.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(modGeneral.GetTaxRate(cboTaxPer.Text))
+        If cboSGST.Text <> "" Then txtSGST.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(modGeneral.GetTaxRate(cboSGST.Text))
         ' When the quantity is 0, lblAmount keeps its previous value.
         If Val(txtQuantity.Text) <> 0 Then
             ' For example, 2 × 100 − 20 + 16.2 + 16.2 gives 212.4.
@@ -218,8 +218,8 @@ Partial Public Class frmPurchaseItem
     ''' </summary>
     Private Sub cboSGST_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSGST.SelectedIndexChanged
         TextDefault()
-        If cboTaxPer.Text <> "" Then txtTax.Text = (txtPrice.Text * Val(txtQuantity.Text) - txtDisc.Text) * Convert.ToDouble(modGeneral.GetTaxRate(cboTaxPer.Text))
-        If cboSGST.Text <> "" Then txtSGST.Text = (txtPrice.Text * Val(txtQuantity.Text) - txtDisc.Text) * Convert.ToDouble(modGeneral.GetTaxRate(cboSGST.Text))
+        If cboTaxPer.Text <> "" Then txtTax.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(modGeneral.GetTaxRate(cboTaxPer.Text))
+        If cboSGST.Text <> "" Then txtSGST.Text = (Val(txtPrice.Text) * Val(txtQuantity.Text) - Val(txtDisc.Text)) * Convert.ToDouble(modGeneral.GetTaxRate(cboSGST.Text))
         If Val(txtQuantity.Text) <> 0 Then
             lblAmount.Text = Val(txtQuantity.Text) * Val(txtPrice.Text) - Val(txtDisc.Text) + Val(txtTax.Text) + Val(txtSGST.Text)
         End If

@@ -186,8 +186,8 @@ Partial Public Class frmPurchaseItem
     End Sub
 
     ''' <summary>
-    ''' The tax sums read price and discount with CDbl, which fails on blank text, so a blank one
-    ''' becomes 0. Discount goes first, since a new price sets off txtPrice_TextChanged.
+    ''' A blank discount or price is shown as 0 before the tax sums. Discount goes first, since a
+    ''' new price sets off txtPrice_TextChanged.
     ''' </summary>
     Private Sub TextDefault()
         If txtDisc.Text.Trim = "" Then txtDisc.Text = 0

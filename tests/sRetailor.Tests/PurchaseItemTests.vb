@@ -131,6 +131,19 @@ Public Class PurchaseItemTests
     End Sub
 
     <Fact>
+    Public Sub TaxCountsPriceWrittenWithSlashDashAsItsFigureAndClearedPriceAsZero()
+        SaveDetails("TaxMaster", "iSrNo,wTaxName,cTaxRate", "1~GST 5~0.05")
+        f.cboTaxPer.Items.Add("GST 5")
+        f.txtQuantity.Text = 2
+        f.txtPrice.Text = "50/-"
+        f.cboTaxPer.SelectedItem = "GST 5"
+        Assert.Equal("5", f.txtTax.Text)
+        f.txtPrice.Text = ""
+        Assert.Equal("0", f.txtTax.Text)
+        Assert.Equal("0", f.lblAmount.Text)
+    End Sub
+
+    <Fact>
     Public Sub LetterInRateFieldIsRefused()
         f.txtMRP.Text = ""
         TypeKeys(f.txtMRP, "1a2")
