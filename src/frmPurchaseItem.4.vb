@@ -206,7 +206,7 @@ Partial Public Class frmPurchaseItem
         If Val(txtShopSalePer.Text) <> 0 Then
             ' Shop sale is MRP less the percent, so MRP 500 at 20 gives 400. A zero or blank
             ' percent leaves the shop sale as typed.
-            txtShopSale.Text = CDbl(txtMRP.Text) - (CDbl(txtMRP.Text) * CDbl(txtShopSalePer.Text) / 100)
+            txtShopSale.Text = Val(txtMRP.Text) - (Val(txtMRP.Text) * Val(txtShopSalePer.Text) / 100)
         End If
     End Sub
     Private Sub txtPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrice.TextChanged

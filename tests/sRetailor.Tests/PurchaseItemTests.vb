@@ -144,6 +144,13 @@ Public Class PurchaseItemTests
     End Sub
 
     <Fact>
+    Public Sub SalePercentWithMrpClearedGivesNoShopSale()
+        f.txtMRP.Text = ""
+        f.txtShopSalePer.Text = "10%"
+        Assert.Equal("0", f.txtShopSale.Text)
+    End Sub
+
+    <Fact>
     Public Sub LetterInRateFieldIsRefused()
         f.txtMRP.Text = ""
         TypeKeys(f.txtMRP, "1a2")
