@@ -61,7 +61,7 @@ Partial Public Class mdiMain
 
         PurQty = GetColumnData("SUM(Quantity)", "PurchaseDetail,PurchaseInformation", "PurchaseDetail.Transaction=PurchaseInformation.Transaction AND Date = #" & Format(dtpDate.Value, "MM/dd/yyyy") & "#")
         SaleReturnQty = GetColumnData("SUM(Quantity)", "SalesDetail,SalesInformation", "SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND Date = #" & Format(dtpDate.Value, "MM/dd/yyyy") & "# AND Quantity<0")
-        PurDel = GetColumnData("Count(*)", "Entries", "[Description] = 'Bill Deleted.'")
+        PurDel = GetColumnData("Count(*)", "Entries", "Date = #" & Format(dtpDate.Value, "MM/dd/yyyy") & "# AND [Description] = 'Bill Deleted.'")
         cmd.CommandText = "SELECT Count(*) FROM Entries WHERE Date = #" & Format(dtpDate.Value, "MM/dd/yyyy") & "# AND [Description] LIKE '%Item Deleted%' AND tName='PurchaseDetail'"
         PurIR = Val(cmd.ExecuteScalar.ToString())
         PurEdit = GetColumnData("Count(*)", "Entries", "Date = #" & Format(dtpDate.Value, "MM/dd/yyyy") & "# AND [Description] = 'Bill Edited' AND tName='PurchaseInformation'")

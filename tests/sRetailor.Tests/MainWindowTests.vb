@@ -7,6 +7,9 @@ Public Class MainWindowTests
     Public Sub SeededUserSeesEveryMenuAndTheDashboardFills()
         FreshDatabase()
         SaveDetails("ProductMaster", "wProductID,cQuantity,iCutOff", "P1~2~5")
+        ' a purchase bill deleted today and one deleted yesterday
+        SaveEntries("B1", "Bill Deleted.", "PurchaseInformation")
+        SaveDetails("Entries", "wBillNo,wDescription,dDate,wtName", "B2~Bill Deleted.~" & Format(Date.Today.AddDays(-1), "dd/MM/yyyy") & "~PurchaseInformation")
         Dim main As mdiMain = LogIn()
         Try
             For Each menu As Label In Menus(main)
@@ -18,6 +21,7 @@ Public Class MainWindowTests
                 Application.DoEvents()
             End While
             Assert.Equal("1", main.lblCutOff.Text)
+            Assert.Equal("1", main.lblPurD.Text)
             Assert.Contains("admin", main.lblLogin.Text)
         Finally
             CloseMain(main)
