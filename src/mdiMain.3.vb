@@ -141,6 +141,7 @@ Partial Public Class mdiMain
 
         If strBody <> "" Then
             lblNewUpdation.Text = "New Updatation" & Chr(13) & Chr(10) & strBody
+            lblNewUpdation.Visible = True
             blnVesion = True
         Else
             lblNewUpdation.Visible = False

@@ -70,6 +70,12 @@ Public Class HelpTests
         Try
             GetType(mdiMain).GetMethod("UpdatesAvail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
             Assert.Contains("VERSION 99 " & mark, CStr(GetType(mdiMain).GetField("strBody", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)))
+            ' the dashboard's next pass shows it
+            Dim waited As Stopwatch = Stopwatch.StartNew
+            While Not main.lblNewUpdation.Text.Contains(mark) And waited.ElapsedMilliseconds < 10000
+                Application.DoEvents()
+            End While
+            Assert.True(main.lblNewUpdation.Visible)
         Finally
             CloseMain(main)
         End Try
