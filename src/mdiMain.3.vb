@@ -583,6 +583,7 @@ Partial Public Class mdiMain
         Dim dlname As String = Convert.ToString(Application.StartupPath & "\") & appName & ".exe"
         Dim patchExe As String = Application.StartupPath + "\update.exe"
 
+        Try
         Using response As WebResponse = request.GetResponse()
             Using stream As Stream = response.GetResponseStream()
                 Using sr As New StreamReader(stream)
@@ -590,12 +591,15 @@ Partial Public Class mdiMain
                 End Using
             End Using
         End Using
+        Catch ex As WebException
+            Exit Sub
+        End Try
         responseArray = responseText.Split("|"c)
         For Each line As String In responseArray
             info.Add(line)
         Next
 
-        If Not strVersion.Equals(info(1)) Then
+        If info.Count > 5 AndAlso Not strVersion.Equals(info(1)) Then
             lblSoftwareUpdate.Text = info(5)
             lblSoftwareUpdate.BringToFront()
             lblSoftwareUpdate.Visible = True

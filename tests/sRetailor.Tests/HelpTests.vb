@@ -12,6 +12,12 @@ Public Class HelpTests
             Handle(main, "Timer2_Tick")
             Assert.Equal("VERSION 99 IS OUT", main.lblSoftwareUpdate.Text)
             Assert.True(main.Timer3.Enabled)
+            ' a short reply, and no reply at all, leave the notice as it is
+            IO.File.WriteAllText(IO.Path.Combine(Application.StartupPath, "um1.txt"), "sRetailor|98.0.0.0")
+            Handle(main, "Timer2_Tick")
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "um1.txt"))
+            Handle(main, "Timer2_Tick")
+            Assert.Equal("VERSION 99 IS OUT", main.lblSoftwareUpdate.Text)
         Finally
             CloseMain(main)
         End Try
