@@ -228,7 +228,7 @@ Partial Public Class frmPacking
             DeleteDetails("PackDetail", "ProductID='" & SqlText(strProductID) & "' AND PackNo =" & cboPackNo.Text)
             cmd1.CommandText = "UPDATE ProductMaster SET Quantity= Quantity - @Quantity WHERE ProductID=@ProductID"
             cmd1.Parameters.Clear()
-            cmd1.Parameters.Add("@Quantity", OleDbType.Currency).Value = Val(txtQuantity.Text)
+            cmd1.Parameters.Add("@Quantity", OleDbType.Currency).Value = Val(Me.dgvDetails.Rows(Me.dgvDetails.CurrentRow.Index).Cells("Quantity").Value)
             cmd1.Parameters.AddWithValue("@ProductID", strProductID & "")
             cmd1.Connection = con
             cmd1.ExecuteNonQuery()

@@ -74,6 +74,17 @@ Public Class PackingTests
     End Sub
 
     <Fact>
+    Public Sub DeletedLineTakesOffItsSavedQuantityNotTheQuantityBox()
+        SavePack()
+        f.btnEdit.PerformClick()
+        f.dgvDetails.CurrentCell = f.dgvDetails("SrNo", 0)
+        Handle(f, "dgvDetails_CellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        f.txtQuantity.Text = 4
+        Answered(Sub() f.btnDeletePart.PerformClick())
+        Assert.Equal(0, Stock("RICE 1KG"))
+    End Sub
+
+    <Fact>
     Public Sub DeletedPackPutsStockBack()
         SavePack()
         Answered(Sub() f.btnDelete.PerformClick())
