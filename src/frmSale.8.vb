@@ -236,11 +236,11 @@ Partial Public Class frmSale
         ' intC is the last row index. An empty table gives -1, so the loop does not run and
         ' Maximum keeps its old value.
         intC = DSData.Tables("Entries").Rows.Count - 1
-        mdiMain.lblCount.Visible = True
-        mdiMain.PBLoad.Visible = True
-        mdiMain.PBLoad.Value = 0
+        MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.lblCount.Visible = True))
+        MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.PBLoad.Visible = True))
+        MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.PBLoad.Value = 0))
         If intC > 0 Then
-            mdiMain.PBLoad.Maximum = intC
+            MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.PBLoad.Maximum = intC))
         End If
         ' The counters are reset on each run. The lists dlt, edt and rmrk are appended to as they
         ' stand, each entry preceded by a comma.
@@ -253,11 +253,11 @@ Partial Public Class frmSale
                 d += 1
                 ' The progress bar steps only for deleted and edited invoices, not for removed
                 ' items.
-                mdiMain.PBLoad.PerformStep()
+                MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.PBLoad.PerformStep()))
             ElseIf DSData.Tables(0).Rows(r).Item("Description").ToString = "Invoice Edited" Then
                 edt = edt & "," & DSData.Tables(0).Rows(r).Item("BillNo").ToString
                 ed += 1
-                mdiMain.PBLoad.PerformStep()
+                MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.PBLoad.PerformStep()))
             ElseIf DSData.Tables(0).Rows(r).Item("Description").ToString.Contains("Item Deleted: ") Then
                 rmrk = rmrk & "," & DSData.Tables(0).Rows(r).Item("Description").ToString & " of Bill " & DSData.Tables(0).Rows(r).Item("BillNo").ToString
                 rmk += 1
@@ -268,10 +268,10 @@ Partial Public Class frmSale
         ' Ordered by summed quantity, descending, so the top-selling product comes first.
         MSoldT = DescriptionProduct(GetColumnData("ProductID", "SalesDetail,SalesInformation", "SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND Date = #" & Format(Date.Today, "MM/dd/yyyy") & "# Group By ProductID Order By SUM(Quantity) Desc"), 0)
         MSoldM = DescriptionProduct(GetColumnData("ProductID", "SalesDetail,SalesInformation", "SalesDetail.InvoiceNo=SalesInformation.InvoiceNo AND Date >= #" & Format(dtLastMonth, "MM/dd/yyyy") & "# AND Date <= #" & Format(Date.Today, "MM/dd/yyyy") & "# Group By ProductID Order By SUM(Quantity) Desc"), 0)
-        mdiMain.PBLoad.Value = 0
-        mdiMain.PBLoad.Visible = False
-        mdiMain.lblCount.Text = 0
-        mdiMain.lblCount.Visible = False
+        MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.PBLoad.Value = 0))
+        MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.PBLoad.Visible = False))
+        MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.lblCount.Text = 0))
+        MdiParent.Invoke(New MethodInvoker(Sub() mdiMain.lblCount.Visible = False))
     End Sub
 
     Private Sub SaveCustomer()

@@ -214,4 +214,18 @@ Public Class SaleTests
         Handle(f, "dgvDetails_KeyDown", New KeyEventArgs(Keys.Delete))
         Assert.Equal(0, f.dgvDetails.RowCount)
     End Sub
+
+    <Fact>
+    Public Sub OpeningCountsTodaysLogOnTheMainWindowsProgressBar()
+        For i As Integer = 1 To 6
+            SaveEntries("B" & i, "Invoice Edited", "SalesInformation")
+        Next
+        f.Dispose()
+        f = Opened(Of frmSale)(main.lblSale)
+        While f.bwSale.IsBusy
+            Application.DoEvents()
+        End While
+        Application.DoEvents()
+        Assert.Equal(5, main.PBLoad.Maximum)
+    End Sub
 End Class
